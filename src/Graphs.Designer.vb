@@ -1,0 +1,52 @@
+Partial Class Graphs
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Graph1btn As System.Windows.Forms.Button
+    Friend WithEvents yrbrnlbl As System.Windows.Forms.Label
+    Friend WithEvents Year1txbx As System.Windows.Forms.TextBox
+    Friend WithEvents ToolTip1 As System.Windows.Forms.ToolTip
+    Friend WithEvents PrintDocument1 As System.Drawing.Printing.PrintDocument
+    Friend WithEvents PrintPreviewDialog1 As System.Windows.Forms.PrintPreviewDialog
+    Friend WithEvents breddatelbl As System.Windows.Forms.Label
+    Friend WithEvents expstxbx1 As System.Windows.Forms.TextBox
+    Friend WithEvents DateTimePicker1 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents RadioButton1 As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioButton2 As System.Windows.Forms.RadioButton
+    Friend WithEvents YBlbl2 As System.Windows.Forms.Label
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents year2txbx As System.Windows.Forms.TextBox
+    Friend WithEvents expstxbx2 As System.Windows.Forms.TextBox
+    Friend WithEvents RadioButton3 As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioButton4 As System.Windows.Forms.RadioButton
+    Friend WithEvents DateTimePicker2 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents Graph2btn As System.Windows.Forms.Button
+    Friend WithEvents helplbl As System.Windows.Forms.Label
+    Friend WithEvents MenuStrip1 As System.Windows.Forms.MenuStrip
+    Friend WithEvents ByCowsCalvedToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ByPasturesToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents HelpToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents HerdsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents herdslst As System.Windows.Forms.ListBox
+    Friend WithEvents herdlbl As System.Windows.Forms.Label
+    Friend WithEvents pstgrphbtn1 As System.Windows.Forms.Button
+    Friend WithEvents pstyrlbl As System.Windows.Forms.Label
+    Friend WithEvents pstyeartxbx1 As System.Windows.Forms.TextBox
+    Friend WithEvents pstexpsdlbl As System.Windows.Forms.Label
+    Friend WithEvents pstexpsdtxbx1 As System.Windows.Forms.TextBox
+    Friend WithEvents DateTimePicker3 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents pstgrphbtn2 As System.Windows.Forms.Button
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents pstyeartxb2 As System.Windows.Forms.TextBox
+    Friend WithEvents pstexpstxbx2 As System.Windows.Forms.TextBox
+    Friend WithEvents DateTimePicker4 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents Fileyrlstbx As System.Windows.Forms.ListBox
+    Friend WithEvents PasturePnl2 As System.Windows.Forms.Panel
+    Friend WithEvents addyrlbl1 As System.Windows.Forms.Label
+    Friend WithEvents addyrlbl2 As System.Windows.Forms.Label
+    Friend WithEvents minuslbl1 As System.Windows.Forms.Label
+    Friend WithEvents minuslbl2 As System.Windows.Forms.Label
+    Friend WithEvents Fileyrlstbx2 As System.Windows.Forms.ListBox
+    Friend WithEvents PictureBox1 As System.Windows.Forms.PictureBox
+    Friend WithEvents PrintPreveiwToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+End Class

@@ -1,0 +1,51 @@
+Partial Class Mainpage
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents NotesRedoToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents NotesPrintToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Notesyrtxbx As System.Windows.Forms.TextBox
+    Friend WithEvents Notesyrlst As System.Windows.Forms.ListBox
+    Friend WithEvents NotesMaintxbx As System.Windows.Forms.RichTextBox
+    Friend WithEvents PrintPreveiwToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Notessavedlbl As System.Windows.Forms.Label
+    Friend WithEvents ChangeCowNameToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Sirelst As System.Windows.Forms.ListBox
+    Friend WithEvents UseCalculatorToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents BackupfilesTStrip As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Weightlstbx As System.Windows.Forms.ListBox
+    Friend WithEvents RestoreFromBackupToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Bredtolbl As System.Windows.Forms.Label
+    Friend WithEvents cfsirelstbx As System.Windows.Forms.ListBox
+    Friend WithEvents cfpastlst As System.Windows.Forms.ListBox
+    Friend WithEvents Treatdatepicker As System.Windows.Forms.DateTimePicker
+    Friend WithEvents Noteshelplbl As System.Windows.Forms.Label
+    Friend WithEvents HelpToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Button1 As System.Windows.Forms.Button
+    Friend WithEvents Label16 As System.Windows.Forms.Label
+    Friend WithEvents TextBox1 As System.Windows.Forms.TextBox
+    Friend WithEvents Lastcalfenteredlbl As System.Windows.Forms.Label
+    Friend WithEvents treehlplbl2 As System.Windows.Forms.Label
+    Friend WithEvents RestoreACulledCowToHerdToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Cowtaglbl As System.Windows.Forms.Label
+    Friend WithEvents ToolStripCLIA As System.Windows.Forms.ToolStripDropDownButton
+    Friend WithEvents CalvesToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CullCowsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents RetireTagsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripherds As System.Windows.Forms.ToolStripButton
+    Friend WithEvents Herdslst As System.Windows.Forms.ListBox
+    Friend WithEvents Herdslbl As System.Windows.Forms.Label
+    Friend WithEvents FontToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents FontDialog1 As System.Windows.Forms.FontDialog
+    Friend WithEvents CrossRefToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents notfoundlbl As System.Windows.Forms.Label
+    Friend WithEvents Searchwaitlbl As System.Windows.Forms.Label
+    Friend WithEvents ChangeMyNameToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MoveINToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MoveOutToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents hrdlbl As System.Windows.Forms.Label
+    Friend WithEvents herdslstbx As System.Windows.Forms.ListBox
+    Friend WithEvents NCdonebtn As System.Windows.Forms.Button
+    Friend WithEvents NCaddbtn As System.Windows.Forms.Button
+    Friend WithEvents NCauxtglbl As System.Windows.Forms.Label
+    Friend WithEvents NCYbornlbl As System.Windows.Forms.Label
+End Class

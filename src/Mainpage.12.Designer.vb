@@ -1,0 +1,51 @@
+Partial Class Mainpage
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents NCNamelbl As System.Windows.Forms.Label
+    Friend WithEvents NCmtagtbx As System.Windows.Forms.TextBox
+    Friend WithEvents Ncyrbrntxbx As System.Windows.Forms.TextBox
+    Friend WithEvents NCcownametxbx As System.Windows.Forms.TextBox
+    Friend WithEvents calfnamelbl As System.Windows.Forms.Label
+    Friend WithEvents SeeCustomerAgrementsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator3 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripTreatments As System.Windows.Forms.ToolStripButton
+    Friend WithEvents Label24 As System.Windows.Forms.Label
+    Friend WithEvents tagsystlbl As System.Windows.Forms.Label
+    Friend WithEvents Timer1 As System.Windows.Forms.Timer
+    Friend WithEvents MoveCowToAnotherHerdToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AboutHerdBooksToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Herdtagsystgbx As System.Windows.Forms.GroupBox
+    Friend WithEvents Herdtag1lbl As System.Windows.Forms.Label
+    Friend WithEvents Herdtagbtn As System.Windows.Forms.Button
+    Friend WithEvents Herdtag4lbl As System.Windows.Forms.Label
+    Friend WithEvents Herdtag3lbl As System.Windows.Forms.Label
+    Friend WithEvents CheckBox9 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox8 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox7 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox6 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox5 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox4 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox3 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox2 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox1 As System.Windows.Forms.CheckBox
+    Friend WithEvents herdtagcancelbtn As System.Windows.Forms.Button
+    Friend WithEvents htaghelplbl As System.Windows.Forms.Label
+    Friend WithEvents Htagpan2 As System.Windows.Forms.Panel
+    Friend WithEvents Htagpan3 As System.Windows.Forms.Panel
+    Friend WithEvents Htagpan1 As System.Windows.Forms.Panel
+    Friend WithEvents MultipleHerdsTaggingToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents DeleteAHerdYouHaveAddedToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents VeiwPhotosToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Printphotobtn As System.Windows.Forms.Button
+    Friend WithEvents photoFontDialog As System.Windows.Forms.FontDialog
+    Friend WithEvents PhotoPrintDocument As System.Drawing.Printing.PrintDocument
+    Friend WithEvents PhotoPrintPreviewDialog As System.Windows.Forms.PrintPreviewDialog
+    Friend WithEvents photogroup As System.Windows.Forms.Panel
+    Friend WithEvents Label25 As System.Windows.Forms.Label
+    Friend WithEvents Phscale As System.Windows.Forms.NumericUpDown
+    Friend WithEvents closbtn As System.Windows.Forms.Button
+    Friend WithEvents instructlbl As System.Windows.Forms.Label
+    Friend WithEvents photoprintbtn As System.Windows.Forms.Button
+    Friend WithEvents footckbx As System.Windows.Forms.CheckBox
+    Friend WithEvents headckbx As System.Windows.Forms.CheckBox
+End Class

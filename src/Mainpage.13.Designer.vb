@@ -1,0 +1,53 @@
+Partial Class Mainpage
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents showbtn As System.Windows.Forms.Button
+    Friend WithEvents footlbl As System.Windows.Forms.Label
+    Friend WithEvents headlbl As System.Windows.Forms.Label
+    Friend WithEvents Fsizelbl As System.Windows.Forms.Label
+    Friend WithEvents fontlbl As System.Windows.Forms.Label
+    Friend WithEvents bottomtxbx As System.Windows.Forms.TextBox
+    Friend WithEvents headertxtbx As System.Windows.Forms.TextBox
+    Friend WithEvents MinimizeToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ActiveCowListToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AcCowList As System.Windows.Forms.ListBox
+    Friend WithEvents ImportAcsvFileToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MakeACavlingBookToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Entercowprmtlbl As System.Windows.Forms.Label
+    Friend WithEvents GraphsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents UseTestHerdforTrialToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents dirwarnlbl As System.Windows.Forms.Label
+    Friend WithEvents Testherdblb As System.Windows.Forms.Label
+    Friend WithEvents TestherdInfoToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mainhelptxt As System.Windows.Forms.RichTextBox
+    Friend WithEvents getcflbl As System.Windows.Forms.Label
+    Friend WithEvents getcalftxbx As System.Windows.Forms.TextBox
+    Friend WithEvents getcfsxtxbx As System.Windows.Forms.TextBox
+    Friend WithEvents getcfyrlbl As System.Windows.Forms.Label
+    Friend WithEvents getcfyradd As System.Windows.Forms.Label
+    Friend WithEvents getcfyrminus As System.Windows.Forms.Label
+    Friend WithEvents ChangeCountryRFIDToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToCanadaToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToUSAToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents testherdlbl As System.Windows.Forms.Label
+    Friend WithEvents Alarm As System.Windows.Forms.Timer
+    Friend WithEvents alarmlb As System.Windows.Forms.Label
+    Friend WithEvents alarmset As System.Windows.Forms.NumericUpDown
+    Friend WithEvents FCgroupbx As System.Windows.Forms.GroupBox
+    Friend WithEvents ChangeColoursToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents FClbl As System.Windows.Forms.Label
+    Friend WithEvents FCtxtbtn As System.Windows.Forms.Button
+    Friend WithEvents FCTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents FCcnclbtn As System.Windows.Forms.Button
+    Friend WithEvents FCsavebtn As System.Windows.Forms.Button
+    Friend WithEvents FCbkgndbtn As System.Windows.Forms.Button
+    Friend WithEvents ColorDialog1 As System.Windows.Forms.ColorDialog
+    Friend WithEvents CFcfRadioButton As System.Windows.Forms.RadioButton
+    Friend WithEvents FCcwRadioButton As System.Windows.Forms.RadioButton
+    Friend WithEvents FCreset As System.Windows.Forms.Button
+    Friend WithEvents TurnTipsOnOffToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents NCGroupBox As System.Windows.Forms.GroupBox
+    Friend WithEvents Label23 As System.Windows.Forms.Label
+    Friend WithEvents cfYravdglbl As System.Windows.Forms.Label
+    Friend WithEvents cf265dystlb As System.Windows.Forms.Label
+End Class

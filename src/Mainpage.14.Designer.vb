@@ -1,0 +1,49 @@
+Partial Class Mainpage
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents cfYrgwtlbl As System.Windows.Forms.Label
+    Friend WithEvents cfyrwttxbx As System.Windows.Forms.TextBox
+    Friend WithEvents cf365wttxbx As System.Windows.Forms.TextBox
+    Friend WithEvents cfyrdgntxbx As System.Windows.Forms.TextBox
+    Friend WithEvents cfNDylbl As System.Windows.Forms.Label
+    Friend WithEvents cfNDtxbx As System.Windows.Forms.TextBox
+    Friend WithEvents cfdnMlbl As System.Windows.Forms.Label
+    Friend WithEvents cfdnLlbl As System.Windows.Forms.Label
+    Friend WithEvents cfdnElbl As System.Windows.Forms.Label
+    Friend WithEvents cwwtlb As System.Windows.Forms.Label
+    Friend WithEvents cwmwttxbx As System.Windows.Forms.TextBox
+    Friend WithEvents SortActiveCowlistToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Photocancelbtn As System.Windows.Forms.Button
+    Friend WithEvents RFIDToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents OTHERToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Tattootxbx As System.Windows.Forms.TextBox
+    Friend WithEvents cwtattootxt As System.Windows.Forms.Label
+    Friend WithEvents Label26 As System.Windows.Forms.Label
+    Friend WithEvents Cranktxtbx As System.Windows.Forms.TextBox
+    Friend WithEvents tattoolbl As System.Windows.Forms.Label
+    Friend WithEvents cftattoolbl As System.Windows.Forms.Label
+    Friend WithEvents OnToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents OffToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents YesToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents NoToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Treeinfogrd As System.Windows.Forms.DataGridView
+    Friend WithEvents BackupSuggestionsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents PerformBackupToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents backuphelptxtbox As System.Windows.Forms.TextBox
+    Friend WithEvents CountryOfOriginToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Column1 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Column2 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Column3 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Column4 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Column5 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Column8 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Column6 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Column7 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Column9 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents PastureStripButton As System.Windows.Forms.ToolStripDropDownButton
+    Friend WithEvents BreedingToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents GrazingToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents M_countlbl As System.Windows.Forms.Label
+    Friend WithEvents F_countlbl As System.Windows.Forms.Label
+    Friend WithEvents NCminuslbl As System.Windows.Forms.Label
+End Class

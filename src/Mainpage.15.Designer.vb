@@ -1,0 +1,55 @@
+Partial Class Mainpage
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents NCpluslbl As System.Windows.Forms.Label
+    Friend WithEvents Gestatelbl As System.Windows.Forms.Label
+    Friend WithEvents GestPnl As System.Windows.Forms.Panel
+    Friend WithEvents Label27 As System.Windows.Forms.Label
+    Friend WithEvents RadioButton2 As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioButton1 As System.Windows.Forms.RadioButton
+    Friend WithEvents Bdatelbl As System.Windows.Forms.Label
+    Friend WithEvents gestcloselbl As System.Windows.Forms.Label
+    Friend WithEvents DateTimePicker1 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents BKuplst As System.Windows.Forms.ListBox
+    Friend WithEvents FCPhoto As System.Windows.Forms.Button
+    Friend WithEvents FCPictBx As System.Windows.Forms.PictureBox
+    Friend WithEvents CFsavepickbtn As System.Windows.Forms.Button
+    Friend WithEvents CFpicresetbtn As System.Windows.Forms.Button
+    Friend WithEvents BKuppnl As System.Windows.Forms.Panel
+    Friend WithEvents Label28 As System.Windows.Forms.Label
+    Friend WithEvents BKupnewloclbl As System.Windows.Forms.Label
+    Friend WithEvents BKcloselbl As System.Windows.Forms.Label
+    Friend WithEvents BkupUsebtn As System.Windows.Forms.Label
+    Friend WithEvents BkupDeltbtn As System.Windows.Forms.Label
+    Friend WithEvents BKRstlbl As System.Windows.Forms.Label
+    Friend WithEvents rfidnumtx As System.Windows.Forms.Panel
+    Friend WithEvents rfiddeltbtn As System.Windows.Forms.Label
+    Friend WithEvents rfidsavebtn As System.Windows.Forms.Label
+    Friend WithEvents rfidclose As System.Windows.Forms.Label
+    Friend WithEvents RFIDtglbl As System.Windows.Forms.Label
+    Friend WithEvents rfidlstbx As System.Windows.Forms.ListBox
+    Friend WithEvents rfidlb As System.Windows.Forms.Label
+    Friend WithEvents rfidstnumtx As System.Windows.Forms.TextBox
+    Friend WithEvents rfidperbgtxbx As System.Windows.Forms.TextBox
+    Friend WithEvents Label29 As System.Windows.Forms.Label
+    Friend WithEvents RFIDentry As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tagsystemlb2 As System.Windows.Forms.Label
+    Friend WithEvents Morebtn As System.Windows.Forms.Button
+    Friend WithEvents Cowextpnl As System.Windows.Forms.Panel
+    Friend WithEvents Cwexttxbx1 As System.Windows.Forms.TextBox
+    Friend WithEvents Cwextlb1 As System.Windows.Forms.Label
+    Friend WithEvents Cwexttxbx2 As System.Windows.Forms.TextBox
+    Friend WithEvents Cwextlb2 As System.Windows.Forms.Label
+    Friend WithEvents Cwextlbexit As System.Windows.Forms.Label
+    Friend WithEvents Cwextbdtypelbl As System.Windows.Forms.Label
+    Friend WithEvents Cwexttxbx7 As System.Windows.Forms.TextBox
+    Friend WithEvents Cwexttxbx6 As System.Windows.Forms.TextBox
+    Friend WithEvents Cwexttxbx5 As System.Windows.Forms.TextBox
+    Friend WithEvents Cwexttxbx4 As System.Windows.Forms.TextBox
+    Friend WithEvents Cwexttxbx3 As System.Windows.Forms.TextBox
+    Friend WithEvents Cwexttxbx10 As System.Windows.Forms.TextBox
+    Friend WithEvents Cwexttxbx9 As System.Windows.Forms.TextBox
+    Friend WithEvents Cwexttxbx8 As System.Windows.Forms.TextBox
+    Friend WithEvents Cwextlb3 As System.Windows.Forms.Label
+    Friend WithEvents Cwextlb10 As System.Windows.Forms.Label
+End Class

@@ -1,0 +1,4 @@
+Partial Public Class Mainpage
+    Inherits System.Windows.Forms.Form
+
+End Class

@@ -1,0 +1,4 @@
+Partial Class MoveIn
+    Inherits System.Windows.Forms.Form
+
+End Class

@@ -1,0 +1,55 @@
+Partial Class Search
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents SerchCfbtn As System.Windows.Forms.Button
+    Friend WithEvents Headcountlbl As System.Windows.Forms.Label
+    Friend WithEvents Cfitemslst As System.Windows.Forms.ListBox
+    Friend WithEvents DateTimePicker1 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents SearchProgressBar As System.Windows.Forms.ProgressBar
+    Friend WithEvents Searchtxbx As System.Windows.Forms.TextBox
+    Friend WithEvents Searchitemlst As System.Windows.Forms.ListBox
+    Friend WithEvents Cwitemslst As System.Windows.Forms.ListBox
+    Friend WithEvents SerchCwbtn As System.Windows.Forms.Button
+    Friend WithEvents Findbtn As System.Windows.Forms.Button
+    Friend WithEvents VeiwPrintbtn As System.Windows.Forms.Button
+    Friend WithEvents Itemslst As System.Windows.Forms.ListBox
+    Friend WithEvents Foundlist As System.Windows.Forms.ListBox
+    Friend WithEvents foundshowtxbx As System.Windows.Forms.TextBox
+    Friend WithEvents Entbtn As System.Windows.Forms.Button
+    Friend WithEvents PrintDialog1 As System.Windows.Forms.PrintDialog
+    Friend WithEvents PrintDocument1 As System.Drawing.Printing.PrintDocument
+    Friend WithEvents ToolTip1 As System.Windows.Forms.ToolTip
+    Friend WithEvents helpbtn As System.Windows.Forms.Label
+    Friend WithEvents tocalvebtn As System.Windows.Forms.Button
+    Friend WithEvents hvcalvdbtn As System.Windows.Forms.Button
+    Friend WithEvents nophtobtn As System.Windows.Forms.Button
+    Friend WithEvents Hvphotobtn As System.Windows.Forms.Button
+    Friend WithEvents CalvePhotolst As System.Windows.Forms.ListBox
+    Friend WithEvents CalvPhotcountlbl As System.Windows.Forms.Label
+    Friend WithEvents minimizbtn As System.Windows.Forms.Button
+    Friend WithEvents prntcpbtn As System.Windows.Forms.Button
+    Friend WithEvents Agecountlbl As System.Windows.Forms.Label
+    Friend WithEvents resortbtn As System.Windows.Forms.Button
+    Friend WithEvents CFresortlst As System.Windows.Forms.ListBox
+    Friend WithEvents CWresortlst As System.Windows.Forms.ListBox
+    Friend WithEvents Herdsbtn As System.Windows.Forms.Button
+    Friend WithEvents Herdslst As System.Windows.Forms.ListBox
+    Friend WithEvents Herdslbl As System.Windows.Forms.Label
+    Friend WithEvents FontDialog1 As System.Windows.Forms.FontDialog
+    Friend WithEvents Searchhlplbl As System.Windows.Forms.TextBox
+    Friend WithEvents PrintPreviewDialog1 As System.Windows.Forms.PrintPreviewDialog
+    Friend WithEvents Back1btn As System.Windows.Forms.Button
+    Friend WithEvents PrintPreveiwbtn As System.Windows.Forms.Button
+    Friend WithEvents Selectitemsbtn As System.Windows.Forms.Button
+    Friend WithEvents Veiwfoundtxbx As System.Windows.Forms.TextBox
+    Friend WithEvents Panel1 As System.Windows.Forms.Panel
+    Friend WithEvents Assemblebtn As System.Windows.Forms.Button
+    Friend WithEvents Toprintlst As System.Windows.Forms.ListBox
+    Friend WithEvents gobackbtn As System.Windows.Forms.Button
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents cwprintlbl As System.Windows.Forms.Label
+    Friend WithEvents cfprintlbl As System.Windows.Forms.Label
+    Friend WithEvents cwprintlst As System.Windows.Forms.CheckedListBox
+    Friend WithEvents cfprintlst As System.Windows.Forms.CheckedListBox
+    Friend WithEvents Pagesetupbtn As System.Windows.Forms.Button
+End Class

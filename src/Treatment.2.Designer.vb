@@ -1,0 +1,49 @@
+Partial Class Treatment
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents SaveAscsvFileToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents PrintGrid As System.Drawing.Printing.PrintDocument
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents yearborntxbx As System.Windows.Forms.TextBox
+    Friend WithEvents counterlbl As System.Windows.Forms.Label
+    Friend WithEvents ForEmailToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ForBixsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Heathlstbx As System.Windows.Forms.ListBox
+    Friend WithEvents MedsPanel As System.Windows.Forms.Panel
+    Friend WithEvents MedsAddnewbtn As System.Windows.Forms.Button
+    Friend WithEvents Medshelpbtn As System.Windows.Forms.Button
+    Friend WithEvents Deletmedbtn As System.Windows.Forms.Button
+    Friend WithEvents MedsEditbtn As System.Windows.Forms.Button
+    Friend WithEvents Medsapplybtn As System.Windows.Forms.Label
+    Friend WithEvents MedsDateTimePicker As System.Windows.Forms.DateTimePicker
+    Friend WithEvents MedsNewpnl As System.Windows.Forms.Panel
+    Friend WithEvents Addwdtxbx As System.Windows.Forms.TextBox
+    Friend WithEvents admedlbl1 As System.Windows.Forms.Label
+    Friend WithEvents MedsSavebtn As System.Windows.Forms.Button
+    Friend WithEvents addmedtxtbx As System.Windows.Forms.TextBox
+    Friend WithEvents Label6 As System.Windows.Forms.Label
+    Friend WithEvents TextBox2 As System.Windows.Forms.TextBox
+    Friend WithEvents Label7 As System.Windows.Forms.Label
+    Friend WithEvents Addrouttxbx As System.Windows.Forms.TextBox
+    Friend WithEvents Medsroutelstbx As System.Windows.Forms.ListBox
+    Friend WithEvents Medscloselbl As System.Windows.Forms.Label
+    Friend WithEvents Meslbl4 As System.Windows.Forms.Label
+    Friend WithEvents Label1Medslbl3 As System.Windows.Forms.Label
+    Friend WithEvents Medslbl2 As System.Windows.Forms.Label
+    Friend WithEvents MedsLbl1 As System.Windows.Forms.Label
+    Friend WithEvents MedsTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents Medslist As System.Windows.Forms.ListBox
+    Friend WithEvents Medshelp As System.Windows.Forms.TextBox
+    Friend WithEvents Edpanel As System.Windows.Forms.Panel
+    Friend WithEvents Edclosebtn As System.Windows.Forms.Label
+    Friend WithEvents EdApplybtn As System.Windows.Forms.Label
+    Friend WithEvents EdCancelbtn As System.Windows.Forms.Label
+    Friend WithEvents Label9 As System.Windows.Forms.Label
+    Friend WithEvents EdListbx As System.Windows.Forms.CheckedListBox
+    Friend WithEvents NewMedslstbx As System.Windows.Forms.ListBox
+    Friend WithEvents Edittyptxbx As System.Windows.Forms.TextBox
+    Friend WithEvents EdMedTypelbl As System.Windows.Forms.Label
+    Friend WithEvents EdTreatbtn As System.Windows.Forms.Button
+    Friend WithEvents Medtyplbl As System.Windows.Forms.Label
+    Friend WithEvents MedsselcAllbtn As System.Windows.Forms.Label
+End Class

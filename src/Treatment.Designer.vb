@@ -1,0 +1,53 @@
+Partial Class Treatment
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents ProgressBar1 As System.Windows.Forms.ProgressBar
+    Friend WithEvents yrbortxbx As System.Windows.Forms.TextBox
+    Friend WithEvents MenuStrip1 As System.Windows.Forms.MenuStrip
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents LoadCowsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents LoadCalvesToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents LoadMoveInToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SaveToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents PrintToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents PreveiwToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents PrintToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolTip1 As System.Windows.Forms.ToolTip
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents Helptxbx As System.Windows.Forms.TextBox
+    Friend WithEvents HelpToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TreatmentFilesToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents trfileslst As System.Windows.Forms.ListBox
+    Friend WithEvents HerdsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents herdslst As System.Windows.Forms.ListBox
+    Friend WithEvents herdslbl As System.Windows.Forms.Label
+    Friend WithEvents PrintPreviewDialog As System.Windows.Forms.PrintPreviewDialog
+    Friend WithEvents sortlst As System.Windows.Forms.ListBox
+    Friend WithEvents sourcecountlbl As System.Windows.Forms.Label
+    Friend WithEvents Inputtxbx As System.Windows.Forms.TextBox
+    Friend WithEvents Itemlbl As System.Windows.Forms.Label
+    Friend WithEvents Toallblt As System.Windows.Forms.Button
+    Friend WithEvents applyitembtn As System.Windows.Forms.Button
+    Friend WithEvents MInfilelst As System.Windows.Forms.ListBox
+    Friend WithEvents SearchToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Searchbox As System.Windows.Forms.GroupBox
+    Friend WithEvents Ftgtxbx As System.Windows.Forms.TextBox
+    Friend WithEvents Sxtxbx As System.Windows.Forms.TextBox
+    Friend WithEvents Sxlbl As System.Windows.Forms.Label
+    Friend WithEvents Cctxbx As System.Windows.Forms.TextBox
+    Friend WithEvents Cclbl As System.Windows.Forms.Label
+    Friend WithEvents ftglbl As System.Windows.Forms.Label
+    Friend WithEvents Serchbtn As System.Windows.Forms.Button
+    Friend WithEvents OpenToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents DeleteFileToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents deletelst As System.Windows.Forms.ListBox
+    Friend WithEvents ClearToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents medlbl As System.Windows.Forms.Label
+    Friend WithEvents searchtxtbx As System.Windows.Forms.RichTextBox
+    Friend WithEvents LinkLabel1 As System.Windows.Forms.LinkLabel
+    Friend WithEvents Websitelst As System.Windows.Forms.Panel
+    Friend WithEvents LinkLabel2 As System.Windows.Forms.LinkLabel
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents LinksToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+End Class
