@@ -274,14 +274,14 @@ Public Class Dir
             If Len(temp) > 2 Then
                 My.Settings.UserDir = temp.Trim
                 Userdirtxbx.Text = "You Dir is now set at--- " & temp
-                If temp.Contains(":\") Or temp.Contains(":/") Then
+                If temp.Contains(":\") Or temp.Contains(":/") Or temp.StartsWith("/") Then
                     ' The match against GetDirectories is exact and case-sensitive. The folder
                     ' must be named Herdbook, and a trailing separator on temp prevents a match.
                     If My.Computer.FileSystem.GetDirectories(temp).Contains(temp & "\Herdbook") Then
 
                         ' dodir = "yes" makes Load close the form at once. It is set only when the
                         ' earlier setting held FIND or had no drive path.
-                        If prevdir.Contains("FIND") Or Not prevdir.Contains(":\") Then dodir = "yes"
+                        If prevdir.Contains("FIND") Or Not (prevdir.Contains(":\") Or prevdir.StartsWith("/")) Then dodir = "yes"
                         ' set Herd books function is dir is set
                         Custdir = My.Settings.UserDir
                         If My.Computer.FileSystem.GetDirectories(Custdir & "\Herdbook").Contains(Custdir & "\Herdbook\HerdFiles") Then
@@ -868,7 +868,7 @@ Public Class Dir
         Try
             ' Dirhere is set only by readfile. If readfile never ran, Dirhere is Nothing, Contains
             ' throws and the Catch reports it.
-            If Not Dirhere.Contains("C:\") Then Exit Sub 'check to see if folders are set on the C drive
+            If Not (Dirhere.Contains("C:\") Or Dirhere.StartsWith("/")) Then Exit Sub 'check to see if folders are set on the C drive
             If Not My.Computer.FileSystem.DirectoryExists(Dirhere & "\LRMRYY7") Then Exit Sub
             fnum = FreeFile()
             ' One 300-byte field at byte 1, the same slot readfile reads.
@@ -898,7 +898,7 @@ Public Class Dir
             ' holds Herdbook.
             If Custdir.Contains("Herdbook") Then Custdir = My.Computer.FileSystem.GetDirectoryInfo(Custdir).Parent.FullName
             diracept()
-            If Custdir.Contains(":\") Or Custdir.Contains(":/") Then
+            If Custdir.Contains(":\") Or Custdir.Contains(":/") Or Custdir.StartsWith("/") Then
                 ' Trailing separators are cut so Custdir & "\Herdbook" matches the exact strings
                 ' GetDirectories returns.
                 Custdir = Custdir.TrimEnd("\")

@@ -145,25 +145,25 @@ Partial Public Class Mainpage
     Private Sub findcustdir()
         prgrmdir = My.Computer.FileSystem.CurrentDirectory
         dodir = "no"
-        If prgrmdir <> "C:\" Then DrHide = My.Computer.FileSystem.GetDirectoryInfo(prgrmdir).Parent.FullName
-        If DrHide <> "C:\" Then
+        If prgrmdir <> "C:\" And prgrmdir <> "/" Then DrHide = My.Computer.FileSystem.GetDirectoryInfo(prgrmdir).Parent.FullName
+        If DrHide <> "C:\" And DrHide <> "/" Then
             DrHide = My.Computer.FileSystem.GetDirectoryInfo(DrHide).Parent.FullName
             If My.Computer.FileSystem.DirectoryExists(DrHide & "\LRMRYY7") Then readfile()
             If dodir = "yes" Then Exit Sub
         End If
 
-        If DrHide <> "C:\" Then
+        If DrHide <> "C:\" And DrHide <> "/" Then
             DrHide = My.Computer.FileSystem.GetDirectoryInfo(DrHide).Parent.FullName
             If My.Computer.FileSystem.DirectoryExists(DrHide & "\LRMRYY7") Then readfile()
             If dodir = "yes" Then Exit Sub
         End If
 
-        If DrHide <> "C:\" Then
+        If DrHide <> "C:\" And DrHide <> "/" Then
             DrHide = My.Computer.FileSystem.GetDirectoryInfo(DrHide).Parent.FullName
             If My.Computer.FileSystem.DirectoryExists(DrHide & "\LRMRYY7") Then readfile()
             If dodir = "yes" Then Exit Sub
         End If
-        If DrHide <> "C:\" Then
+        If DrHide <> "C:\" And DrHide <> "/" Then
             DrHide = My.Computer.FileSystem.GetDirectoryInfo(DrHide).Parent.FullName
             If My.Computer.FileSystem.DirectoryExists(DrHide & "\LRMRYY7") Then readfile()
             If dodir = "yes" Then Exit Sub
@@ -186,7 +186,7 @@ Partial Public Class Mainpage
                 ' one clean path that can match GetDirectories.
                 Me.temp = temp.TrimEnd("\")
                 Me.temp = temp.TrimEnd("/")
-                If temp.Contains(":\") Or temp.Contains(":/") Then
+                If temp.Contains(":\") Or temp.Contains(":/") Or temp.StartsWith("/") Then
                     ' GetDirectories returns full paths and Contains matches them exactly and
                     ' case-sensitively, so the folder must be named "Herdbook" exactly and the
                     ' path must have no trailing separator.
@@ -267,7 +267,7 @@ Partial Public Class Mainpage
             temp = My.Settings.UserDir
             Me.temp = temp.TrimEnd("\")
             ' The folder search runs only when UserDir lacks a drive-letter path such as "X:\".
-            If My.Settings.UserDir.Contains(":\") = False Then findcustdir()
+            If My.Settings.UserDir.Contains(":\") = False And Not My.Settings.UserDir.StartsWith("/") Then findcustdir()
             My.Application.DoEvents()
             Custdir = My.Settings.UserDir & "\Herdbook"
             Home = My.Settings.UserDir & "\Herdbook"
@@ -281,7 +281,7 @@ Partial Public Class Mainpage
             End Try
             ' If there is still no drive-letter path after the search, loading stops with the
             ' directory warning showing.
-            If My.Settings.UserDir.Contains(":\") = False Then
+            If My.Settings.UserDir.Contains(":\") = False And Not My.Settings.UserDir.StartsWith("/") Then
                 dirwarnlbl.Visible = True
                 dirwarnlbl.BringToFront()
                 Exit Sub

@@ -462,7 +462,7 @@ Partial Public Class Mainpage
         End If
         ' A UserDir with no drive part (":\"), or holding "none" as set by testherd, counts as
         ' unset; "FIND" is stored before the folder form opens.
-        If Not My.Settings.UserDir.Contains(":\") Or My.Settings.UserDir.Contains("none") Then
+        If Not (My.Settings.UserDir.Contains(":\") Or My.Settings.UserDir.StartsWith("/")) Or My.Settings.UserDir.Contains("none") Then
 
             My.Settings.UserDir = "FIND"
             My.Settings.Save()

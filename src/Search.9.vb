@@ -298,6 +298,7 @@ Partial Public Class Search
                 Dim tempyrs As Double = 0
                 Dim remstr As Double = 0
                 Dim yrborn As Double = 0
+                Dim cow As Integer
                 For x = 0 To t - 1
                     allcalf = ""
                     allcow = ""

@@ -6,8 +6,6 @@ Partial Public Class Weights
     ''' row t and getcowname reads cow tempnum, and a called method that loops on one of them
     ''' changes the caller's value.
     ''' </summary>
-    Dim HDsize, tempnum, tempnum1, tempnum3, year, listnum, startline, count, check, x, y, z, t, dirfilenum, calffilenum, All, _
-    birthwt, weight, Twodwt, found, recal, nowts As Integer
 
     Private Sub addweighttolist()
         Try

@@ -64,7 +64,7 @@ Public Class customer
             tempk = ""
             'start search of file folder
             DrHide = My.Computer.FileSystem.GetDirectoryInfo(My.Computer.FileSystem.CurrentDirectory()).Parent().FullName
-            If DrHide <> "C:\" Then
+            If DrHide <> "C:\" And DrHide <> "/" Then
 
                 DrHide = My.Computer.FileSystem.GetDirectoryInfo(DrHide).Parent.FullName
                 'check to see if program file exists
@@ -77,7 +77,7 @@ Public Class customer
                     Exit Sub
                 End If
             End If
-            If DrHide <> "C:\" Then
+            If DrHide <> "C:\" And DrHide <> "/" Then
                 DrHide = My.Computer.FileSystem.GetDirectoryInfo(DrHide).Parent.FullName
                 'check to see if program file exists
                 If My.Computer.FileSystem.DirectoryExists(DrHide & "\LRMRYY7") Then
@@ -89,7 +89,7 @@ Public Class customer
                 End If
             End If
 
-            If DrHide <> "C:\" Then
+            If DrHide <> "C:\" And DrHide <> "/" Then
                 DrHide = My.Computer.FileSystem.GetDirectoryInfo(DrHide).Parent.FullName
                 tempk = DrHide
                 'check to see if program file exists
@@ -102,7 +102,7 @@ Public Class customer
                 End If
             End If
 
-            If DrHide <> "C:\" Then
+            If DrHide <> "C:\" And DrHide <> "/" Then
                 DrHide = My.Computer.FileSystem.GetDirectoryInfo(DrHide).Parent.FullName
                 'check to see if program file exists
                 If My.Computer.FileSystem.DirectoryExists(DrHide & "\LRMRYY7") Then
@@ -182,7 +182,7 @@ Public Class customer
                     temp = New String(" ", 300)
                     FileGet(filen, temp, 1)
                     temp = temp.Trim
-                    If temp.Contains(":") Then
+                    If temp.Contains(":") Or temp.StartsWith("/") Then
                         My.Settings.UserDir = temp.Trim
                         My.Settings.Save()
                     End If
@@ -195,7 +195,7 @@ Public Class customer
                 My.Settings.showagree = "yes"
             End If
 
-            If Not My.Settings.UserDir.Contains(":") Then
+            If Not (My.Settings.UserDir.Contains(":") Or My.Settings.UserDir.StartsWith("/")) Then
                 My.Settings.UserDir = My.Computer.FileSystem.SpecialDirectories.MyDocuments
                 My.Settings.Save()
             End If
@@ -453,7 +453,7 @@ Public Class customer
 #Disable Warning IDE1006 ' Naming Styles
     Private Sub savedirfile()
 #Enable Warning IDE1006 ' Naming Styles
-        If Not Dirhere.Contains("C:\") Then
+        If Not (Dirhere.Contains("C:\") Or Dirhere.StartsWith("/")) Then
             Exit Sub
         End If
 

@@ -1,0 +1,5 @@
+' PLACEHOLDER
+Public Class AboutHerdBooks
+    Inherits System.Windows.Forms.Form
+
+End Class

@@ -1,0 +1,5 @@
+' PLACEHOLDER
+Public Class Bulls
+    Inherits System.Windows.Forms.Form
+
+End Class

@@ -1,0 +1,5 @@
+' PLACEHOLDER
+Public Class CrossRef
+    Inherits System.Windows.Forms.Form
+
+End Class

@@ -1,0 +1,11 @@
+Partial Public Class Graphs
+
+    Private Sub getthecalves1()
+        ' PLACEHOLDER
+    End Sub
+
+    Private Sub loadpasturecows()
+        ' PLACEHOLDER
+    End Sub
+
+End Class

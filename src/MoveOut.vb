@@ -1,0 +1,5 @@
+' PLACEHOLDER
+Public Class MoveOut
+    Inherits System.Windows.Forms.Form
+
+End Class

@@ -1,0 +1,5 @@
+' PLACEHOLDER
+Public Class RemoveCCIA
+    Inherits System.Windows.Forms.Form
+
+End Class

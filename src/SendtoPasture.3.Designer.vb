@@ -1,0 +1,8 @@
+Partial Class SendtoPasture
+
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        ' PLACEHOLDER
+    End Sub
+
+End Class

@@ -1,0 +1,5 @@
+' PLACEHOLDER
+Public Class Transfer
+    Inherits System.Windows.Forms.Form
+
+End Class

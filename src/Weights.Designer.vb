@@ -1,0 +1,8 @@
+Partial Class Weights
+
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        ' PLACEHOLDER
+    End Sub
+
+End Class

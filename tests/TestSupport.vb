@@ -1,0 +1,122 @@
+Imports System.Reflection
+Imports WindowsApplication1.My
+
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+''' <summary>
+''' Each test derives from HerdTest: it starts from fresh settings (an unregistered program inside
+''' its trial) with UserDir pointing at a new temporary folder, and answers the program's message
+''' boxes and input boxes as a user would, recording what they said.
+''' </summary>
+Public MustInherit Class HerdTest
+    Implements IDisposable
+
+    Protected ReadOnly UserDir As String
+    ''' <summary>Texts of the message boxes the program showed, in order.</summary>
+    Protected ReadOnly Messages As New List(Of String)
+    ''' <summary>Answers for the next message boxes; when empty, the first button (OK or Yes).</summary>
+    Protected ReadOnly Answers As New Queue(Of DialogResult)
+    ''' <summary>Texts typed into the next input boxes; when empty, the box's own default.</summary>
+    Protected ReadOnly Inputs As New Queue(Of String)
+    ''' <summary>Called for any other modal dialog (file, folder, print preview); closes it when unset.</summary>
+    Protected OnDialog As Action(Of Form)
+    Private ReadOnly answerer As New Timer With {.Interval = 30}
+    Private ReadOnly seen As New HashSet(Of Form)
+
+    Protected Sub New()
+        MySettings.Default.Reset()
+        UserDir = Path.Combine(Path.GetTempPath(), "herdbooks-test-" & Guid.NewGuid().ToString("N"))
+        Directory.CreateDirectory(UserDir)
+        MySettings.Default.UserDir = UserDir
+        MySettings.Default.Save()
+        AddHandler answerer.Tick, AddressOf Answer
+        answerer.Start()
+    End Sub
+
+    Private Sub Answer(ByVal sender As Object, ByVal e As EventArgs)
+        For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
+            If Not f.Modal OrElse seen.Contains(f) OrElse Not f.Visible Then Continue For
+            Dim name = f.GetType().Name
+            If name = "MessageBoxForm" Then
+                seen.Add(f)
+                Messages.Add(CStr(Field(f, "msgbox_text")))
+                Dim buttons = CType(Field(f, "msgbox_buttons"), MessageBoxButtons)
+                If Answers.Count > 0 Then
+                    f.DialogResult = Answers.Dequeue()
+                ElseIf buttons = MessageBoxButtons.YesNo OrElse buttons = MessageBoxButtons.YesNoCancel Then
+                    f.DialogResult = DialogResult.Yes
+                Else
+                    f.DialogResult = DialogResult.OK
+                End If
+            ElseIf f.GetType() Is GetType(Form) AndAlso Descendants(f).OfType(Of TextBox)().Any() Then
+                ' Microsoft.VisualBasic's InputBox: a plain form with a text box, OK and Cancel.
+                seen.Add(f)
+                Dim box = Descendants(f).OfType(Of TextBox)().First()
+                If Inputs.Count > 0 Then box.Text = Inputs.Dequeue()
+                Descendants(f).OfType(Of Button)().First(Function(b) b.Text = "OK").PerformClick()
+            Else
+                seen.Add(f)
+                If OnDialog IsNot Nothing Then OnDialog(f) Else f.DialogResult = DialogResult.Cancel
+            End If
+        Next
+    End Sub
+
+    ''' <summary>Raises a control's or form's event as the user would, through its On... method.</summary>
+    Public Shared Sub Raise(ByVal target As Object, ByVal eventName As String, Optional ByVal args As EventArgs = Nothing)
+        Dim m = target.GetType().GetMethods(BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public) _
+            .First(Function(x) x.Name = "On" & eventName AndAlso x.GetParameters().Length = 1)
+        If args Is Nothing Then
+            Dim t = m.GetParameters()(0).ParameterType
+            If t Is GetType(MouseEventArgs) Then
+                args = New MouseEventArgs(MouseButtons.Left, 1, 1, 1, 0)
+            ElseIf t Is GetType(EventArgs) Then
+                args = EventArgs.Empty
+            Else
+                args = CType(Activator.CreateInstance(t, True), EventArgs)
+            End If
+        End If
+        m.Invoke(target, {args})
+    End Sub
+
+    ''' <summary>Calls a member that only the form itself calls (a routine its handlers use).</summary>
+    Public Shared Function CallPrivate(ByVal target As Object, ByVal name As String, ByVal ParamArray args As Object()) As Object
+        Return target.GetType().GetMethod(name, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public).Invoke(target, args)
+    End Function
+
+    ''' <summary>Reads a private field of the form (or of a message box).</summary>
+    Public Shared Function Field(ByVal target As Object, ByVal name As String) As Object
+        Dim t = target.GetType()
+        Do While t IsNot Nothing
+            Dim f = t.GetField(name, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public)
+            If f IsNot Nothing Then Return f.GetValue(target)
+            t = t.BaseType
+        Loop
+        Throw New MissingFieldException(target.GetType().Name, name)
+    End Function
+
+    Public Shared Sub SetField(ByVal target As Object, ByVal name As String, ByVal value As Object)
+        target.GetType().GetField(name, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public).SetValue(target, value)
+    End Sub
+
+    Public Shared Function Descendants(ByVal parent As Control) As IEnumerable(Of Control)
+        Dim all As New List(Of Control)
+        For Each c As Control In parent.Controls
+            all.Add(c)
+            all.AddRange(Descendants(c))
+        Next
+        Return all
+    End Function
+
+    Public Overridable Sub Dispose() Implements IDisposable.Dispose
+        answerer.Stop()
+        For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
+            f.Dispose()
+        Next
+        Microsoft.VisualBasic.FileSystem.FileClose()
+        Try
+            Directory.Delete(UserDir, True)
+        Catch ex As IOException
+        End Try
+    End Sub
+
+End Class
