@@ -8,7 +8,7 @@ if ! dotnet build tests/HerdBooks.Tests.vbproj -nologo -v q; then
     exit 1
 fi
 runner=$(dotnet nuget locals global-packages -l | sed 's/^global-packages: //')/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe
-mono "$runner" tests/bin/Debug/net48/HerdBooks.Tests.dll -noshadow | tee /tmp/herdbooks-tests.log
+mono "$runner" tests/bin/Debug/net48/HerdBooks.Tests.dll -noshadow "$@" | tee /tmp/herdbooks-tests.log
 summary=$(grep -E "Total: [0-9]+" /tmp/herdbooks-tests.log | tail -n 1)
 total=$(echo "$summary" | sed -E 's/.*Total: ([0-9]+).*/\1/')
 errors=$(echo "$summary" | sed -E 's/.*Errors: ([0-9]+).*/\1/')

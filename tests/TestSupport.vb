@@ -5,13 +5,16 @@ Imports WindowsApplication1.My
 
 ''' <summary>
 ''' Each test derives from HerdTest: it starts from fresh settings (an unregistered program inside
-''' its trial) with UserDir pointing at a new temporary folder, and answers the program's message
-''' boxes and input boxes as a user would, recording what they said.
+''' its trial) with UserDir pointing at a new temporary folder, runs from a program folder of its
+''' own (so the trial's files start fresh too), and answers the program's message boxes and input
+''' boxes as a user would, recording what they said.
 ''' </summary>
 Public MustInherit Class HerdTest
     Implements IDisposable
 
-    Protected ReadOnly UserDir As String
+    Private ReadOnly root As String = Path.Combine(Path.GetTempPath(), "herdbooks-test-" & Guid.NewGuid().ToString("N"))
+    Private ReadOnly startDir As String = Directory.GetCurrentDirectory()
+    Protected ReadOnly UserDir As String = Path.Combine(root, "Documents")
     ''' <summary>Texts of the message boxes the program showed, in order.</summary>
     Protected ReadOnly Messages As New List(Of String)
     ''' <summary>Answers for the next message boxes; when empty, the first button (OK or Yes).</summary>
@@ -25,8 +28,8 @@ Public MustInherit Class HerdTest
 
     Protected Sub New()
         MySettings.Default.Reset()
-        UserDir = Path.Combine(Path.GetTempPath(), "herdbooks-test-" & Guid.NewGuid().ToString("N"))
         Directory.CreateDirectory(UserDir)
+        Directory.SetCurrentDirectory(Directory.CreateDirectory(Path.Combine(root, "Program", "bin", "net48")).FullName)
         MySettings.Default.UserDir = UserDir
         MySettings.Default.Save()
         AddHandler answerer.Tick, AddressOf Answer
@@ -36,9 +39,8 @@ Public MustInherit Class HerdTest
     Private Sub Answer(ByVal sender As Object, ByVal e As EventArgs)
         For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
             If Not f.Modal OrElse seen.Contains(f) OrElse Not f.Visible Then Continue For
-            Dim name = f.GetType().Name
-            If name = "MessageBoxForm" Then
-                seen.Add(f)
+            seen.Add(f)
+            If f.GetType().Name = "MessageBoxForm" Then
                 Messages.Add(CStr(Field(f, "msgbox_text")))
                 Dim buttons = CType(Field(f, "msgbox_buttons"), MessageBoxButtons)
                 If Answers.Count > 0 Then
@@ -50,16 +52,38 @@ Public MustInherit Class HerdTest
                 End If
             ElseIf f.GetType() Is GetType(Form) AndAlso Descendants(f).OfType(Of TextBox)().Any() Then
                 ' Microsoft.VisualBasic's InputBox: a plain form with a text box, OK and Cancel.
-                seen.Add(f)
                 Dim box = Descendants(f).OfType(Of TextBox)().First()
                 If Inputs.Count > 0 Then box.Text = Inputs.Dequeue()
                 Descendants(f).OfType(Of Button)().First(Function(b) b.Text = "OK").PerformClick()
+            ElseIf OnDialog IsNot Nothing Then
+                OnDialog(f)
             Else
-                seen.Add(f)
-                If OnDialog IsNot Nothing Then OnDialog(f) Else f.DialogResult = DialogResult.Cancel
+                f.DialogResult = DialogResult.Cancel
             End If
         Next
     End Sub
+
+    ''' <summary>
+    ''' Makes the herd files in UserDir as a user does: Tools > Create or Find your Herd opens Dir,
+    ''' Search picks the folder, the herd size is kept and the files are formed. Returns the herd
+    ''' folder, UserDir/Herdbook.
+    ''' </summary>
+    Protected Function MakeHerd() As String
+        Dim d = MyProject.Forms.Dir
+        d.Show()
+        Application.DoEvents()
+        Dim before = OnDialog
+        OnDialog = Sub(f)
+                       d.FolderBrowserDialog1.SelectedPath = UserDir
+                       f.DialogResult = DialogResult.OK
+                   End Sub
+        Raise(d.searchbtn, "Click")
+        OnDialog = before
+        Answers.Enqueue(DialogResult.No)
+        Raise(d.herdfilesbtn, "Click")
+        d.Close()
+        Return Path.Combine(UserDir, "Herdbook")
+    End Function
 
     ''' <summary>Raises a control's or form's event as the user would, through its On... method.</summary>
     Public Shared Sub Raise(ByVal target As Object, ByVal eventName As String, Optional ByVal args As EventArgs = Nothing)
@@ -113,8 +137,9 @@ Public MustInherit Class HerdTest
             f.Dispose()
         Next
         Microsoft.VisualBasic.FileSystem.FileClose()
+        Directory.SetCurrentDirectory(startDir)
         Try
-            Directory.Delete(UserDir, True)
+            Directory.Delete(root, True)
         Catch ex As IOException
         End Try
     End Sub
