@@ -280,7 +280,7 @@ Partial Public Class Weights
                 namelen = Len(fileyears)
                 ' The folder path becomes a leading space, and ".wk" is removed wherever it occurs
                 ' in the name; the selection handler trims the space.
-                fileyears = fileyears.Replace(Custdir & "\Weights\YRweights\", " ")
+                fileyears = " " & My.Computer.FileSystem.GetName(fileyears)
                 fileyears = fileyears.Replace(".wk", "")
                 Yrlgnfileslst.Items.Add(fileyears)
             Next

@@ -362,6 +362,7 @@ Partial Class Weights
         '
         'fileyearslst
         '
+        Me.fileyearslst.BorderStyle = System.Windows.Forms.BorderStyle.None
         Me.fileyearslst.FormattingEnabled = True
         Me.fileyearslst.Location = New System.Drawing.Point(190, 68)
         Me.fileyearslst.Name = "fileyearslst"
