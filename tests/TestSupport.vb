@@ -144,4 +144,52 @@ Public MustInherit Class HerdTest
         End Try
     End Sub
 
+    ''' <summary>
+    ''' Starts the program's main page (its Load reads the herd in UserDir) and returns it.
+    ''' </summary>
+    Protected Function OpenMainpage() As WindowsApplication1.Mainpage
+        Dim main = MyProject.Forms.Mainpage
+        main.Show()
+        Application.DoEvents()
+        Return main
+    End Function
+
+    ''' <summary>
+    ''' Adds a cow to the herd through Mainpage as a user does: Add to Herd opens the new cow panel,
+    ''' the name, metal tag and year born are typed, Add to Herd, then Done/Cancel.
+    ''' </summary>
+    Protected Sub AddCow(ByVal name As String, ByVal tag As String, ByVal yearBorn As Integer)
+        Dim main = MyProject.Forms.Mainpage
+        Raise(main.Addherdbtn, "Click")
+        main.NCcownametxbx.Text = name
+        main.NCmtagtbx.Text = tag
+        main.Ncyrbrntxbx.Text = CStr(yearBorn)
+        Raise(main.NCaddbtn, "Click")
+        Raise(main.NCdonebtn, "Click")
+    End Sub
+
+    ''' <summary>
+    ''' Shows a cow on the cow page as a user does: her name in the cow box, then the load button.
+    ''' </summary>
+    Protected Sub LoadCow(ByVal name As String)
+        Dim main = MyProject.Forms.Mainpage
+        main.CowIDtxbx.Text = name
+        Raise(main.Getcowbtn, "Click")
+    End Sub
+
+    ''' <summary>
+    ''' Records a calf for a cow as a user does: loads her, Enter New Calf, sets sex (Male, Female
+    ''' or Bull), tag and day born on the calf page, then Save Changes.
+    ''' </summary>
+    Protected Sub AddCalf(ByVal cowName As String, ByVal tag As String, ByVal sex As String, ByVal born As Date)
+        Dim main = MyProject.Forms.Mainpage
+        LoadCow(cowName)
+        Raise(main.Newcalfbtn, "Click")
+        main.cfsextxbx.Text = sex
+        main.cftagtxbx.Text = tag
+        main.cfdatetxbx.Text = born.ToString("MMM") & "/" & born.Day
+        main.cfyrtxbx.Text = CStr(born.Year)
+        Raise(main.cfsavebtn, "Click")
+    End Sub
+
 End Class
