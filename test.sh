@@ -3,13 +3,15 @@
 # "N passed, N failed".
 cd "$(dirname "$0")"
 . ./setup.sh
+[ -n "${DISPLAY:-}" ] || exec xvfb-run -a -s "-screen 0 1280x1024x24" "$(pwd)/$(basename "$0")" "$@"
 if ! dotnet build tests/HerdBooks.Tests.vbproj -nologo -v q; then
     echo "0 passed, 1 failed"
     exit 1
 fi
+log=$(mktemp)
 runner=$(dotnet nuget locals global-packages -l | sed 's/^global-packages: //')/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe
-mono "$runner" tests/bin/Debug/net48/HerdBooks.Tests.dll -noshadow "$@" | tee /tmp/herdbooks-tests.log
-summary=$(grep -E "Total: [0-9]+" /tmp/herdbooks-tests.log | tail -n 1)
+mono "$runner" tests/bin/Debug/net48/HerdBooks.Tests.dll -noshadow "$@" | tee "$log"
+summary=$(grep -E "Total: [0-9]+" "$log" | tail -n 1)
 total=$(echo "$summary" | sed -E 's/.*Total: ([0-9]+).*/\1/')
 errors=$(echo "$summary" | sed -E 's/.*Errors: ([0-9]+).*/\1/')
 failed=$(echo "$summary" | sed -E 's/.*Failed: ([0-9]+).*/\1/')
