@@ -106,7 +106,9 @@ Partial Public Class MoveIn
         Dim found As String = "no"
         For a = 0 To (Inlst.Items.Count - 1)
             ' Setting SelectedIndex raises SelectedIndexChanged. Itag, Isex, Stag, Ssex, Sccia and
-            ' ccia are compared here but not assigned in this method.
+            ' ccia are compared here but not assigned in this method. -1 first, so that a row
+            ' already selected raises it too.
+            Inlst.SelectedIndex = -1
             Inlst.SelectedIndex = a
             ' Each incoming item is unchecked first, so only the items matched in this pass end up
             ' checked.

@@ -4,29 +4,20 @@ Public Class WeightsTests
     Inherits HerdTest
 
     Private ReadOnly yr As Integer = Date.Today.Year
-    Private herd As String
 
-    ' TEMPORARY until Mainpage's record routines land: writes cow names and one calf each.
-    Private Sub WriteCalf(ByVal cow As Integer, ByVal name As String, ByVal tag As String, ByVal sex As String, ByVal size As String)
-        Using f As New FileStream(Path.Combine(herd, "HerdFiles", "HBcowdir.kd"), FileMode.Open)
-            f.Position = cow * 64 : f.Write(Text.Encoding.ASCII.GetBytes(name.PadRight(16)), 0, 16)
-        End Using
-        Using f As New FileStream(Path.Combine(herd, "HerdFiles", "HBcalffile.kd"), FileMode.Open)
-            For Each p In {New With {.at = 0, .s = CStr(yr).PadRight(4)}, New With {.at = 4, .s = tag.PadRight(15)}, New With {.at = 19, .s = sex.PadRight(8)}, New With {.at = 27, .s = "Mar 15".PadRight(12)}, New With {.at = 79, .s = size.PadRight(7)}}
-                f.Position = cow * 7140 + p.at : f.Write(Text.Encoding.ASCII.GetBytes(p.s), 0, p.s.Length)
-            Next
-        End Using
-    End Sub
-
-    ''' <summary>Three calves of this year born Mar 15: steer 12 (Med), heifer 13 (Small), steer 14 (Large).</summary>
+    ''' <summary>
+    ''' A herd with three calves of this year born Mar 15 (steer 12, heifer 13, steer 14, sizes
+    ''' left blank), Enter Weights opened from the main page, calves loaded, Oct 1 picked.
+    ''' </summary>
     Private Function OpenWithCalves() As WindowsApplication1.Weights
-        herd = MakeHerd()
-        WriteCalf(0, "DAISY", "12", "Male", "Med")
-        WriteCalf(1, "ROSE", "13", "Female", "Small")
-        WriteCalf(2, "MAY", "14", "Male", "Large")
+        MakeHerd()
+        Dim main = OpenMainpage()
+        For Each c In {({"DAISY", "12", "Male"}), ({"ROSE", "13", "Female"}), ({"MAY", "14", "Male"})}
+            AddCow(c(0), "M" & c(1), yr - 4)
+            AddCalf(c(0), c(1), c(2), New Date(yr, 3, 15))
+        Next
+        Raise(main.ToolStripweights, "Click")
         Dim w = MyProject.Forms.Weights
-        w.Show()
-        Application.DoEvents()
         Raise(w.LoadCalvesToolStripMenuItem, "Click")
         w.DateTimePicker1.Checked = True
         w.DateTimePicker1.Value = New Date(yr, 10, 1)
@@ -43,11 +34,6 @@ Public Class WeightsTests
         Next
     End Sub
 
-    Private Function CalfField(ByVal cow As Integer, ByVal at As Integer, ByVal width As Integer) As String
-        Dim b = File.ReadAllBytes(Path.Combine(herd, "HerdFiles", "HBcalffile.kd"))
-        Return Text.Encoding.ASCII.GetString(b, cow * 7140 + at, width).Trim()
-    End Function
-
     <Fact>
     Public Sub Weights_are_saved_reopened_and_sent_to_the_herd()
         Dim w = OpenWithCalves()
@@ -55,7 +41,7 @@ Public Class WeightsTests
         EnterWeights(w, "460", "500", "551")
         Raise(w.Recalbtn, "Click")
         Raise(w.SaveYearWeightsFileToolStripMenuItem1, "Click")
-        Assert.True(File.Exists(Path.Combine(herd, "Weights", yr & "weights.wk")))
+        Assert.True(File.Exists(Path.Combine(UserDir, "Herdbook", "Weights", yr & "weights.wk")))
 
         w.Foundlist.Items.Clear()
         Raise(w.GetYearWeightsFileToolStripMenuItem, "Click")
@@ -65,16 +51,17 @@ Public Class WeightsTests
 
         Raise(w.SendWeightsToHerdToolStripMenuItem1, "Click")
         Assert.Equal("Weights updated in all files", w.Nofilelbl.Text)
-        Assert.Equal({"500", "510", "2.12"}, {CalfField(0, 300, 5), CalfField(0, 305, 5), CalfField(0, 310, 4)})
-        Assert.Equal("460", CalfField(1, 300, 5))
-        Assert.Equal("Update Herd files with these weights?", Messages.Last())
-        Assert.Equal(2, Messages.Count)
+        Assert.Equal({"Note all cattle's weighdate will be changed to " & New Date(yr, 10, 1) & " do you want to continue? ", "Update Herd files with these weights?"}, Messages)
+        Dim main = MyProject.Forms.Mainpage
+        LoadCow("DAISY")
+        Assert.Equal({"500", "2.12", "510"}, {main.cfweinwttxbx.Text, main.cfavdgtxbx.Text, main.cf200dywttxbx.Text})
     End Sub
 
     ''' <summary>
-    ''' Born Mar 15, weighed Oct 1: 200 days. Steer 12: (500 - 75) / 200 = 2.125, kept as 2.12,
-    ''' 205-day 2.12 * 205 + 75 = 509.6, 510. Steer 14: (551 - 95) / 200 = 2.28. Steers: 1051 / 2 =
-    ''' 525.5 shown 525, gain (2.12 + 2.28) / 2 = 2.2. Heifer 13: (460 - 60) / 200 = 2.
+    ''' Born Mar 15, weighed Oct 1: 200 days; a blank size counts 75 lb at birth. Steer 12: (500 -
+    ''' 75) / 200 = 2.125, kept as 2.12, 205-day 2.12 * 205 + 75 = 509.6, 510. Steer 14: (551 - 75)
+    ''' / 200 = 2.38. Steers: 1051 / 2 = 525.5 shown 525, gain (2.12 + 2.38) / 2 = 2.25. Heifer 13:
+    ''' (460 - 75) / 200 = 1.925, kept as 1.92.
     ''' </summary>
     <Fact>
     Public Sub Gains_and_averages_are_worked_out_from_birth_weight_and_days_on_cow()
@@ -82,11 +69,11 @@ Public Class WeightsTests
         EnterWeights(w, "460", "500", "551")
         Dim calves = CType(Field(w, "Sortedcalf"), String(,))
         Assert.Equal({"2.12", "510", "200"}, {calves(1, 9), calves(1, 10), calves(1, 14)})
-        Assert.Equal({"2.28", "562"}, {calves(2, 9), calves(2, 10)})
+        Assert.Equal({"2.38", "563"}, {calves(2, 9), calves(2, 10)})
         Assert.Equal("2 Steers Avwt  525", w.Steerswt.Text)
-        Assert.Equal("2 Steers AvDg 2.2", w.Stravdglbl.Text)
+        Assert.Equal("2 Steers AvDg 2.25", w.Stravdglbl.Text)
         Assert.Equal("1 Heifers Avwt  460", w.Heiferwtlbl.Text)
-        Assert.Equal("1 Heifers AvDg  2", w.hfavdglbl.Text)
+        Assert.Equal("1 Heifers AvDg  1.92", w.hfavdglbl.Text)
     End Sub
 
     <Fact>
@@ -107,7 +94,7 @@ Public Class WeightsTests
         w.Yrlfrmweanlist.SelectedIndex = 0
         EnterWeights(w, "800", "900")
         Raise(w.SaveYearWeightsFileToolStripMenuItem1, "Click")
-        Dim yrlg = Path.Combine(herd, "Weights", "YRweights", "Yrlg" & yr & ".wk")
+        Dim yrlg = Path.Combine(UserDir, "Herdbook", "Weights", "YRweights", "Yrlg" & yr & ".wk")
         Assert.True(File.Exists(yrlg))
 
         Raise(w.LoadYearingwtsToolStripMenuItem, "Click")
