@@ -44,7 +44,7 @@ Partial Public Class MoveIn
                 cow(1) = Cowname
                 photo = "photo"
                 cull = "active"
-                For x = 1 To 18
+                For x = 1 To 24
                     tree(x) = "#"
                 Next
                 tree(9) = Cowname

@@ -95,7 +95,7 @@ Partial Class MoveIn
     Private maxhd As Integer = My.Settings.Herdsize
     Private Incow(maxhd, 10) As String
     Private cow(26) As String
-    Private tree(18) As String
+    Private tree(24) As String
     Private calf(14, 24) As String
     Private cwdir(4) As String
     Private Custdir As String

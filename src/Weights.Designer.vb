@@ -217,23 +217,23 @@ Partial Class Weights
         'Foundlist
         '
         Me.Foundlist.FormattingEnabled = True
-        Me.Foundlist.Location = New System.Drawing.Point(8, 48)
+        Me.Foundlist.Location = New System.Drawing.Point(8, 102)
         Me.Foundlist.Name = "Foundlist"
-        Me.Foundlist.Size = New System.Drawing.Size(200, 394)
+        Me.Foundlist.Size = New System.Drawing.Size(200, 342)
         Me.Foundlist.TabIndex = 4
         '
         'Infotxtbx
         '
-        Me.Infotxtbx.Location = New System.Drawing.Point(214, 48)
+        Me.Infotxtbx.Location = New System.Drawing.Point(8, 46)
         Me.Infotxtbx.Multiline = True
         Me.Infotxtbx.Name = "Infotxtbx"
         Me.Infotxtbx.ReadOnly = True
-        Me.Infotxtbx.Size = New System.Drawing.Size(190, 150)
+        Me.Infotxtbx.Size = New System.Drawing.Size(400, 50)
         Me.Infotxtbx.TabIndex = 5
         '
         'birthdtlbl
         '
-        Me.birthdtlbl.Location = New System.Drawing.Point(410, 48)
+        Me.birthdtlbl.Location = New System.Drawing.Point(418, 46)
         Me.birthdtlbl.Name = "birthdtlbl"
         Me.birthdtlbl.Size = New System.Drawing.Size(84, 13)
         Me.birthdtlbl.TabIndex = 6

@@ -45,12 +45,14 @@ Public Class MoveInTests
         Assert.Equal({True, False}, {m.Inlst.GetItemChecked(0), m.Inlst.GetItemChecked(1)})
         Raise(m.matchdonebtn, "Click")
 
+        Messages.Clear()
         Raise(m.MakeHerdCowsToolStripMenuItem, "Click")
         m.Inlst.SelectedIndex = 1
         m.NCcownametxbx.Text = "Bess"
         m.Ncyrbrntxbx.Text = "2020"
         Raise(m.NCaddbtn, "Click")
         Assert.Equal("BESS has been added to your herd", m.NCselectedlbl.Text)
+        Assert.Empty(Messages)
 
         Dim main = MyProject.Forms.Mainpage
         LoadCow("DAISY")
