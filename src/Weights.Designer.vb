@@ -233,6 +233,7 @@ Partial Class Weights
         '
         'birthdtlbl
         '
+        Me.birthdtlbl.AutoSize = True
         Me.birthdtlbl.Location = New System.Drawing.Point(418, 46)
         Me.birthdtlbl.Name = "birthdtlbl"
         Me.birthdtlbl.Size = New System.Drawing.Size(84, 13)
