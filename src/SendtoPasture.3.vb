@@ -147,7 +147,7 @@ Partial Public Class SendtoPasture
             sourcedir = My.Computer.FileSystem.GetFiles(Custdir & "\Pastures\", FileIO.SearchOption.SearchTopLevelOnly, "*.kdp")
             If sourcedir.Count > 0 Then
                 For x = 0 To sourcedir.Count - 1
-                    parts = sourcedir(x).Split("\")
+                    parts = sourcedir(x).Split("\"c, "/"c)
                     temp = parts(parts.Length - 1)
                     ' The year is the first four characters of the file name, e.g. "2015.kdp"
                     ' gives "2015". A shorter name gives a shorter string.
@@ -162,7 +162,7 @@ Partial Public Class SendtoPasture
             sourcedir = My.Computer.FileSystem.GetFiles(Custdir & "\Pastures\", FileIO.SearchOption.SearchTopLevelOnly, "*.hbp")
             If sourcedir.Count > 0 Then
                 For x = 0 To sourcedir.Count - 1
-                    parts = sourcedir(x).Split("\")
+                    parts = sourcedir(x).Split("\"c, "/"c)
                     temp = parts(parts.Length - 1)
                     temp = Mid(temp, 1, 4)
                     If Fileyrlstbx.Items.Contains(temp) = False Then
@@ -173,7 +173,7 @@ Partial Public Class SendtoPasture
             sourcedir = My.Computer.FileSystem.GetFiles(Custdir & "\Pastures\", FileIO.SearchOption.SearchTopLevelOnly, "*.hbsp")
             If sourcedir.Count > 0 Then
                 For x = 0 To sourcedir.Count - 1
-                    parts = sourcedir(x).Split("\")
+                    parts = sourcedir(x).Split("\"c, "/"c)
                     temp = parts(parts.Length - 1)
                     temp = Mid(temp, 1, 4)
                     If Fileyrlstbx.Items.Contains(temp) = False Then
@@ -256,7 +256,7 @@ Partial Public Class SendtoPasture
             MessageBox.Show("Check Year text box..have bad year")
             Exit Sub
         End If
-        Newsaveyearfile2()
+        Newsaveyearfile()
         ' Bull files are written only when sendbull was set since the last save. It is reset after
         ' every save.
         If sendbull = True Then

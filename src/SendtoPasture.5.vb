@@ -44,6 +44,7 @@ Partial Public Class SendtoPasture
                                     ' breeddt is kept per pasture, so the last bull read with a
                                     ' valid date sets the date for the whole pasture.
                                     If IsDate(IDBulls(NB, byr, 2).Trim) Then breeddt(past) = IDBulls(NB, byr, 2).Trim
+                                    If IsDate(IDBulls(NB, byr, 12).Trim) Then bulloutdt(past) = IDBulls(NB, byr, 12).Trim
                                     done = True
                                     Exit For
                                 End If
