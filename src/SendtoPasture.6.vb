@@ -34,6 +34,7 @@ Partial Public Class SendtoPasture
         pastcount = 0
         clearall()
         Try
+            If Not My.Computer.FileSystem.FileExists(Custdir & "\Lists\Pasture.kd") Then Exit Try
             filenum = FreeFile()
             FileOpen(filenum, Custdir & "\Lists\Pasture.kd", OpenMode.Binary)
             For x = 0 To 20
@@ -61,8 +62,8 @@ Partial Public Class SendtoPasture
     End Function
 
     ''' <summary>
-    ''' Sorts the herd list, or the list handed in, by the cows' tags as the main page sorts its
-    ''' cow list: number tags in number order, then the tags that mix numbers and letters.
+    ''' Sorts the herd list, or the list handed in, by the keys setcowtagvalue makes of the tags,
+    ''' as the main page sorts its cow list (number tags come in number order).
     ''' </summary>
     Private Sub ResortfoundCow(Optional ByVal lst As ListBox = Nothing)
         If lst Is Nothing Then lst = Cowlist
@@ -156,6 +157,7 @@ Partial Public Class SendtoPasture
         Bullslstbx.Items.Clear()
         bullinpastlstbx.Items.Clear()
         Try
+            If Not My.Computer.FileSystem.FileExists(Custdir & "\Lists\Bulls.kd") Then Exit Try
             filenum = FreeFile()
             FileOpen(filenum, Custdir & "\Lists\Bulls.kd", OpenMode.Binary)
             For NB = 0 To TLBLLS - 1
