@@ -170,7 +170,7 @@ Partial Class SendtoPasture
         '
         'Helpbtn
         '
-        Me.Helpbtn.Location = New System.Drawing.Point(1050, 8)
+        Me.Helpbtn.Location = New System.Drawing.Point(740, 8)
         Me.Helpbtn.Name = "Helpbtn"
         Me.Helpbtn.Size = New System.Drawing.Size(80, 25)
         Me.Helpbtn.TabIndex = 10
@@ -182,9 +182,9 @@ Partial Class SendtoPasture
         Me.Helptxbx.ReadOnly = True
         Me.Helptxbx.ScrollBars = System.Windows.Forms.ScrollBars.Vertical
         Me.Helptxbx.Visible = False
-        Me.Helptxbx.Location = New System.Drawing.Point(660, 36)
+        Me.Helptxbx.Location = New System.Drawing.Point(490, 36)
         Me.Helptxbx.Name = "Helptxbx"
-        Me.Helptxbx.Size = New System.Drawing.Size(470, 230)
+        Me.Helptxbx.Size = New System.Drawing.Size(330, 230)
         Me.Helptxbx.TabIndex = 11
         Me.Helptxbx.Text = "Choose the breeding year and a pasture, then click cows in the herd list to send them to it; click a cow in a pasture to send her back. " & _
             "Pick the pasture's bull and its in and out dates, then Send to Pasture: the cows get the pasture, their calves the bull, and the year is saved. " & _
@@ -634,9 +634,9 @@ Partial Class SendtoPasture
         Me.Panel1.Controls.Add(Me.Excullrecdtxbx)
         Me.Panel1.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.Panel1.Visible = False
-        Me.Panel1.Location = New System.Drawing.Point(830, 100)
+        Me.Panel1.Location = New System.Drawing.Point(490, 100)
         Me.Panel1.Name = "Panel1"
-        Me.Panel1.Size = New System.Drawing.Size(300, 480)
+        Me.Panel1.Size = New System.Drawing.Size(330, 480)
         Me.Panel1.TabIndex = 59
         '
         'Label4
@@ -649,7 +649,7 @@ Partial Class SendtoPasture
         '
         'Excwclosebtn
         '
-        Me.Excwclosebtn.Location = New System.Drawing.Point(270, 5)
+        Me.Excwclosebtn.Location = New System.Drawing.Point(300, 5)
         Me.Excwclosebtn.Name = "Excwclosebtn"
         Me.Excwclosebtn.Size = New System.Drawing.Size(20, 20)
         Me.Excwclosebtn.TabIndex = 1
@@ -740,14 +740,14 @@ Partial Class SendtoPasture
         Me.Excullrecdtxbx.ReadOnly = True
         Me.Excullrecdtxbx.Location = New System.Drawing.Point(10, 255)
         Me.Excullrecdtxbx.Name = "Excullrecdtxbx"
-        Me.Excullrecdtxbx.Size = New System.Drawing.Size(280, 210)
+        Me.Excullrecdtxbx.Size = New System.Drawing.Size(305, 210)
         Me.Excullrecdtxbx.TabIndex = 12
         '
         'SendtoPasture
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
-        Me.ClientSize = New System.Drawing.Size(1140, 620)
+        Me.ClientSize = New System.Drawing.Size(830, 620)
         Me.Controls.Add(Me.Panel1)
         Me.Controls.Add(Me.ProgressBar)
         Me.Controls.Add(Me.ExCullbtn)
