@@ -40,6 +40,7 @@ Public Class SendtoPastureTests
         Assert.Equal({"7", "12"}, s.Pasture2.Items.Cast(Of String)().ToArray())
         Dim cows = File.ReadAllText(Path.Combine(herd, "HerdFiles", "HBCows.kd"))
         Assert.Equal("North", cows.Substring(522 + 262, 10).Trim)
+        Assert.Equal("Herford", File.ReadAllText(Path.Combine(herd, "HerdFiles", "HBcalffile.kd")).Substring(7140 + 280, 10).Trim)
         s.Close()
         s = Open()
         s.Pasturelist.SelectedIndex = 1
