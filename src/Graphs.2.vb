@@ -3,7 +3,7 @@ Partial Public Class Graphs
 
     Private Sub picture3draw()
         DateTimePicker3.Visible = False
-        If Val(Yearborn) > 1950 And Val(Yearborn) < 2100 Then
+        If Val(Yearborn3) > 1950 And Val(Yearborn3) < 2100 Then
         Else
             MessageBox.Show("Please enter a four digit number in the year text box and try again")
             Exit Sub
@@ -249,7 +249,7 @@ Partial Public Class Graphs
 
     Private Sub picture4draw()
         DateTimePicker4.Visible = False
-        If Val(Yearborn) > 1950 And Val(Yearborn) < 2100 Then
+        If Val(Yearborn4) > 1950 And Val(Yearborn4) < 2100 Then
         Else
             MessageBox.Show("Please enter a four digit number in the year text box and try again")
             Exit Sub
