@@ -222,16 +222,16 @@ Partial Class Graphs
         Me.DateTimePicker1.Visible = False
         Me.DateTimePicker1.Location = New System.Drawing.Point(385, 30)
         Me.DateTimePicker1.Name = "DateTimePicker1"
-        Me.DateTimePicker1.Size = New System.Drawing.Size(200, 20)
+        Me.DateTimePicker1.Size = New System.Drawing.Size(150, 20)
         Me.DateTimePicker1.TabIndex = 7
         '
         'Panel1
         '
         Me.Panel1.Controls.Add(Me.RadioButton1)
         Me.Panel1.Controls.Add(Me.RadioButton2)
-        Me.Panel1.Location = New System.Drawing.Point(590, 27)
+        Me.Panel1.Location = New System.Drawing.Point(545, 27)
         Me.Panel1.Name = "Panel1"
-        Me.Panel1.Size = New System.Drawing.Size(290, 28)
+        Me.Panel1.Size = New System.Drawing.Size(320, 28)
         Me.Panel1.TabIndex = 8
         '
         'RadioButton1
@@ -247,7 +247,7 @@ Partial Class Graphs
         '
         Me.RadioButton2.Location = New System.Drawing.Point(145, 4)
         Me.RadioButton2.Name = "RadioButton2"
-        Me.RadioButton2.Size = New System.Drawing.Size(140, 20)
+        Me.RadioButton2.Size = New System.Drawing.Size(170, 20)
         Me.RadioButton2.TabIndex = 10
         Me.RadioButton2.Text = "Continental (289 days)"
         '
@@ -381,16 +381,16 @@ Partial Class Graphs
         Me.DateTimePicker2.Visible = False
         Me.DateTimePicker2.Location = New System.Drawing.Point(385, 345)
         Me.DateTimePicker2.Name = "DateTimePicker2"
-        Me.DateTimePicker2.Size = New System.Drawing.Size(200, 20)
+        Me.DateTimePicker2.Size = New System.Drawing.Size(150, 20)
         Me.DateTimePicker2.TabIndex = 24
         '
         'Panel2
         '
         Me.Panel2.Controls.Add(Me.RadioButton3)
         Me.Panel2.Controls.Add(Me.RadioButton4)
-        Me.Panel2.Location = New System.Drawing.Point(590, 342)
+        Me.Panel2.Location = New System.Drawing.Point(545, 342)
         Me.Panel2.Name = "Panel2"
-        Me.Panel2.Size = New System.Drawing.Size(290, 28)
+        Me.Panel2.Size = New System.Drawing.Size(320, 28)
         Me.Panel2.TabIndex = 25
         '
         'RadioButton3
@@ -406,7 +406,7 @@ Partial Class Graphs
         '
         Me.RadioButton4.Location = New System.Drawing.Point(145, 4)
         Me.RadioButton4.Name = "RadioButton4"
-        Me.RadioButton4.Size = New System.Drawing.Size(140, 20)
+        Me.RadioButton4.Size = New System.Drawing.Size(170, 20)
         Me.RadioButton4.TabIndex = 27
         Me.RadioButton4.Text = "Continental (289 days)"
         '
@@ -582,16 +582,16 @@ Partial Class Graphs
         Me.DateTimePicker3.Visible = False
         Me.DateTimePicker3.Location = New System.Drawing.Point(345, 5)
         Me.DateTimePicker3.Name = "DateTimePicker3"
-        Me.DateTimePicker3.Size = New System.Drawing.Size(200, 20)
+        Me.DateTimePicker3.Size = New System.Drawing.Size(150, 20)
         Me.DateTimePicker3.TabIndex = 44
         '
         'Panel3
         '
         Me.Panel3.Controls.Add(Me.pstbrt1)
         Me.Panel3.Controls.Add(Me.pstcnt1)
-        Me.Panel3.Location = New System.Drawing.Point(550, 2)
+        Me.Panel3.Location = New System.Drawing.Point(505, 2)
         Me.Panel3.Name = "Panel3"
-        Me.Panel3.Size = New System.Drawing.Size(290, 28)
+        Me.Panel3.Size = New System.Drawing.Size(320, 28)
         Me.Panel3.TabIndex = 45
         '
         'pstbrt1
@@ -607,13 +607,13 @@ Partial Class Graphs
         '
         Me.pstcnt1.Location = New System.Drawing.Point(145, 4)
         Me.pstcnt1.Name = "pstcnt1"
-        Me.pstcnt1.Size = New System.Drawing.Size(140, 20)
+        Me.pstcnt1.Size = New System.Drawing.Size(170, 20)
         Me.pstcnt1.TabIndex = 47
         Me.pstcnt1.Text = "Continental (289 days)"
         '
         'pstgrphbtn1
         '
-        Me.pstgrphbtn1.Location = New System.Drawing.Point(850, 3)
+        Me.pstgrphbtn1.Location = New System.Drawing.Point(840, 3)
         Me.pstgrphbtn1.Name = "pstgrphbtn1"
         Me.pstgrphbtn1.Size = New System.Drawing.Size(130, 25)
         Me.pstgrphbtn1.TabIndex = 48
@@ -681,16 +681,16 @@ Partial Class Graphs
         Me.DateTimePicker4.Visible = False
         Me.DateTimePicker4.Location = New System.Drawing.Point(345, 275)
         Me.DateTimePicker4.Name = "DateTimePicker4"
-        Me.DateTimePicker4.Size = New System.Drawing.Size(200, 20)
+        Me.DateTimePicker4.Size = New System.Drawing.Size(150, 20)
         Me.DateTimePicker4.TabIndex = 55
         '
         'Panel4
         '
         Me.Panel4.Controls.Add(Me.pstbrt2)
         Me.Panel4.Controls.Add(Me.pstcnt2)
-        Me.Panel4.Location = New System.Drawing.Point(550, 272)
+        Me.Panel4.Location = New System.Drawing.Point(505, 272)
         Me.Panel4.Name = "Panel4"
-        Me.Panel4.Size = New System.Drawing.Size(290, 28)
+        Me.Panel4.Size = New System.Drawing.Size(320, 28)
         Me.Panel4.TabIndex = 56
         '
         'pstbrt2
@@ -706,13 +706,13 @@ Partial Class Graphs
         '
         Me.pstcnt2.Location = New System.Drawing.Point(145, 4)
         Me.pstcnt2.Name = "pstcnt2"
-        Me.pstcnt2.Size = New System.Drawing.Size(140, 20)
+        Me.pstcnt2.Size = New System.Drawing.Size(170, 20)
         Me.pstcnt2.TabIndex = 58
         Me.pstcnt2.Text = "Continental (289 days)"
         '
         'pstgrphbtn2
         '
-        Me.pstgrphbtn2.Location = New System.Drawing.Point(850, 273)
+        Me.pstgrphbtn2.Location = New System.Drawing.Point(840, 273)
         Me.pstgrphbtn2.Name = "pstgrphbtn2"
         Me.pstgrphbtn2.Size = New System.Drawing.Size(130, 25)
         Me.pstgrphbtn2.TabIndex = 59
@@ -927,8 +927,6 @@ Partial Class Graphs
         '
         'Graphs
         '
-        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
-        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.ClientSize = New System.Drawing.Size(1240, 668)
         Me.Controls.Add(Me.helplbl)
         Me.Controls.Add(Me.herdslst)

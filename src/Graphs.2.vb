@@ -228,7 +228,8 @@ Partial Public Class Graphs
 
     Private Sub DateTimePicker4_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DateTimePicker4.ValueChanged
         exposedate4 = DateTimePicker4.Value
-        pstexpstxbx2.Text = DateTimePicker4.Text
+        ' Mono's picker gives no Text until it has been shown, so the value is written out.
+        pstexpstxbx2.Text = DateTimePicker4.Value.ToShortDateString
     End Sub
 
     Private Sub pstgrphbtn2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles pstgrphbtn2.Click
@@ -447,7 +448,8 @@ Partial Public Class Graphs
             If filez.Count > 0 Then
                 For x = 0 To filez.Count - 1
                     SS = filez.Item(x)
-                    filen = SS.Split("\")
+                    ' Mono hands back paths joined with "/".
+                    filen = SS.Split("\"c, "/"c)
                     temp = filen(filen.Length - 1)
                     ' The first 4 characters of each file name are taken as the year. Duplicates
                     ' are checked in Fileyrlstbx only, which works because both lists are cleared

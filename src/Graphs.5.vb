@@ -226,19 +226,20 @@ Partial Public Class Graphs
         If IsDate(pstexpsdtxbx1.Text) Then exposedate3 = CDate(pstexpsdtxbx1.Text)
     End Sub
 
+    ' Mono's picker gives no Text until it has been shown, so the value is written out.
     Private Sub DateTimePicker1_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DateTimePicker1.ValueChanged
         exposedate = DateTimePicker1.Value
-        expstxbx1.Text = DateTimePicker1.Text
+        expstxbx1.Text = DateTimePicker1.Value.ToShortDateString
     End Sub
 
     Private Sub DateTimePicker2_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DateTimePicker2.ValueChanged
         exposedate2 = DateTimePicker2.Value
-        expstxbx2.Text = DateTimePicker2.Text
+        expstxbx2.Text = DateTimePicker2.Value.ToShortDateString
     End Sub
 
     Private Sub DateTimePicker3_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DateTimePicker3.ValueChanged
         exposedate3 = DateTimePicker3.Value
-        pstexpsdtxbx1.Text = DateTimePicker3.Text
+        pstexpsdtxbx1.Text = DateTimePicker3.Value.ToShortDateString
     End Sub
 
     ' British breeds carry calves 281 days, Continental ones 289 (as the cow page's due dates).
