@@ -85,7 +85,8 @@ Partial Public Class Graphs
     ''' <summary>
     ''' Counts the calves born in yrs by day from the first due date into calvesprdy(g, day), a
     ''' calf born before it on day 0; All is the year's calves and hrdpercnt(c) the percent of the
-    ''' active cows that calved in 21-day cycle c (0 to 5).
+    ''' active cows that calved in 21-day cycle c (0 to 5). A birth day that is no date stops the
+    ''' count with All at -1.
     ''' </summary>
     Private Sub countcalves(ByVal g As Integer, ByVal yrs As String, ByVal due As Date)
         For x = 0 To 350
@@ -99,6 +100,7 @@ Partial Public Class Graphs
                     ' Field 4 holds month and day, and the year is appended.
                     If Not Date.TryParse(calf(tg, y, 4) & "/" & yrs, Ydate) Then
                         MessageBox.Show(calf(tg, 0, 0) & "'s calf " & calf(tg, y, 2) & " has the date --" & calf(tg, y, 4) & "-- which is not in a valid format --Please fix date in your records and try again")
+                        All = -1
                         Exit Sub
                     End If
                     tempnum = Math.Max(0, (Ydate - due).Days)
@@ -167,11 +169,8 @@ Partial Public Class Graphs
             Exit Sub
         End If
         countcalves(g, yrs, due)
-        If All = 0 Then
-            MessageBox.Show("There are no calves born in " & yrs & " in " & herdlbl.Text & "'s calf records")
-            Exit Sub
-        End If
-        picture1draw(g, "Calves born " & yrs & ": " & All & " from " & active & " active cows, first due " & due.ToString("MMM d"))
+        If All = 0 Then MessageBox.Show("There are no calves born in " & yrs & " in " & herdlbl.Text & "'s calf records")
+        If All > 0 Then picture1draw(g, "Calves born " & yrs & ": " & All & " from " & active & " active cows, first due " & due.ToString("MMM d"))
     End Sub
 
     Private Sub Year1txbx_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Year1txbx.TextChanged
