@@ -170,7 +170,7 @@ Partial Public Class Graphs
         End If
         countcalves(g, yrs, due)
         If All = 0 Then MessageBox.Show("There are no calves born in " & yrs & " in " & herdlbl.Text & "'s calf records")
-        If All > 0 Then picture1draw(g, "Calves born " & yrs & ": " & All & " from " & active & " active cows, first due " & due.ToString("MMM d"))
+        If All > 0 Then picture1draw(g, herdlbl.Text & " calves born " & yrs & ": " & All & " from " & active & " active cows, first due " & due.ToString("MMM d"))
     End Sub
 
     Private Sub Year1txbx_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Year1txbx.TextChanged
@@ -434,12 +434,12 @@ Partial Public Class Graphs
         For x = 0 To 1
             If picts(x).Image IsNot Nothing Then
                 If prntpasture Then
-                    temp = herdlbl.Text & " pastures bred " & If(x = 0, Yearborn3, Yearborn4) & ":"
+                    temp = "Pastures bred " & If(x = 0, Yearborn3, Yearborn4) & ":"
                     For z = 0 To 9
                         If pastname(z + 2) <> "" Then temp &= "  " & pastname(z + 2) & " (" & If(x = 0, psttotal(z), psttotal2(z)) & " hd)"
                     Next
                 Else
-                    temp = herdlbl.Text & " calves born " & If(x = 0, Yearborn, Yearborn2) & ", percent of the herd by cycle:"
+                    temp = "Calves born " & If(x = 0, Yearborn, Yearborn2) & ", percent of the herd by cycle:"
                     For z = 0 To 5
                         temp &= "  " & boxes(x * 6 + z).Text
                     Next

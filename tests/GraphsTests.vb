@@ -138,7 +138,7 @@ Public Class GraphsTests
         Raise(g.PrintPreveiwToolStripMenuItem, "Click")
 
         Assert.Equal(1, pages)
-        Assert.Equal("Herdbook calves born 2026, percent of the herd by cycle:  100 %  0 %  0 %  0 %  0 %  0 %", Field(g, "temp"))
+        Assert.Equal("Calves born 2026, percent of the herd by cycle:  100 %  0 %  0 %  0 %  0 %  0 %", Field(g, "temp"))
     End Sub
 
 End Class
