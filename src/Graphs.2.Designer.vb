@@ -504,7 +504,7 @@ Partial Class Graphs
         Me.helplbl.Visible = False
         Me.helplbl.Location = New System.Drawing.Point(300, 150)
         Me.helplbl.Name = "helplbl"
-        Me.helplbl.Size = New System.Drawing.Size(620, 200)
+        Me.helplbl.Size = New System.Drawing.Size(620, 90)
         Me.helplbl.TabIndex = 37
         Me.helplbl.Text = "Pick the year the calves were born and the day the bulls went in, British or Continental gestation, then click Graph. Each bar is the number of calves born that day, counted from the first due date (bulls in plus gestation); the boxes below give each 21-day cycle's calves as a percent of the herd's active cows. Two years can be graphed and printed together. By Pastures graphs the calves of the cows of each pasture of a year sent to pasture. Click to close."
         '
