@@ -1,17 +1,21 @@
 ''' <summary>
 ''' Retire Tags, a sibling of CCIACows: the user picks animals of the herd and the date, and the form
 ''' writes the CLIA upload file that retires their CCIA tags (dead animals), with the producer
-''' account and premises.
+''' account and premises. Move Out and CrossRef are built on it: they set the event and the file's
+''' name in their own Load and give their own checkdata, Documentheader and csvline.
 ''' </summary>
 Public Class RemoveCCIA
-    Dim Custdir, temp, out, cull, header, Printtemp, file1, account, Herdmatch, temp4, Cowname As String
-    Dim cwdir(4) As String
+    Protected Custdir, temp, out, header, account, Cowname, SPrem, Saving As String
+    Protected [event] As String = "RETIRE"
+    Protected Filetag As String = "RT_"
+    Protected Filekind As String = "_ Retired"
+    Dim cull, Printtemp, file1, Herdmatch, temp4 As String
+    Protected cwdir(4) As String
     Dim cow(26) As String
-    Dim SPrem, Saving As String
-    Dim cwsplit(5) As String
-    Dim cw(26) As Integer
-    Dim tempnum, filenum, L, selected, herds, lastload, x, tg, count, line As Integer
-    Dim herdnumber, dirfilenum, cowfilenum As Integer
+    Protected cwsplit(5) As String
+    Protected cw(26) As Integer
+    Dim tempnum, filenum, selected, herds, lastload As Integer
+    Protected L, x, tg, count, line, herdnumber, dirfilenum, cowfilenum As Integer
     Private Sub RemoveCCIA_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         cw(1) = 15 'RFID# 
         cw(2) = 4  'year born
@@ -134,7 +138,7 @@ Public Class RemoveCCIA
         End Try
 
     End Sub
-    Private Sub playclick()
+    Protected Sub playclick()
         Dim player As New Media.SoundPlayer
         player.Stream = My.Resources.staple_02
         My.Computer.Audio.Play(player.Stream, AudioPlayMode.WaitToComplete)
@@ -290,12 +294,12 @@ Public Class RemoveCCIA
         Dim Farm, Cowherd As String
         Farm = Mid(hdlbl.Text, 1, 5)
         Cowherd = Mid(My.Settings.custlname, 1, 5)
-        temp = Cowherd & "_" & Farm & "_" & Date.Today.Year & "_" & Date.Today.Month & "_ Retired"
-        MessageBox.Show("Your file name is [RT__" & temp & "]  When you select where to place this file--Click on Folder only--Do not allow a file within the folder to be selected")
+        temp = Cowherd & "_" & Farm & "_" & Date.Today.Year & "_" & Date.Today.Month & Filekind
+        MessageBox.Show("Your file name is [" & Filetag & "_" & temp & "]  When you select where to place this file--Click on Folder only--Do not allow a file within the folder to be selected")
         Dim dlg As New SaveFileDialog
         dlg.InitialDirectory = My.Computer.FileSystem.SpecialDirectories.MyDocuments
         dlg.Filter = "Files (*.csv)|*.csv|All Files (*.*)|*.*"
-        dlg.FileName = "RT_" & temp
+        dlg.FileName = Filetag & temp
         '
         If dlg.ShowDialog(Me) = Windows.Forms.DialogResult.OK Then
             file1 = dlg.FileName
@@ -306,9 +310,9 @@ Public Class RemoveCCIA
             temp = My.Computer.FileSystem.GetDirectoryInfo(file1).Parent.FullName
             tempnum = MessageBox.Show(file1 & " already exits--Replace it?", "File Exists", MessageBoxButtons.OKCancel, MessageBoxIcon.Error)
             If tempnum = 2 Then
-                MessageBox.Show("Will save file as RT__" & Cowherd & "_" & Farm & "_" & Date.Today.Year & "_" & Date.Today.Month & "_" & Date.Today.Day & "_ Retired")
+                MessageBox.Show("Will save file as " & Filetag & "_" & Cowherd & "_" & Farm & "_" & Date.Today.Year & "_" & Date.Today.Month & "_" & Date.Today.Day & Filekind)
             End If
-            file1 = temp & "\RT__" & Cowherd & "_" & Farm & "_" & Date.Today.Year & "_" & Date.Today.Month & "_" & Date.Today.Day & "_ Retired" & ".csv"
+            file1 = temp & "\" & Filetag & "_" & Cowherd & "_" & Farm & "_" & Date.Today.Year & "_" & Date.Today.Month & "_" & Date.Today.Day & Filekind & ".csv"
         End If
         '
         If file1 = "" Then Exit Sub
@@ -316,7 +320,7 @@ Public Class RemoveCCIA
         Call createcsvfile()
         playclick()
     End Sub
-    Private Sub checkdata()
+    Protected Overridable Sub checkdata()
         ' As in CCIACows, an animal without a valid CCIA tag stops the file and stays selected.
         temp = ""
         For L = 0 To Selectedlstbx.Items.Count - 1
@@ -340,7 +344,7 @@ Public Class RemoveCCIA
             End If
         Next
     End Sub
-    Private Sub Documentheader()
+    Protected Overridable Sub Documentheader()
         header = ""
         'Header line 
         header &= """EVENT_TYPE"","
@@ -357,16 +361,11 @@ Public Class RemoveCCIA
         header &= """COMMENT"""
     End Sub
     Private Sub createcsvfile()
-        Dim sex, [event] As String
-        Dim Dnum As Int64
         Dim eventdate As String
-        Dim species As String = "C"
-        Dim csvline As String
         Try
             Call Documentheader()
             Printtemp = "" 'clear text for screen display
-            [event] = "RETIRE"
-            ' The date retired is the picker's, written yyyymmdd.
+            ' The event's date is the picker's, written yyyymmdd.
             eventdate = DateTimePicker1.Value.ToString("yyyyMMdd")
             filenum = FreeFile()
             FileOpen(filenum, file1, OpenMode.Output)
@@ -375,12 +374,10 @@ Public Class RemoveCCIA
             For L = 0 To Selectedlstbx.Items.Count - 1
                 Selectedlstbx.SelectedIndex = L
                 cwsplit = Split(Selectedlstbx.Text, ", ")
-                Dnum = Convert.ToInt64(cwsplit(3))
-                sex = cwsplit(4)
-                csvline = """" & [event] & """,""" & account & """," & eventdate & "," & Dnum & ",,,""" & SPrem & """,""" & sex & """,""" & species & """,,,"
-                PrintLine(filenum, csvline)
+                temp = csvline(eventdate)
+                PrintLine(filenum, temp)
 
-                Printtemp &= vbCrLf & csvline
+                Printtemp &= vbCrLf & temp
             Next
             FileClose()
             '
@@ -391,6 +388,14 @@ Public Class RemoveCCIA
         Call Filltxbx()
         '
     End Sub
+    ''' <summary>
+    ''' The file's line for the animal in cwsplit. Converting the tag to Int64 drops leading zeros and
+    ''' throws on any non-digit, which ends the file in createcsvfile's Catch.
+    ''' </summary>
+    Protected Overridable Function csvline(ByVal eventdate As String) As String
+        Dim Dnum As Int64 = Convert.ToInt64(cwsplit(3))
+        Return """" & [event] & """,""" & account & """," & eventdate & "," & Dnum & ",,,""" & SPrem & """,""" & cwsplit(4) & """,""C"",,,"
+    End Function
     Private Sub Filltxbx()
         Filetextbox.Text = header & Printtemp
         Filetextbox.Visible = True
