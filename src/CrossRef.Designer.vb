@@ -31,7 +31,7 @@ Partial Class CrossRef
         'Label4
         '
         Me.Label4.AutoSize = True
-        Me.Label4.Location = New System.Drawing.Point(593, 160)
+        Me.Label4.Location = New System.Drawing.Point(655, 160)
         Me.Label4.Name = "Label4"
         Me.Label4.Size = New System.Drawing.Size(62, 15)
         Me.Label4.TabIndex = 30
@@ -39,14 +39,14 @@ Partial Class CrossRef
         '
         'CCIAtxbx
         '
-        Me.CCIAtxbx.Location = New System.Drawing.Point(593, 178)
+        Me.CCIAtxbx.Location = New System.Drawing.Point(655, 178)
         Me.CCIAtxbx.Name = "CCIAtxbx"
         Me.CCIAtxbx.Size = New System.Drawing.Size(116, 21)
         Me.CCIAtxbx.TabIndex = 31
         '
         'enterbtn
         '
-        Me.enterbtn.Location = New System.Drawing.Point(712, 177)
+        Me.enterbtn.Location = New System.Drawing.Point(775, 177)
         Me.enterbtn.Name = "enterbtn"
         Me.enterbtn.Size = New System.Drawing.Size(40, 23)
         Me.enterbtn.TabIndex = 32
@@ -54,9 +54,9 @@ Partial Class CrossRef
         '
         'Savebtn
         '
-        Me.Savebtn.Location = New System.Drawing.Point(593, 240)
+        Me.Savebtn.Location = New System.Drawing.Point(655, 240)
         Me.Savebtn.Name = "Savebtn"
-        Me.Savebtn.Size = New System.Drawing.Size(145, 45)
+        Me.Savebtn.Size = New System.Drawing.Size(150, 45)
         Me.Savebtn.TabIndex = 33
         Me.Savebtn.Text = "Save new CCIA#'s to Your Herd Files"
         '
@@ -64,14 +64,17 @@ Partial Class CrossRef
         '
         Me.Label3.Text = "Date of new tags"
         '
+        'Selectedlstbx
+        '
+        Me.Selectedlstbx.HorizontalScrollbar = True
+        '
         'Fileforslctedbtn
         '
-        Me.Fileforslctedbtn.Location = New System.Drawing.Point(593, 300)
+        Me.Fileforslctedbtn.Location = New System.Drawing.Point(655, 300)
         Me.Fileforslctedbtn.Text = "Create File of" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "Cross Referenced" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "Tags For CLIA"
         '
         'CrossRef
         '
-        Me.ClientSize = New System.Drawing.Size(760, 564)
         Me.Controls.Add(Me.Savebtn)
         Me.Controls.Add(Me.enterbtn)
         Me.Controls.Add(Me.CCIAtxbx)

@@ -29,7 +29,7 @@ Partial Class MoveOut
         'Label4
         '
         Me.Label4.AutoSize = True
-        Me.Label4.Location = New System.Drawing.Point(593, 160)
+        Me.Label4.Location = New System.Drawing.Point(655, 160)
         Me.Label4.Name = "Label4"
         Me.Label4.Size = New System.Drawing.Size(130, 15)
         Me.Label4.TabIndex = 30
@@ -37,7 +37,7 @@ Partial Class MoveOut
         '
         'Desttxbx
         '
-        Me.Desttxbx.Location = New System.Drawing.Point(593, 178)
+        Me.Desttxbx.Location = New System.Drawing.Point(655, 178)
         Me.Desttxbx.Name = "Desttxbx"
         Me.Desttxbx.Size = New System.Drawing.Size(130, 21)
         Me.Desttxbx.TabIndex = 31
@@ -52,7 +52,6 @@ Partial Class MoveOut
         '
         'MoveOut
         '
-        Me.ClientSize = New System.Drawing.Size(760, 564)
         Me.Controls.Add(Me.Desttxbx)
         Me.Controls.Add(Me.Label4)
         Me.Name = "MoveOut"

@@ -102,7 +102,7 @@ Partial Class RemoveCCIA
         'Label3
         '
         Me.Label3.AutoSize = True
-        Me.Label3.Location = New System.Drawing.Point(441, 45)
+        Me.Label3.Location = New System.Drawing.Point(500, 22)
         Me.Label3.Name = "Label3"
         Me.Label3.Size = New System.Drawing.Size(80, 15)
         Me.Label3.TabIndex = 6
@@ -111,7 +111,7 @@ Partial Class RemoveCCIA
         'DateTimePicker1
         '
         Me.DateTimePicker1.Format = System.Windows.Forms.DateTimePickerFormat.Short
-        Me.DateTimePicker1.Location = New System.Drawing.Point(441, 64)
+        Me.DateTimePicker1.Location = New System.Drawing.Point(500, 40)
         Me.DateTimePicker1.Name = "DateTimePicker1"
         Me.DateTimePicker1.Size = New System.Drawing.Size(116, 21)
         Me.DateTimePicker1.TabIndex = 7
@@ -137,7 +137,7 @@ Partial Class RemoveCCIA
         'Label2
         '
         Me.Label2.AutoSize = True
-        Me.Label2.Location = New System.Drawing.Point(313, 74)
+        Me.Label2.Location = New System.Drawing.Point(340, 74)
         Me.Label2.Name = "Label2"
         Me.Label2.Size = New System.Drawing.Size(88, 15)
         Me.Label2.TabIndex = 10
@@ -146,7 +146,7 @@ Partial Class RemoveCCIA
         'Selcountlbl
         '
         Me.Selcountlbl.AutoSize = True
-        Me.Selcountlbl.Location = New System.Drawing.Point(413, 75)
+        Me.Selcountlbl.Location = New System.Drawing.Point(440, 75)
         Me.Selcountlbl.Name = "Selcountlbl"
         Me.Selcountlbl.Size = New System.Drawing.Size(14, 15)
         Me.Selcountlbl.TabIndex = 11
@@ -168,21 +168,21 @@ Partial Class RemoveCCIA
         Me.Herdlistbx.ItemHeight = 15
         Me.Herdlistbx.Location = New System.Drawing.Point(27, 93)
         Me.Herdlistbx.Name = "Herdlistbx"
-        Me.Herdlistbx.Size = New System.Drawing.Size(269, 349)
+        Me.Herdlistbx.Size = New System.Drawing.Size(300, 349)
         Me.Herdlistbx.TabIndex = 13
         '
         'Selectedlstbx
         '
         Me.Selectedlstbx.FormattingEnabled = True
         Me.Selectedlstbx.ItemHeight = 15
-        Me.Selectedlstbx.Location = New System.Drawing.Point(313, 93)
+        Me.Selectedlstbx.Location = New System.Drawing.Point(340, 93)
         Me.Selectedlstbx.Name = "Selectedlstbx"
-        Me.Selectedlstbx.Size = New System.Drawing.Size(261, 349)
+        Me.Selectedlstbx.Size = New System.Drawing.Size(300, 349)
         Me.Selectedlstbx.TabIndex = 14
         '
         'removebtn
         '
-        Me.removebtn.Location = New System.Drawing.Point(593, 93)
+        Me.removebtn.Location = New System.Drawing.Point(655, 93)
         Me.removebtn.Name = "removebtn"
         Me.removebtn.Size = New System.Drawing.Size(79, 27)
         Me.removebtn.TabIndex = 15
@@ -190,7 +190,7 @@ Partial Class RemoveCCIA
         '
         'removeallbtn
         '
-        Me.removeallbtn.Location = New System.Drawing.Point(593, 126)
+        Me.removeallbtn.Location = New System.Drawing.Point(655, 126)
         Me.removeallbtn.Name = "removeallbtn"
         Me.removeallbtn.Size = New System.Drawing.Size(79, 27)
         Me.removeallbtn.TabIndex = 16
@@ -198,7 +198,7 @@ Partial Class RemoveCCIA
         '
         'Fileforslctedbtn
         '
-        Me.Fileforslctedbtn.Location = New System.Drawing.Point(593, 206)
+        Me.Fileforslctedbtn.Location = New System.Drawing.Point(655, 206)
         Me.Fileforslctedbtn.Name = "Fileforslctedbtn"
         Me.Fileforslctedbtn.Size = New System.Drawing.Size(130, 55)
         Me.Fileforslctedbtn.TabIndex = 17
@@ -215,10 +215,9 @@ Partial Class RemoveCCIA
         '
         'RemoveCCIA
         '
-        Me.AutoScaleDimensions = New System.Drawing.SizeF(7.0!, 15.0!)
-        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.None
         Me.BackColor = System.Drawing.Color.Cornsilk
-        Me.ClientSize = New System.Drawing.Size(760, 564)
+        Me.ClientSize = New System.Drawing.Size(820, 564)
         Me.Controls.Add(Me.websitelbl)
         Me.Controls.Add(Me.Fileforslctedbtn)
         Me.Controls.Add(Me.removeallbtn)
