@@ -10,30 +10,24 @@ Public Class CciaFormsTests
     Private ReadOnly report As String = Path.Combine(UserDir, "report.csv")
     Private main As WindowsApplication1.Mainpage
 
-    ''' <summary>A herd of two cows, DAISY with a CCIA tag and BELLE with the tag given; Mainpage shown.</summary>
+    ''' <summary>A herd of two cows added on the cow page, DAISY with a CCIA tag and BELLE with the tag given.</summary>
     Private Sub StartHerd(ByVal belleTag As String)
-        Dim herd = MakeHerd()
-        PutCow(herd, 0, "DAISY", "124000111111111")
-        PutCow(herd, 1, "BELLE", belleTag)
+        MakeHerd()
+        main = OpenMainpage()
+        AddCow("DAISY", "11", 2018)
+        AddCow("BELLE", "12", 2019)
+        PutTag("DAISY", "124000111111111")
+        If belleTag <> "" Then PutTag("BELLE", belleTag)
         MySettings.Default.RDFnum = "124"
         MySettings.Default.CLIAaccount = "AB123"
         MySettings.Default.Premises = "PREM77"
-        main = MyProject.Forms.Mainpage
-        main.Show()
-        Application.DoEvents()
     End Sub
 
-    ' TEMPORARY until the cow page's record routines land: a cow's directory slot and the birth,
-    ' name and CCIA fields of its record, at the offsets the program's getcowrecord reads.
-    Private Sub PutCow(ByVal herd As String, ByVal slot As Integer, ByVal name As String, ByVal tag As String)
-        Dim n = FreeFile()
-        FileOpen(n, Path.Combine(herd, "HerdFiles", "HBcowdir.kd"), OpenMode.Binary)
-        FilePut(n, name.PadRight(16) & CStr(slot).PadRight(16) & Space(16) & "Active".PadRight(16), slot * 64 + 1)
-        FileClose(n)
-        FileOpen(n, Path.Combine(herd, "HerdFiles", "HBCows.kd"), OpenMode.Binary)
-        FilePut(n, "2019" & "Mar/14".PadRight(12) & name.PadRight(25), slot * 522 + 16)
-        FilePut(n, tag.PadRight(16), slot * 522 + 97)
-        FileClose(n)
+    ''' <summary>Types a cow's CCIA tag in the cow page's CCIA box and saves the changes.</summary>
+    Private Sub PutTag(ByVal name As String, ByVal tag As String)
+        LoadCow(name)
+        main.Ccliatxbx.Text = tag
+        Raise(main.CowSavebtn, "Click")
     End Sub
 
     ''' <summary>Picks both cows, sets the event date and makes the file, saved as report.csv.</summary>
@@ -88,7 +82,7 @@ Public Class CciaFormsTests
         ' The herd's records now carry the new tags.
         form.Close()
         Raise(main.CrossRefToolStripMenuItem, "Click")
-        Assert.Equal({"DAISY, 2019, Mar/14, 124000555000001, F, 0", "BELLE, 2019, Mar/14, 124000555000002, F, 0"},
+        Assert.Equal({"DAISY, 2018, , 124000555000001, F, 0", "BELLE, 2019, , 124000555000002, F, 0"},
                      MyProject.Forms.CrossRef.Herdlistbx.Items.Cast(Of String)())
     End Sub
 
