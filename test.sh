@@ -10,7 +10,8 @@ if ! dotnet build tests/HerdBooks.Tests.vbproj -nologo -v q; then
 fi
 log=$(mktemp)
 runner=$(dotnet nuget locals global-packages -l | sed 's/^global-packages: //')/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe
-mono "$runner" tests/bin/Debug/net48/HerdBooks.Tests.dll -noshadow "$@" | tee "$log"
+# Settings of their own (Mono keeps user.config under XDG_DATA_HOME), apart from other runs.
+XDG_DATA_HOME=$(mktemp -d) mono "$runner" tests/bin/Debug/net48/HerdBooks.Tests.dll -noshadow "$@" | tee "$log"
 summary=$(grep -E "Total: [0-9]+" "$log" | tail -n 1)
 total=$(echo "$summary" | sed -E 's/.*Total: ([0-9]+).*/\1/')
 errors=$(echo "$summary" | sed -E 's/.*Errors: ([0-9]+).*/\1/')
