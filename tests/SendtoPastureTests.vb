@@ -5,23 +5,39 @@ Public Class SendtoPastureTests
 
     Private herd As String
 
-    ' Until the shared helpers come: lists and cows written straight into the files.
+    ''' <summary>
+    ''' Herd one with cows 12, 7 and A3 (Mainpage), pastures North and South in the "none" slots
+    ''' after Culled and bulls Rocky and Duke added to the default ones (Edit Lists).
+    ''' </summary>
     Private Sub Fixture()
         herd = MakeHerd()
-        File.WriteAllText(Path.Combine(herd, "Lists", "Pasture.kd"), ("Culled".PadRight(10) & "North".PadRight(10) & "South".PadRight(10)).PadRight(210))
-        File.WriteAllText(Path.Combine(herd, "Lists", "Bulls.kd"), ("Red Angus".PadRight(10) & "Herford".PadRight(10)).PadRight(500))
-        Using f As New FileStream(Path.Combine(herd, "HerdFiles", "HBcowdir.kd"), FileMode.Open)
-            For Each c In {"12", "7", "A3"}
-                Dim b = Text.Encoding.ASCII.GetBytes(c.PadRight(16) & CStr(f.Position \ 64).PadRight(16) & "nophoto".PadRight(16) & "active".PadRight(16))
-                f.Write(b, 0, 64)
-            Next
-        End Using
+        Dim main = OpenMainpage()
+        For Each c In {"12", "7", "A3"}
+            AddCow(c, "M" & c, 2019)
+        Next
+        Raise(main.ToolStripEditlistsbtn, "Click")
+        Dim l = MyProject.Forms.Lists
+        l.Listoflistlst.SelectedIndex = 14
+        For p = 1 To 2
+            l.Listlst.SelectedIndex = p
+            l.entrytxbx.Text = {"", "North", "South"}(p)
+            Raise(l.Replacebtn, "Click")
+        Next
+        Raise(l.Setlistbtn, "Click")
+        l.Listoflistlst.SelectedIndex = 15
+        For Each b In {"Duke", "Rocky"}
+            l.entrytxbx.Text = b
+            Raise(l.Addbtn, "Click")
+        Next
+        Raise(l.Setlistbtn, "Click")
+        Raise(l.Savebtn, "Click")
+        Raise(l.exitbtn, "Click")
         Messages.Clear()
     End Sub
 
     Private Function Open() As WindowsApplication1.SendtoPasture
+        Raise(MyProject.Forms.Mainpage.BreedingToolStripMenuItem, "Click")
         Dim s = MyProject.Forms.SendtoPasture
-        s.Show()
         Application.DoEvents()
         Return s
     End Function
@@ -38,15 +54,15 @@ Public Class SendtoPastureTests
         s.Bullsintxbx.Text = "May 01 2024"
         Raise(s.Sendtopastbtn, "Click")
         Assert.Equal({"7", "12"}, s.Pasture2.Items.Cast(Of String)().ToArray())
-        Dim cows = File.ReadAllText(Path.Combine(herd, "HerdFiles", "HBCows.kd"))
-        Assert.Equal("North", cows.Substring(522 + 262, 10).Trim)
-        Assert.Equal("Herford", File.ReadAllText(Path.Combine(herd, "HerdFiles", "HBcalffile.kd")).Substring(7140 + 280, 10).Trim)
+        Assert.Equal("Duke", File.ReadAllText(Path.Combine(herd, "HerdFiles", "HBcalffile.kd")).Substring(7140 + 280, 10).Trim)
         s.Close()
         s = Open()
         s.Pasturelist.SelectedIndex = 1
         Assert.Equal({"7", "12"}, s.Pasture2.Items.Cast(Of String)().ToArray())
-        Assert.Equal("Herford", s.Bullnametxbx.Text)
+        Assert.Equal("Duke", s.Bullnametxbx.Text)
         Assert.Empty(Messages)
+        LoadCow("7")
+        Assert.Equal("North", MyProject.Forms.Mainpage.Cpasttxbx.Text)
     End Sub
 
     <Fact>
@@ -65,8 +81,8 @@ Public Class SendtoPastureTests
         s.Pasturelist.SelectedIndex = 2
         Assert.Equal("May 01 2024", s.Bullsintxbx.Text)
         Assert.Equal("Jul 15 2024", s.Bullsouttxbx.Text)
-        Assert.Equal({"Red Angus"}, s.bullinpastlstbx.Items.Cast(Of String)().ToArray())
-        Assert.Equal({"Herford"}, s.Bullslstbx.Items.Cast(Of String)().ToArray())
+        Assert.Equal({"Rocky"}, s.bullinpastlstbx.Items.Cast(Of String)().ToArray())
+        Assert.DoesNotContain("Rocky", s.Bullslstbx.Items.Cast(Of String)())
     End Sub
 
     <Fact>
