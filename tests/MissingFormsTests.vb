@@ -56,6 +56,83 @@ Public Class MissingFormsTests
         Assert.Contains("Max length is 10", Messages)
     End Sub
 
+    ''' <summary>Adds a second herd, "Second", through Dir as a user does: the herd folder found again, Add another Herd, its name typed in.</summary>
+    Private Function MakeSecondHerd() As String
+        Dim d = MyProject.Forms.Dir
+        d.Show()
+        Application.DoEvents()
+        OnDialog = Sub(f)
+                       d.FolderBrowserDialog1.SelectedPath = UserDir
+                       f.DialogResult = DialogResult.OK
+                   End Sub
+        Raise(d.searchbtn, "Click")
+        OnDialog = Nothing
+        Answers.Enqueue(DialogResult.No)
+        Inputs.Enqueue("Second")
+        Raise(d.herdfilesbtn, "Click")
+        d.Close()
+        Return Path.Combine(UserDir, "Herdbook", "Second")
+    End Function
+
+    ''' <summary>The trimmed 16-character name field of a record of a herd's cow directory.</summary>
+    Private Shared Function DirName(ByVal herd As String, ByVal slot As Integer) As String
+        Return File.ReadAllText(Path.Combine(herd, "HerdFiles", "HBcowdir.kd")).Substring(slot * 64, 16).Trim()
+    End Function
+
+    <Fact>
+    Public Sub Calving_book_makes_a_page_for_each_active_cow_with_her_calves()
+        MakeHerd()
+        OpenMainpage()
+        AddCow("Bess", "B1", 2018)
+        AddCow("Daisy", "D2", 2019)
+        AddCalf("Bess", "B24", "Female", #3/5/2024#)
+        Raise(MyProject.Forms.Mainpage.MakeACavlingBookToolStripMenuItem, "Click")
+        Dim book = MyProject.Forms.Calving_Book
+        Dim shown As Form = Nothing
+        OnDialog = Sub(f)
+                       shown = f
+                       f.Close()
+                   End Sub
+        Raise(book.Previewbtn, "Click")
+
+        Assert.IsType(Of PrintPreviewDialog)(shown)
+        Dim pages = CType(Field(book, "book"), List(Of String))
+        Assert.Equal(2, pages.Count)
+        Assert.StartsWith("Cow: BESS", pages(0))
+        Assert.Contains("B24", pages(0))
+        Assert.StartsWith("Cow: DAISY", pages(1))
+        book.PrintDocument1.PrintController = New Printing.PreviewPrintController()
+        book.PrintDocument1.Print()
+        Assert.Equal(2, CType(book.PrintDocument1.PrintController, Printing.PreviewPrintController).GetPreviewPageInfo().Length)
+    End Sub
+
+    <Fact>
+    Public Sub Transfer_moves_a_cow_with_her_calves_to_another_herd_and_deletes_one()
+        Dim herd = MakeHerd()
+        Dim second = MakeSecondHerd()
+        OpenMainpage()
+        AddCow("Bess", "B1", 2018)
+        AddCow("Daisy", "D2", 2019)
+        AddCalf("Bess", "B24", "Female", #3/5/2024#)
+        Raise(MyProject.Forms.Mainpage.MoveCowToAnotherHerdToolStripMenuItem, "Click")
+        Dim move = MyProject.Forms.Transfer
+        Assert.Equal({"BESS", "DAISY"}, move.Cowslst.Items.Cast(Of String)())
+        Assert.Equal({"Second"}, move.Herdslst.Items.Cast(Of String)())
+
+        move.Cowslst.SelectedIndex = 0
+        move.Herdslst.SelectedIndex = 0
+        Raise(move.Movebtn, "Click")
+        Assert.Equal("*GONE", DirName(herd, 0))
+        Assert.Equal("BESS", DirName(second, 0))
+        Assert.StartsWith("BESS ", File.ReadAllText(Path.Combine(second, "HerdFiles", "HBCows.kd")))
+        Assert.Contains("B24", File.ReadAllText(Path.Combine(second, "HerdFiles", "HBcalffile.kd")).Substring(0, 510))
+
+        move.Cowslst.SelectedIndex = 0
+        Raise(move.Deletebtn, "Click")
+        Assert.Equal("*GONE", DirName(herd, 1))
+        Assert.Empty(move.Cowslst.Items)
+    End Sub
+
     <Fact>
     Public Sub Old_format_herd_files_stop_the_load_and_say_what_to_do()
         Dim herd = MakeHerd()
