@@ -4,11 +4,11 @@ Imports WindowsApplication1.My
 Public Class MissingFormsTests
     Inherits HerdTest
 
-    ''' <summary>A herd whose Lists\Bulls.kd holds 50 blank entries of 10 characters, as the list files are formed.</summary>
+    ''' <summary>A herd with its list files, Lists\Bulls.kd among them, formed as Edit Lists forms them.</summary>
     Private Function HerdWithBullsFile() As String
         Dim herd = MakeHerd()
-        File.WriteAllText(Path.Combine(herd, "Lists", "Bulls.kd"), New String(" "c, 500))
-        MyProject.Forms.Mainpage.Custdir = herd
+        Raise(OpenMainpage().ToolStripEditlistsbtn, "Click")
+        MyProject.Forms.Lists.Close()
         Return herd
     End Function
 
@@ -41,7 +41,8 @@ Public Class MissingFormsTests
         Assert.Equal(500, saved.Length)
         Assert.Equal("Hereford2 Simm3     ", saved.Substring(0, 20))
         MyProject.Forms.Bulls.Show()
-        Assert.Equal({"Hereford2", "Simm3"}, MyProject.Forms.Bulls.Bullslst.Items.Cast(Of String)())
+        Assert.Equal({"Hereford2", "Simm3", "Red Angus"}, MyProject.Forms.Bulls.Bullslst.Items.Cast(Of String)().Take(3))
+        Assert.Equal(7, MyProject.Forms.Bulls.Bullslst.Items.Count)
     End Sub
 
     <Fact>
@@ -49,10 +50,11 @@ Public Class MissingFormsTests
         HerdWithBullsFile()
         Dim bulls = MyProject.Forms.Bulls
         bulls.Show()
+        Dim before = bulls.Bullslst.Items.Count
         bulls.entrytxbx.Text = "Charolais12"
         Assert.Equal("", bulls.entrytxbx.Text)
         Raise(bulls.Addbtn, "Click")
-        Assert.Equal(0, bulls.Bullslst.Items.Count)
+        Assert.Equal(before, bulls.Bullslst.Items.Count)
         Assert.Contains("Max length is 10", Messages)
     End Sub
 
