@@ -123,11 +123,16 @@ Public Class Calving_Book
 
     Private Sub Previewbtn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Previewbtn.Click
         If book.Count = 0 Then MessageBox.Show("There are no active cows to put in the book") : Exit Sub
+        ' Under Mono the preview keeps its own print controller on the document and its pages from
+        ' the last showing; handing it the document again makes a fresh preview.
+        PrintPreviewDialog1.Document = PrintDocument1
         PrintPreviewDialog1.ShowDialog()
     End Sub
 
     Private Sub Printbtn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Printbtn.Click
         If book.Count = 0 Then MessageBox.Show("There are no active cows to put in the book") : Exit Sub
+        ' The preview's controller would draw the pages on screen again; this one sends them to the printer.
+        PrintDocument1.PrintController = New StandardPrintController()
         PrintDocument1.Print()
     End Sub
 
