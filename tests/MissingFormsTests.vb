@@ -58,23 +58,19 @@ Public Class MissingFormsTests
         Assert.Contains("Max length is 10", Messages)
     End Sub
 
-    ''' <summary>Adds a second herd, "Second", through Dir as a user does: the herd folder found again, Add another Herd, its name typed in.</summary>
+    ''' <summary>Adds a second herd, "Second", as a user does: Dir again, its Add another Herd, the name typed in.</summary>
     Private Function MakeSecondHerd() As String
-        Dim d = MyProject.Forms.Dir
-        d.Show()
-        Application.DoEvents()
-        OnDialog = Sub(f)
-                       d.FolderBrowserDialog1.SelectedPath = UserDir
-                       f.DialogResult = DialogResult.OK
-                   End Sub
-        Raise(d.searchbtn, "Click")
-        OnDialog = Nothing
-        Answers.Enqueue(DialogResult.No)
         Inputs.Enqueue("Second")
-        Raise(d.herdfilesbtn, "Click")
-        d.Close()
-        Return Path.Combine(UserDir, "Herdbook", "Second")
+        Return Path.Combine(MakeHerd(), "Second")
     End Function
+
+    ''' <summary>Starts the main page and adds two cows, Bess with a calf, as a user does.</summary>
+    Private Sub AddTwoCows()
+        OpenMainpage()
+        AddCow("Bess", "B1", 2018)
+        AddCow("Daisy", "D2", 2019)
+        AddCalf("Bess", "B24", "Female", #3/5/2024#)
+    End Sub
 
     ''' <summary>The trimmed 16-character name field of a record of a herd's cow directory.</summary>
     Private Shared Function DirName(ByVal herd As String, ByVal slot As Integer) As String
@@ -84,10 +80,7 @@ Public Class MissingFormsTests
     <Fact>
     Public Sub Calving_book_makes_a_page_for_each_active_cow_with_her_calves()
         MakeHerd()
-        OpenMainpage()
-        AddCow("Bess", "B1", 2018)
-        AddCow("Daisy", "D2", 2019)
-        AddCalf("Bess", "B24", "Female", #3/5/2024#)
+        AddTwoCows()
         Raise(MyProject.Forms.Mainpage.MakeACavlingBookToolStripMenuItem, "Click")
         Dim book = MyProject.Forms.Calving_Book
         Dim shown As Form = Nothing
@@ -112,10 +105,7 @@ Public Class MissingFormsTests
     Public Sub Transfer_moves_a_cow_with_her_calves_to_another_herd_and_deletes_one()
         Dim herd = MakeHerd()
         Dim second = MakeSecondHerd()
-        OpenMainpage()
-        AddCow("Bess", "B1", 2018)
-        AddCow("Daisy", "D2", 2019)
-        AddCalf("Bess", "B24", "Female", #3/5/2024#)
+        AddTwoCows()
         Raise(MyProject.Forms.Mainpage.MoveCowToAnotherHerdToolStripMenuItem, "Click")
         Dim move = MyProject.Forms.Transfer
         Assert.Equal({"BESS", "DAISY"}, move.Cowslst.Items.Cast(Of String)())
