@@ -276,15 +276,15 @@ Public Class Dir
                 Userdirtxbx.Text = "You Dir is now set at--- " & temp
                 If temp.Contains(":\") Or temp.Contains(":/") Or temp.StartsWith("/") Then
                     ' The match against GetDirectories is exact and case-sensitive. The folder
-                    ' must be named Herdbook, and a trailing separator on temp prevents a match.
-                    If My.Computer.FileSystem.GetDirectories(temp).Contains(temp & "\Herdbook") Then
+                    ' must be named Herdbook.
+                    If My.Computer.FileSystem.GetDirectories(temp).Contains(IO.Path.Combine(temp, "Herdbook")) Then
 
                         ' dodir = "yes" makes Load close the form at once. It is set only when the
                         ' earlier setting held FIND or had no drive path.
                         If prevdir.Contains("FIND") Or Not (prevdir.Contains(":\") Or prevdir.StartsWith("/")) Then dodir = "yes"
                         ' set Herd books function is dir is set
                         Custdir = My.Settings.UserDir
-                        If My.Computer.FileSystem.GetDirectories(Custdir & "\Herdbook").Contains(Custdir & "\Herdbook\HerdFiles") Then
+                        If My.Computer.FileSystem.GetDirectories(Custdir & "\Herdbook").Contains(IO.Path.Combine(Custdir, "Herdbook", "HerdFiles")) Then
                             herdfilesbtn.Enabled = True
                             herdfilesbtn.BackColor = Color.DarkGreen
                             herdfilesbtn.Text = "Add " & vbCrLf & "another" & vbCrLf & "herd"
@@ -899,17 +899,17 @@ Public Class Dir
             If Custdir.Contains("Herdbook") Then Custdir = My.Computer.FileSystem.GetDirectoryInfo(Custdir).Parent.FullName
             diracept()
             If Custdir.Contains(":\") Or Custdir.Contains(":/") Or Custdir.StartsWith("/") Then
-                ' Trailing separators are cut so Custdir & "\Herdbook" matches the exact strings
+                ' Trailing separators are cut so the joined Herdbook path matches the exact strings
                 ' GetDirectories returns.
                 Custdir = Custdir.TrimEnd("\")
                 Custdir = Custdir.TrimEnd("/")
-                If My.Computer.FileSystem.GetDirectories(Custdir).Contains(Custdir & "\Herdbook") Then
+                If My.Computer.FileSystem.GetDirectories(Custdir).Contains(IO.Path.Combine(Custdir, "Herdbook")) Then
                     ' After diracept, UserDir is the accepted folder, or the previous one if the
                     ' user cancelled.
                     Custdir = My.Settings.UserDir
                     Custdir = Custdir.TrimEnd("\")
                     Custdir = Custdir.TrimEnd("/")
-                    If My.Computer.FileSystem.GetDirectories(Custdir & "\Herdbook").Contains(Custdir & "\Herdbook\HerdFiles") Then
+                    If My.Computer.FileSystem.GetDirectories(Custdir & "\Herdbook").Contains(IO.Path.Combine(Custdir, "Herdbook", "HerdFiles")) Then
                         herdfilesbtn.Enabled = True
                         herdfilesbtn.BackColor = Color.DarkGreen
                         herdfilesbtn.Text = "Add another Herd"
