@@ -121,7 +121,7 @@ Public Class Group_Entry
         Next
     End Sub
 
-    Private Sub Herdslst_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Herdslst_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles herdslst.SelectedIndexChanged
         If herdslst.SelectedIndex = 0 Then
             ' The first herd sits directly under UserDir, the others under the Herdbook folder.
             Locat = "\" & My.Settings.Herdone
