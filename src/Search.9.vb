@@ -417,7 +417,7 @@ Partial Public Class Search
                     SearchProgressBar.Increment(1)
                 Next
 
-                averageage = averageage / temp3
+                averageage = averageage / Math.Max(temp3 - 1, 1) ' temp3 starts at 1, so it is one more than the cows counted
                 remstr = remstr / temp3
                 'end loop for cows
 
