@@ -883,7 +883,7 @@ Public Class CCIACows
     End Sub
     Private Sub byrtxbx_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles byrtxbx.TextChanged
     End Sub
-    Private Sub DateTimePicker1_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles DateTimePicker1.TextChanged
+    Private Sub DateTimePicker1_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles DateTimePicker1.TextChanged, DateTimePicker1.ValueChanged
         '
         If bpanel.Visible = True Then : Call updatedate()
         Else : Call datetocowline()
@@ -906,7 +906,7 @@ Public Class CCIACows
             day = tempdate.Day
             ' Takes the first three characters of the culture's month-day pattern; in en-US,
             ' "March 14" gives "Mar". L is the line chosen by datebtn.
-            tempmonth = Mid(tempdate.ToString("m"), 1, 3)
+            tempmonth = tempdate.ToString("MMM")
             Selectedlstbx.SelectedIndex = L
             cwsplit = Split(Selectedlstbx.Text, ", ")
             temp = cwsplit(0) & ", " & year & ", " & tempmonth & "/" & day & ", " & cwsplit(3) & ", " & cwsplit(4) & ", " & cwsplit(5)
@@ -922,7 +922,7 @@ Public Class CCIACows
             temp = DateTimePicker1.Text
             Dim day As String
             day = tempdate.Day
-            tempmonth = Mid(tempdate.ToString("m"), 1, 3)
+            tempmonth = tempdate.ToString("MMM")
             bdaytxbx.Text = tempmonth & "/" & day
             byrtxbx.Text = tempdate.Year
         End If
@@ -966,7 +966,7 @@ Public Class CCIACows
             temp = DateTimePicker1.Value.Year.ToString
         End If
         '
-        DateTimePicker1.Value = CDate(DateTimePicker1.Value.Day & "/" & DateTimePicker1.Value.Month & "/" & temp)
+        DateTimePicker1.Value = New Date(CInt(temp), DateTimePicker1.Value.Month, DateTimePicker1.Value.Day)
         Call datetocowline()
         DateTimePicker1.Visible = True
         DateTimePicker1.ShowCheckBox = True

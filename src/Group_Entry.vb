@@ -532,7 +532,7 @@ Public Class Group_Entry
             tempday = tempdate.Day
             ' Uses the first three letters of the culture's month-day pattern. March 5 gives "
             ' Mar,5".
-            tempmonth = Mid(tempdate.ToString("m"), 1, 3)
+            tempmonth = tempdate.ToString("MMM")
             textbx.Text &= " " & tempmonth & "," & tempday
             Datebtn.Text = "Remove Date"
         Else

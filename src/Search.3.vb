@@ -360,11 +360,11 @@ Partial Public Class Search
         If DateTimePicker1.Checked Then
             Dim WDT As Date
             WDT = DateTimePicker1.Value
-            ' The "m" month-day pattern depends on culture. Its first three characters give the
-            ' month and the day is unpadded, so 5 March gives "Mar,5" in English cultures.
+            ' The month's short name and the unpadded day, so 5 March gives "Mar,5" in English
+            ' cultures.
             temp = Me.DateTimePicker1.Text
             Dim dayrway As String = CStr(WDT.Day)
-            Dim mnthway As String = VB.Mid(WDT.ToString("m"), 1, 3)
+            Dim mnthway As String = WDT.ToString("MMM")
             Searchtxbx.Text = (mnthway & "," & dayrway)
         End If
     End Sub
