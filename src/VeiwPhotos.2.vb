@@ -190,8 +190,8 @@ Partial Public Class VeiwPhotos
                     Dim file As String
                     file = My.Computer.FileSystem.GetFiles(Custdir & "\CowPhotos").Item(X)
                     ' Strip the folder and the extension. A name with more than one dot keeps its
-                    ' full file name.
-                    aline = Split(file, "\")
+                    ' full file name. Under Mono the folder may end in "/".
+                    aline = Split(file.Replace("/", "\"), "\")
                     temp = aline(aline.Length - 1).ToString
                     aline = Split(temp, ".")
                     If aline.Length = 2 Then temp = aline(aline.Length - 2).ToString

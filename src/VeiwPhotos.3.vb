@@ -227,9 +227,9 @@ Partial Public Class VeiwPhotos
             If here >= tempnum Then here = 0
             For X = here To here + 5
                 If X < tempnum Then
-                    ' The label keeps the ".JPG " suffix. The label click handlers pass that text
-                    ' on as phtname.
-                    photo = Cowlstbx.Items(X).ToString & ".JPG " 'this is necessary to get the pic name minus extension
+                    ' The label keeps the ".JPG" suffix. The label click handlers pass that text
+                    ' on as phtname, the photo's file name.
+                    photo = Cowlstbx.Items(X).ToString & ".JPG"
                     If a = 1 Then
                         PBX = PictureBox1
                         Label1.Text = photo
@@ -606,7 +606,7 @@ Partial Public Class VeiwPhotos
         picnum = 1
         Panel1.Visible = True
         ' Opens Panel1 for the chosen slot in view mode. phtname carries the label text with its
-        ' ".JPG " suffix.
+        ' ".JPG" suffix.
         edit = False
         Panel1.BringToFront()
     End Sub

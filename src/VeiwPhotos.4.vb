@@ -12,7 +12,7 @@ Partial Public Class VeiwPhotos
             If photo <> "photo" Then
                 If My.Computer.FileSystem.FileExists(Custdir & "\CowPhotos\" & photo) = True Then
 
-                    PBX.Image = Image.FromFile(Custdir & "\CowPhotos\" & photo)
+                    PBX.Image = Image.FromFile((Custdir & "\CowPhotos\" & photo).Replace("\", "/"))
                     photohight = PBX.Image.Height
                     photowidth = PBX.Image.Width
                     ' Scales the photo to about 180 px high, adjusted by ratio. The floor of 1.0
@@ -241,10 +241,12 @@ Partial Public Class VeiwPhotos
             Cowphotobx.Width = 450
             Cowphotobx.Height = 350
             If edit = True Then
-                originalImage = Image.FromFile(Custdir & "\CowPhotos\" & phtname)
+                originalImage = Image.FromFile((Custdir & "\CowPhotos\" & phtname).Replace("\", "/"))
             Else
                 originalImage = Image.FromFile(PhotoFileDialog.FileName)
             End If
+            ' Mono reads a photo that names no dots per inch as 0, where Windows reads 96.
+            If originalImage.HorizontalResolution = 0 Then CType(originalImage, Bitmap).SetResolution(96, 96)
             ' Pixels divided by dots per inch gives the size in inches. The next lines round it to
             ' two decimals, so 3.14159 becomes 314 and then 3.14. CInt rounds halves to even.
             Dim orighei As Single = originalImage.Height / originalImage.HorizontalResolution
@@ -310,7 +312,7 @@ Partial Public Class VeiwPhotos
         End Try
 
         If My.Computer.FileSystem.FileExists(Custdir & "\CowPhotos\" & phtname) Then
-            Cowphotobx.Image = Image.FromFile(Custdir & "\CowPhotos\" & phtname)
+            Cowphotobx.Image = Image.FromFile((Custdir & "\CowPhotos\" & phtname).Replace("\", "/"))
             tempnum = Cowphotobx.Image.Width * Cowphotobx.Image.Height
             Cowphotobx.SizeMode = PictureBoxSizeMode.StretchImage
             sizephoto()
@@ -354,7 +356,7 @@ Partial Public Class VeiwPhotos
                 Exit Sub
             End If
             stfilename = temp
-            currentImage.Save(Custdir & "\CowPhotos\" & stfilename, System.Drawing.Imaging.ImageFormat.Jpeg)
+            currentImage.Save((Custdir & "\CowPhotos\" & stfilename).Replace("\", "/"), System.Drawing.Imaging.ImageFormat.Jpeg)
             playclick()
             MessageBox.Show("Photo saved--click Non herd to veiw.--use cowlist to find")
             addphotobox.Visible = False
@@ -386,7 +388,7 @@ Partial Public Class VeiwPhotos
     Private Sub save_editphoto()
         Try
             If My.Computer.FileSystem.FileExists(Custdir & "\CowPhotos\pictemp.JPG") Then My.Computer.FileSystem.DeleteFile(Custdir & "\CowPhotos\pictemp.JPG")
-            currentImage.Save(Custdir & "\CowPhotos\pictemp.JPG", System.Drawing.Imaging.ImageFormat.Jpeg)
+            currentImage.Save((Custdir & "\CowPhotos\pictemp.JPG").Replace("\", "/"), System.Drawing.Imaging.ImageFormat.Jpeg)
             ' Image.FromFile keeps its file locked until the image is disposed. Every image that
             ' could come from the photo file is disposed, and the GC is run, before the old file
             ' is deleted and renamed over.
