@@ -84,14 +84,11 @@ Partial Public Class Importcsv
         End If
         If My.Settings.Herdtwo <> "none" Then
             herdlst.Items.Add(My.Settings.Herdtwo)
-            herdlst.Items.Add(My.Settings.Herdtwo)
         End If
         If My.Settings.Herdthree <> "none" Then
             herdlst.Items.Add(My.Settings.Herdthree)
-            herdlst.Items.Add(My.Settings.Herdthree)
         End If
         If My.Settings.Herdfour <> "none" Then
-            herdlst.Items.Add(My.Settings.Herdfour)
             herdlst.Items.Add(My.Settings.Herdfour)
         End If
         herds = herdlst.Items.Count
