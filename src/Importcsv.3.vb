@@ -356,10 +356,9 @@ Partial Public Class Importcsv
                     Case Is = 2 ' birthdate for cows
                         If birthyr = "" Then birthyr = "2008"  'creates a stopgap if a birthdate is missing
                         If Date.TryParse(temp1, dt) Then
-                            ' The "m" pattern gives month and day, so under an English culture 15
-                            ' March 1990 becomes "Mar/15". The year is kept only in birthyr, which
-                            ' the calf branch uses.
-                            temp1 = Mid(dt.ToString("m"), 1, 3) & "/" & dt.Day
+                            ' The month's short name and the day: 15 March 1990 becomes "Mar/15".
+                            ' The year is kept only in birthyr, which the calf branch uses.
+                            temp1 = Format(dt, "MMM") & "/" & dt.Day
                             birthyr = dt.Year
                         Else
                             ' Each warning is added only once per load, checked by a word in its
@@ -488,7 +487,7 @@ Partial Public Class Importcsv
                         If birthyr = "" Then birthyr = "2008"  'creates a stopgap if  model date  is missing
                         'If the stopgap year is needed then some entries ~in birthdate column MUST have a year at the end of the date on the spread sheet
                         If Date.TryParse(temp1 & "/" & birthyr, calfdt) Then
-                            temp1 = Mid(calfdt.ToString("m"), 1, 3) & "/" & calfdt.Day
+                            temp1 = Format(calfdt, "MMM") & "/" & calfdt.Day
                         Else
                             If loadmessage.Contains("Birthdates") = False Then loadmessage = loadmessage & "Some or all Birthdates could not be imported, "
                             If Not temp1 = "" Then temp1 = ""
