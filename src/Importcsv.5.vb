@@ -130,8 +130,8 @@ Partial Public Class Importcsv
     End Sub
 
     ''' <summary>
-    ''' Builds tgrd, the "csv column,field" pairs in field order, so the key field comes first, and
-    ''' the list's columns, then loads the rows.
+    ''' Builds tgrd, the "csv column,field" pairs in field order, so the key field comes first,
+    ''' loads the rows and names the list's columns.
     ''' </summary>
     Private Sub rmsavebtn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rmsavebtn.Click
         Dim pairs As String = ""
@@ -150,11 +150,12 @@ Partial Public Class Importcsv
         Next
         tgrd = pairs.Substring(1)
         rmgrbx.Visible = False
+        loadcsvfile()
+        ' The columns go on once the list shows: Mono lays out no header on a hidden list.
         ListView1.Columns.Clear()
         For c As Integer = 0 To p - 1
             ListView1.Columns.Add(listheader(c), 90)
         Next
-        loadcsvfile()
     End Sub
 
     ''' <summary>
@@ -619,8 +620,13 @@ Partial Public Class Importcsv
         Helptxbx.BringToFront()
     End Sub
 
+    ''' <summary>
+    ''' Closes the match panel as its Cancel does.
+    ''' </summary>
     Private Sub Matchpanel_MouseDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Matchpanel.MouseDoubleClick
         Matchpanel.Visible = False
+        Matchdonelbl.Visible = False
+        ProgressBar1.Visible = False
     End Sub
 
     Private Sub MinimizeToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MinimizeToolStripMenuItem.Click
