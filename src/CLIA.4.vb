@@ -115,6 +115,8 @@ Partial Public Class CLIA
 
                 If yr = Val(calf(y, 1)) And Val(calf(y, 10)) > 10 And calf(y, 2) <> "0" Then
                     check = check + 1
+                    ' By date range (FindcsvCalfdaterange), a calf born outside it is passed over.
+                    If Bydate AndAlso Date.TryParse(calf(y, 4) & "/" & calf(y, 1), parsedDate) AndAlso (parsedDate < stdate Or parsedDate > enddate) Then check = 0
                 End If
                 If check = 1 Then
                     tg = tempnum
