@@ -49,7 +49,7 @@ Partial Public Class CLIA
         starttxt.SetBounds(224, 23, 475, 450)
         cliahelptxt.SetBounds(380, 12, 395, 242)
         duplicatelst.SetBounds(332, 32, 71, 184)
-        Daterangeseltect.SetBounds(6, 107, 179, 470)
+        Daterangeseltect.SetBounds(6, 107, 470, 179)
         StartHelplbl.SetBounds(160, 38, 390, 355)
 
         Bixstxtbx.Width = 475

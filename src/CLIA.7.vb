@@ -206,7 +206,7 @@ Partial Public Class CLIA
     End Sub
 
     Private Sub duplicatelst_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles duplicatelst.SelectedIndexChanged
-        Calfnamelbl.Text = duplicatelst.Text
+        Calfnamelbl.Text = duplicatelst.Text.Trim
         Calfnamelbl.ForeColor = Color.Red
     End Sub
 

@@ -115,7 +115,7 @@ nextside:
             If Not OutpathFile.FileName.Contains(filenameGE) Then
                 file1 = ""
                 Dim theArray(12) As String
-                theArray = Split(OutpathFile.FileName, "\")
+                theArray = Split(OutpathFile.FileName, IO.Path.DirectorySeparatorChar)
                 Dim ending = theArray.Length
                 For x = 0 To ending - 2
                     file1 = file1 + theArray(x) + "\"
