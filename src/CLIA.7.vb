@@ -130,10 +130,10 @@ Partial Public Class CLIA
     Private Sub DateTimePicker1_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DateTimePicker1.ValueChanged
         If datelbl Is Date1lbl Then
             stdate = DateTimePicker1.Value.Date
-            Date1lbl.Text = "Start Date: " & Format(stdate, "MMM/dd/yyyy")
+            Date1lbl.Text = "Start Date: " & DateTimePicker1.Text
         ElseIf datelbl Is Date2lbl Then
             enddate = DateTimePicker1.Value.Date
-            Date2lbl.Text = "End Date: " & Format(enddate, "MMM/dd/yyyy")
+            Date2lbl.Text = "End Date: " & DateTimePicker1.Text
         End If
     End Sub
 

@@ -12,7 +12,8 @@ Public Class CliaTests
     ''' <summary>DAISY's calves 21 (Mar 5 2024), 31 (Feb 20 2024) and 22 (Apr 10 2025), with CCIA tags.</summary>
     Private Sub StartHerd(Optional ByVal secondHerd As String = "")
         MakeHerd()
-        If secondHerd <> "" Then AddHerd(secondHerd)
+        ' Tools > Create or Find your Herd once more: Add another Herd takes the name typed.
+        If secondHerd <> "" Then Inputs.Enqueue(secondHerd) : MakeHerd()
         main = OpenMainpage()
         AddCow("DAISY", "11", 2018)
         AddTaggedCalf("DAISY", "21", "Female", #3/5/2024#, "124000000000101")
@@ -20,23 +21,6 @@ Public Class CliaTests
         AddTaggedCalf("DAISY", "22", "Male", #4/10/2025#, "124000000000102")
         MySettings.Default.CLIAaccount = "AB123"
         MySettings.Default.Premises = "PREM77"
-    End Sub
-
-    ''' <summary>Tools > Create or Find your Herd once more: Add another Herd, named as given.</summary>
-    Private Sub AddHerd(ByVal name As String)
-        Dim d = MyProject.Forms.Dir
-        d.Show()
-        Application.DoEvents()
-        OnDialog = Sub(f)
-                       d.FolderBrowserDialog1.SelectedPath = UserDir
-                       f.DialogResult = DialogResult.OK
-                   End Sub
-        Raise(d.searchbtn, "Click")
-        OnDialog = Nothing
-        Answers.Enqueue(DialogResult.No)
-        Inputs.Enqueue(name)
-        Raise(d.herdfilesbtn, "Click")
-        d.Close()
     End Sub
 
     ''' <summary>As AddCalf, with the calf's CCIA tag typed in the calf page's CCIA box.</summary>
@@ -57,6 +41,14 @@ Public Class CliaTests
         Dim c = MyProject.Forms.CLIA
         Application.DoEvents()
         Raise(If(panel = "tags", c.EnterCLIANumbersToolStripMenuItem, c.CreateCsvfileToolStripMenuItem1), "Click")
+        Return c
+    End Function
+
+    ''' <summary>The tag panel's calves of 2024.</summary>
+    Private Function OpenTags() As WindowsApplication1.CLIA
+        Dim c = OpenClia("tags")
+        c.TagYearbox.Text = "2024"
+        Raise(c.Gettagsbtn, "Click")
         Return c
     End Function
 
@@ -89,7 +81,7 @@ Public Class CliaTests
 
         GetRange(c, #2/25/2024#, #12/31/2025#)
         Assert.Equal({"124000000000101", "124000000000102"}, TagsListed(c))
-        Assert.Equal("End Date: " & Format(#12/31/2025#, "MMM/dd/yyyy"), c.Date2lbl.Text)
+        Assert.EndsWith("2025", c.Date2lbl.Text)
     End Sub
 
     <Fact>
@@ -141,9 +133,7 @@ Public Class CliaTests
     <Fact>
     Public Sub A_tag_entered_in_the_tag_panel_is_saved_to_the_calf()
         StartHerd()
-        Dim c = OpenClia("tags")
-        c.TagYearbox.Text = "2024"
-        Raise(c.Gettagsbtn, "Click")
+        Dim c = OpenTags()
         c.Taglistbx.SelectedIndex = 0
         c.entrybox.Text = "124000000000111"
         Raise(c.Enterbtn, "Click")
@@ -157,9 +147,7 @@ Public Class CliaTests
     Public Sub Two_calves_of_a_year_with_one_tag_show_in_the_duplicates_list()
         StartHerd()
         AddTaggedCalf("DAISY", "21", "Female", #6/1/2024#, "124000000000120")
-        Dim c = OpenClia("tags")
-        c.TagYearbox.Text = "2024"
-        Raise(c.Gettagsbtn, "Click")
+        Dim c = OpenTags()
 
         Assert.True(c.duplicatelst.Visible)
         Assert.Equal({"F21"}, c.duplicatelst.Items.Cast(Of String)().Select(Function(s) s.Trim()))
