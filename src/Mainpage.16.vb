@@ -370,6 +370,7 @@ Partial Public Class Mainpage
         Treeinfogrd.Rows.Add(1)
         Treeinfogrd.Item(0, Treeinfogrd.Rows.Count - 1).Value = Cowname
         Getgridinfo()
+        Treeinfogrd.Visible = True
         TreePanel.Visible = True
         TreePanel.BringToFront()
     End Sub
@@ -776,7 +777,6 @@ Partial Public Class Mainpage
         If early <> Date.MaxValue Then Treeinfogrd.Item(6, row).Value = Format(early, "MMM") & "/" & early.Day
         If late <> Date.MinValue Then Treeinfogrd.Item(7, row).Value = Format(late, "MMM") & "/" & late.Day
         Treeinfogrd.Item(8, row).Value = cow(24)
-        Treeinfogrd.Visible = True
     End Sub
 
     ''' <summary>

@@ -35,7 +35,9 @@ Partial Public Class Mainpage
     ''' A pick list closes when the pointer leaves it.
     ''' </summary>
     Private Sub picklist_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles Cbaglst.MouseLeave, Cbodycolist.MouseLeave, Ccondlst.MouseLeave, Cdisposlist.MouseLeave, Cezelst.MouseLeave, Cfacecolst.MouseLeave, Cfeetlst.MouseLeave, CHeathlst.MouseLeave, Cmothlst.MouseLeave, Cpastlist.MouseLeave, Csizelst.MouseLeave, Ctreatlist.MouseLeave, cfbodycollst.MouseLeave, cfcondlst.MouseLeave, cfezelst.MouseLeave, cffacecollst.MouseLeave, cfhealthlst.MouseLeave, cfpastlst.MouseLeave, cfsizelst.MouseLeave, bullslstbx.MouseLeave
-        CType(sender, ListBox).Visible = False
+        Dim lst As ListBox = CType(sender, ListBox)
+        ' A list shown under a pointer that has not moved may be told the pointer left it.
+        If Not lst.ClientRectangle.Contains(lst.PointToClient(MousePosition)) Then lst.Visible = False
     End Sub
 
     Private Sub Cdisposlist_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles Cdisposlist.MouseEnter
@@ -53,6 +55,7 @@ Partial Public Class Mainpage
             temp = cow(n).ToUpper
             If temp = "" Then temp = "#"
             If n = 17 Then tree(1) = temp Else tree(2) = temp
+            TreePanel.Controls("TreeBox" & If(n = 17, 1, 2)).Text = temp
         End If
     End Sub
 
@@ -413,7 +416,6 @@ Partial Public Class Mainpage
     Private Sub NCcownametxbx_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles NCcownametxbx.MouseClick
         NCcownametxbx.Clear()
         NCmtagtbx.Clear()
-        calfnamelbl.Text = "cow,calf,year"
     End Sub
 
     ''' <summary>
@@ -471,7 +473,6 @@ Partial Public Class Mainpage
             putcowdir()
             putcowrecord()
             puttree()
-            calfnamelbl.Text = Cowname & " added"
             refcwlst = True
             playclick()
         End If

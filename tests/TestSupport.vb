@@ -192,4 +192,21 @@ Public MustInherit Class HerdTest
         Raise(main.cfsavebtn, "Click")
     End Sub
 
+    ''' <summary>
+    ''' Closes the main page without its closing prompts and starts it again, as a restart does.
+    ''' </summary>
+    Protected Function RestartMainpage() As WindowsApplication1.Mainpage
+        MyProject.Forms.Mainpage.Dispose()
+        Return OpenMainpage()
+    End Function
+
+    ''' <summary>
+    ''' Picks an item from a page's pick list as a user does: a click on the box opens the list,
+    ''' then the item is chosen.
+    ''' </summary>
+    Protected Shared Sub PickFrom(ByVal box As Control, ByVal list As ListBox, ByVal item As String)
+        Raise(box, "MouseClick")
+        list.SelectedItem = list.Items.Cast(Of Object)().First(Function(i) CStr(i).Trim = item)
+    End Sub
+
 End Class
