@@ -553,30 +553,11 @@ Partial Public Class Mainpage
     End Sub
 
     ''' <summary>
-    ''' Accounts.kd holds the CLIA account and premises numbers of the four herds, as CLIA writes it.
+    ''' Accounts.kd holds the CLIA account and premises numbers of the four herds; it is read as the
+    ''' CLIA tool button reads it.
     ''' </summary>
     Private Sub getaccounts()
-        Dim s() As String
-        Try
-            If My.Computer.FileSystem.FileExists(My.Settings.UserDir & "\" & My.Settings.Herdone & "\Accounts.kd") Then
-                filenum = FreeFile()
-                FileOpen(filenum, My.Settings.UserDir & "\" & My.Settings.Herdone & "\Accounts.kd", OpenMode.Input)
-                Input(filenum, temp1)
-                FileClose(filenum)
-                s = Strings.Split(temp1, Chr(174))
-                My.Settings.CLIAaccount = s(0)
-                My.Settings.Premises = s(1)
-                My.Settings.CLIAaccount2 = s(2)
-                My.Settings.Premises2 = s(3)
-                My.Settings.CLIAaccount3 = s(4)
-                My.Settings.Premises3 = s(5)
-                My.Settings.CLIAaccount4 = s(6)
-                My.Settings.Premises4 = s(7)
-                My.Settings.Save()
-            End If
-        Catch ex As Exception
-            FileClose()
-        End Try
+        ToolStripCLIA_Click(ToolStripCLIA, EventArgs.Empty)
     End Sub
 
     Private Sub saveaccounts()

@@ -31,6 +31,96 @@ Partial Public Class Mainpage
         Return True
     End Function
 
+    ' The page boxes with the pick list each opens; the lists that fill a box take the pick in
+    ' after what it holds when a separator is given, and a body colour goes on to the face colours.
+    Private Function pickpairs() As Object(,)
+        Return New Object(,) {{Ccolortxbx, Cbodycolist, Nothing}, {Nothing, Cfacecolst, " "}, {Cezetxbx, Cezelst, Nothing}, {Csizetxbx, Csizelst, Nothing}, {Ccondtxbx, Ccondlst, Nothing}, {Chealthtxbx, CHeathlst, "  "}, {Ctreattxbx, Ctreatlist, "  "}, {Cpasttxbx, Cpastlist, Nothing}, {Csirtxbx, Sirelst, Nothing}, {Cmothertxbx, Cmothlst, Nothing}, {Cdispostxbx, Cdisposlist, Nothing}, {Cbagtxbx, Cbaglst, Nothing}, {Cfeettxbx, Cfeetlst, Nothing},
+            {cfcolortxbx, cfbodycollst, Nothing}, {Nothing, cffacecollst, " "}, {cfezetxbx, cfezelst, Nothing}, {cfsizetxbx, cfsizelst, Nothing}, {cfcondtxbx, cfcondlst, Nothing}, {cfhealthtxbx, cfhealthlst, "  "}, {cftreattxbx, cftreatlst, "  "}, {cfpasttxbx, cfpastlst, Nothing}, {cfsiretxbx, cfsirelstbx, Nothing}}
+    End Function
+
+    ''' <summary>
+    ''' A click on a box opens its pick list.
+    ''' </summary>
+    Private Sub pickbox_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Ccolortxbx.MouseClick, Cezetxbx.MouseClick, Csizetxbx.MouseClick, Ccondtxbx.MouseClick, Chealthtxbx.MouseClick, Ctreattxbx.MouseClick, Cpasttxbx.MouseClick, Csirtxbx.MouseClick, Cmothertxbx.MouseClick, Cdispostxbx.MouseClick, Cbagtxbx.MouseClick, Cfeettxbx.MouseClick, cfcolortxbx.MouseClick, cfezetxbx.MouseClick, cfsizetxbx.MouseClick, cfcondtxbx.MouseClick, cfhealthtxbx.MouseClick, cftreattxbx.MouseClick, cfpasttxbx.MouseClick, cfsiretxbx.MouseClick
+        Dim pairs As Object(,) = pickpairs()
+        pick = ""
+        For r As Integer = 0 To pairs.GetUpperBound(0)
+            If pairs(r, 0) Is sender Then showpick(CType(pairs(r, 1), ListBox))
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' A pick goes into the list's box.
+    ''' </summary>
+    Private Sub picklist_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Cbodycolist.SelectedIndexChanged, Cfacecolst.SelectedIndexChanged, Cezelst.SelectedIndexChanged, Csizelst.SelectedIndexChanged, Ccondlst.SelectedIndexChanged, CHeathlst.SelectedIndexChanged, Ctreatlist.SelectedIndexChanged, Cmothlst.SelectedIndexChanged, Cdisposlist.SelectedIndexChanged, Cbaglst.SelectedIndexChanged, Cfeetlst.SelectedIndexChanged, cfbodycollst.SelectedIndexChanged, cffacecollst.SelectedIndexChanged, cfezelst.SelectedIndexChanged, cfsizelst.SelectedIndexChanged, cfcondlst.SelectedIndexChanged, cfhealthlst.SelectedIndexChanged, cfpastlst.SelectedIndexChanged, cfsirelstbx.SelectedIndexChanged
+        Dim pairs As Object(,) = pickpairs()
+        For r As Integer = 0 To pairs.GetUpperBound(0)
+            If pairs(r, 1) Is sender Then
+                ' The face colours go into the box of the body colours above them.
+                Dim box As TextBox = CType(If(pairs(r, 0), pairs(r - 1, 0)), TextBox)
+                If takepick(CType(sender, ListBox), box, TryCast(pairs(r, 2), String)) AndAlso r < pairs.GetUpperBound(0) AndAlso pairs(r + 1, 0) Is Nothing Then showpick(CType(pairs(r + 1, 1), ListBox))
+            End If
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' The year labels step a year box by one; a box with no year starts at this year.
+    ''' </summary>
+    Private Sub yearlabel_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cyrpluslbl.Click, Cyrminulbl.Click, yrpluslbl.Click, yrminuslbl.Click, NCpluslbl.Click, NCminuslbl.Click
+        Dim box As TextBox = Ncyrbrntxbx
+        If sender Is cyrpluslbl Or sender Is Cyrminulbl Then box = Cyeartxbx
+        If sender Is yrpluslbl Or sender Is yrminuslbl Then box = cfyrtxbx
+        Dim steps As Integer = If(CType(sender, Label).Text = "-", -1, 1)
+        If Val(box.Text) < 1950 Then box.Text = CStr(Date.Today.Year) Else box.Text = CStr(Val(box.Text) + steps)
+    End Sub
+
+    ''' <summary>
+    ''' The day labels move the cow's or the calf's day born a day; with no valid day it is today.
+    ''' </summary>
+    Private Sub daylabel_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Cdaypluslbl.Click, dayminuslbl.Click, cfdatAdlbl.Click, cfdtminuslbl.Click
+        Dim cowday As Boolean = sender Is Cdaypluslbl Or sender Is dayminuslbl
+        Dim daybox As TextBox = If(cowday, Cdatetxbx, cfdatetxbx)
+        Dim yearbox As TextBox = If(cowday, Cyeartxbx, cfyrtxbx)
+        Dim steps As Integer = If(sender Is Cdaypluslbl Or sender Is cfdatAdlbl, 1, -1)
+        If IsDate(daybox.Text & "/" & yearbox.Text) Then setdate(daybox, yearbox, CDate(daybox.Text & "/" & yearbox.Text).AddDays(steps)) Else setdate(daybox, yearbox, Date.Today)
+    End Sub
+
+    ''' <summary>
+    ''' A click switches Horns and Polled; a double click gives Horned.
+    ''' </summary>
+    Private Sub horns_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Chorntxbx.MouseClick, cfhorntxbx.MouseClick
+        Dim box As TextBox = CType(sender, TextBox)
+        If box.Text = "Horns" Then box.Text = "Polled" Else box.Text = "Horns"
+    End Sub
+
+    Private Sub horns_MouseDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Chorntxbx.MouseDoubleClick, cfhorntxbx.MouseDoubleClick
+        CType(sender, TextBox).Text = "Horned"
+    End Sub
+
+    ''' <summary>
+    ''' A click on a day born opens its calendar; a day picked there sets the day ("Mar/5") and year.
+    ''' </summary>
+    Private Sub datebox_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Cdatetxbx.MouseClick, cfdatetxbx.MouseClick
+        Dim calendar As DateTimePicker = If(sender Is Cdatetxbx, CowTimePicker, cfDateTimePicker)
+        calendar.Visible = True
+        calendar.BringToFront()
+    End Sub
+
+    Private Sub calendar_Changed(ByVal sender As Object, ByVal e As System.EventArgs) Handles CowTimePicker.TextChanged, cfDateTimePicker.ValueChanged
+        Dim calendar As DateTimePicker = CType(sender, DateTimePicker)
+        If Not calendar.Visible Then Exit Sub
+        If calendar Is CowTimePicker Then setdate(Cdatetxbx, Cyeartxbx, calendar.Value) Else setdate(cfdatetxbx, cfyrtxbx, calendar.Value)
+        calendar.Visible = False
+    End Sub
+
+    ''' <summary>
+    ''' A day born is kept as "Mar/5" and its year.
+    ''' </summary>
+    Private Sub setdate(ByVal daybox As TextBox, ByVal yearbox As TextBox, ByVal day As Date)
+        daybox.Text = Format(day, "MMM") & "/" & day.Day
+        yearbox.Text = day.Year.ToString
+    End Sub
+
     ''' <summary>
     ''' A pick list closes when the pointer leaves it.
     ''' </summary>
@@ -59,77 +149,6 @@ Partial Public Class Mainpage
         End If
     End Sub
 
-    Private Sub Ccolortxbx_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Ccolortxbx.MouseClick
-        showpick(Cbodycolist)
-    End Sub
-
-    Private Sub Cbodycolist_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Cbodycolist.SelectedIndexChanged
-        ' Once the body colour is in, the face colours show; "none" leaves the body colour alone.
-        If takepick(Cbodycolist, Ccolortxbx) Then showpick(Cfacecolst)
-    End Sub
-
-    Private Sub Cfacecolst_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Cfacecolst.SelectedIndexChanged
-        takepick(Cfacecolst, Ccolortxbx, " ")
-    End Sub
-
-    Private Sub Cezetxbx_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Cezetxbx.MouseClick
-        showpick(Cezelst)
-    End Sub
-
-    Private Sub Cezelst_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Cezelst.SelectedIndexChanged
-        takepick(Cezelst, Cezetxbx)
-    End Sub
-
-    Private Sub Csizetxbx_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Csizetxbx.MouseClick
-        showpick(Csizelst)
-    End Sub
-
-    Private Sub Csizelst_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Csizelst.SelectedIndexChanged
-        takepick(Csizelst, Csizetxbx)
-    End Sub
-
-    ''' <summary>
-    ''' A click switches Horns and Polled; a double click gives Horned.
-    ''' </summary>
-    Private Sub Chorntxbx_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Chorntxbx.MouseClick
-        If Chorntxbx.Text = "Horns" Then Chorntxbx.Text = "Polled" Else Chorntxbx.Text = "Horns"
-    End Sub
-
-    Private Sub Chorntxbx_MouseDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Chorntxbx.MouseDoubleClick
-        Chorntxbx.Text = "Horned"
-    End Sub
-
-    Private Sub Ccondtxbx_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Ccondtxbx.MouseClick
-        showpick(Ccondlst)
-    End Sub
-
-    Private Sub Ccondlst_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Ccondlst.SelectedIndexChanged
-        takepick(Ccondlst, Ccondtxbx)
-    End Sub
-
-    ''' <summary>
-    ''' Health and treatments add up: each pick goes after what the box already holds.
-    ''' </summary>
-    Private Sub Chealthtxbx_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Chealthtxbx.MouseClick
-        showpick(CHeathlst)
-    End Sub
-
-    Private Sub CHeathlst_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles CHeathlst.SelectedIndexChanged
-        takepick(CHeathlst, Chealthtxbx, "  ")
-    End Sub
-
-    Private Sub Ctreattxbx_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Ctreattxbx.MouseClick
-        showpick(Ctreatlist)
-    End Sub
-
-    Private Sub Ctreatlist_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Ctreatlist.SelectedIndexChanged
-        takepick(Ctreatlist, Ctreattxbx, "  ")
-    End Sub
-
-    Private Sub Cpasttxbx_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Cpasttxbx.MouseClick
-        showpick(Cpastlist)
-    End Sub
-
     ''' <summary>
     ''' Culled is kept with the year ("Culled-24", as Search looks for it) and today goes in as the
     ''' day culled; saving then takes her out of the active herd.
@@ -140,11 +159,6 @@ Partial Public Class Mainpage
             extcow(1) = Format(Date.Today, "MMM dd yyyy")
             putextracowdata()
         End If
-    End Sub
-
-    Private Sub Csirtxbx_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Csirtxbx.MouseClick
-        pick = ""
-        showpick(Sirelst)
     End Sub
 
     ''' <summary>
@@ -177,85 +191,11 @@ Partial Public Class Mainpage
         showpick(Sirelst)
     End Sub
 
-    Private Sub Cmothertxbx_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Cmothertxbx.MouseClick
-        showpick(Cmothlst)
-    End Sub
-
-    Private Sub Cmothlst_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Cmothlst.SelectedIndexChanged
-        takepick(Cmothlst, Cmothertxbx)
-    End Sub
-
-    Private Sub Cdispostxbx_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Cdispostxbx.MouseClick
-        showpick(Cdisposlist)
-    End Sub
-
-    Private Sub Cdisposlist_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Cdisposlist.SelectedIndexChanged
-        takepick(Cdisposlist, Cdispostxbx)
-    End Sub
-
-    Private Sub Cbagtxbx_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Cbagtxbx.MouseClick
-        showpick(Cbaglst)
-    End Sub
-
-    Private Sub Cbaglst_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Cbaglst.SelectedIndexChanged
-        takepick(Cbaglst, Cbagtxbx)
-    End Sub
-
-    Private Sub Cfeettxbx_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Cfeettxbx.MouseClick
-        showpick(Cfeetlst)
-    End Sub
-
-    Private Sub Cfeetlst_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Cfeetlst.SelectedIndexChanged
-        takepick(Cfeetlst, Cfeettxbx)
-    End Sub
-
     ''' <summary>
     ''' The dam has no list: the box is made ready for her name, which also goes in the tree.
     ''' </summary>
     Private Sub Cdamtxbx_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Cdamtxbx.MouseClick
         Cdamtxbx.SelectAll()
-    End Sub
-
-    Private Sub Cdatetxbx_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Cdatetxbx.MouseClick
-        CowTimePicker.Visible = True
-        CowTimePicker.BringToFront()
-    End Sub
-
-    ''' <summary>
-    ''' A day picked on the open calendar sets the day born ("Mar/5") and the year.
-    ''' </summary>
-    Private Sub CowTimePicker_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles CowTimePicker.TextChanged
-        If Not CowTimePicker.Visible Then Exit Sub
-        setcowdate(CowTimePicker.Value)
-        CowTimePicker.Visible = False
-    End Sub
-
-    Private Sub setcowdate(ByVal day As Date)
-        Cdatetxbx.Text = Format(day, "MMM") & "/" & day.Day
-        Cyeartxbx.Text = day.Year.ToString
-    End Sub
-
-    ''' <summary>
-    ''' The day born moves a day at a time; with no valid day born it starts from today.
-    ''' </summary>
-    Private Sub movecowdate(ByVal days As Integer)
-        If IsDate(cow(3) & "/" & cow(2)) Then setcowdate(CDate(cow(3) & "/" & cow(2)).AddDays(days)) Else setcowdate(Date.Today)
-    End Sub
-
-    Private Sub Cdaypluslbl_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Cdaypluslbl.Click
-        movecowdate(1)
-    End Sub
-
-    Private Sub dayminuslbl_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles dayminuslbl.Click
-        movecowdate(-1)
-    End Sub
-
-    Private Sub cyrpluslbl_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cyrpluslbl.Click
-        If Val(Cyeartxbx.Text) < 1950 Then Cyeartxbx.Text = Date.Today.Year.ToString Else Cyeartxbx.Text = CStr(Val(Cyeartxbx.Text) + 1)
-    End Sub
-
-    Private Sub Cyrminulbl_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Cyrminulbl.Click
-        If Val(Cyeartxbx.Text) < 1950 Then Cyeartxbx.Text = Date.Today.Year.ToString Else Cyeartxbx.Text = CStr(Val(Cyeartxbx.Text) - 1)
     End Sub
 
     ''' <summary>
@@ -437,14 +377,6 @@ Partial Public Class Mainpage
     ''' </summary>
     Private Sub Ncyrbrntxbx_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Ncyrbrntxbx.TextChanged
         If Ncyrbrntxbx.Text <> "" And Not IsNumeric(Ncyrbrntxbx.Text) Then Ncyrbrntxbx.Text = Mid(Ncyrbrntxbx.Text, 1, Len(Ncyrbrntxbx.Text) - 1)
-    End Sub
-
-    Private Sub NCpluslbl_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles NCpluslbl.Click
-        If Val(Ncyrbrntxbx.Text) < 1950 Then Ncyrbrntxbx.Text = CStr(Date.Today.Year) Else Ncyrbrntxbx.Text = CStr(Val(Ncyrbrntxbx.Text) + 1)
-    End Sub
-
-    Private Sub NCminuslbl_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles NCminuslbl.Click
-        If Val(Ncyrbrntxbx.Text) < 1950 Then Ncyrbrntxbx.Text = CStr(Date.Today.Year) Else Ncyrbrntxbx.Text = CStr(Val(Ncyrbrntxbx.Text) - 1)
     End Sub
 
     ''' <summary>
