@@ -361,11 +361,8 @@ Partial Public Class Mainpage
             herdnumber = savenumber
             Exit Sub
         End If
-        treesearch = "on"
         clearpages()
         getcow()
-        treesearch = "off"
-        getphoto()
         CowIDtxbx.Text = Cowname
         Treeinfogrd.Rows.Add(1)
         Treeinfogrd.Item(0, Treeinfogrd.Rows.Count - 1).Value = Cowname
