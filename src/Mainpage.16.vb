@@ -361,15 +361,13 @@ Partial Public Class Mainpage
             herdnumber = savenumber
             Exit Sub
         End If
-        treesearch = "on"
         clearpages()
         getcow()
-        treesearch = "off"
-        getphoto()
         CowIDtxbx.Text = Cowname
         Treeinfogrd.Rows.Add(1)
         Treeinfogrd.Item(0, Treeinfogrd.Rows.Count - 1).Value = Cowname
         Getgridinfo()
+        Treeinfogrd.Visible = True
         TreePanel.Visible = True
         TreePanel.BringToFront()
     End Sub
@@ -552,30 +550,11 @@ Partial Public Class Mainpage
     End Sub
 
     ''' <summary>
-    ''' Accounts.kd holds the CLIA account and premises numbers of the four herds, as CLIA writes it.
+    ''' Accounts.kd holds the CLIA account and premises numbers of the four herds; it is read as the
+    ''' CLIA tool button reads it.
     ''' </summary>
     Private Sub getaccounts()
-        Dim s() As String
-        Try
-            If My.Computer.FileSystem.FileExists(My.Settings.UserDir & "\" & My.Settings.Herdone & "\Accounts.kd") Then
-                filenum = FreeFile()
-                FileOpen(filenum, My.Settings.UserDir & "\" & My.Settings.Herdone & "\Accounts.kd", OpenMode.Input)
-                Input(filenum, temp1)
-                FileClose(filenum)
-                s = Strings.Split(temp1, Chr(174))
-                My.Settings.CLIAaccount = s(0)
-                My.Settings.Premises = s(1)
-                My.Settings.CLIAaccount2 = s(2)
-                My.Settings.Premises2 = s(3)
-                My.Settings.CLIAaccount3 = s(4)
-                My.Settings.Premises3 = s(5)
-                My.Settings.CLIAaccount4 = s(6)
-                My.Settings.Premises4 = s(7)
-                My.Settings.Save()
-            End If
-        Catch ex As Exception
-            FileClose()
-        End Try
+        ToolStripCLIA_Click(ToolStripCLIA, EventArgs.Empty)
     End Sub
 
     Private Sub saveaccounts()
@@ -776,7 +755,6 @@ Partial Public Class Mainpage
         If early <> Date.MaxValue Then Treeinfogrd.Item(6, row).Value = Format(early, "MMM") & "/" & early.Day
         If late <> Date.MinValue Then Treeinfogrd.Item(7, row).Value = Format(late, "MMM") & "/" & late.Day
         Treeinfogrd.Item(8, row).Value = cow(24)
-        Treeinfogrd.Visible = True
     End Sub
 
     ''' <summary>
