@@ -88,6 +88,7 @@ Partial Public Class Grazing
         ToRadioButton.Checked = False
         FromRadioButton.Checked = False
         FarmTagRadioButton.Checked = True
+        outdate = DateTimePicker1.Value.Date
 
 
     End Sub
