@@ -1,0 +1,106 @@
+Imports WindowsApplication1.My
+
+Public Class GrazingTests
+    Inherits HerdTest
+
+    Private herd As String
+
+    ''' <summary>A herd with the pastures North and South in its list, and Grazing open on 2024.</summary>
+    Private Function OpenGrazing() As WindowsApplication1.Grazing
+        herd = MakeHerd()
+        ' Lists\Pasture.kd as the Lists form saves it: 21 names of 10 characters.
+        File.WriteAllText(Path.Combine(herd, "Lists", "Pasture.kd"), ("North".PadRight(10) & "South").PadRight(210))
+        Dim g = MyProject.Forms.Grazing
+        g.Show()
+        Application.DoEvents()
+        g.pastyrtxbx.Text = "2024"
+        Messages.Clear()
+        Return g
+    End Function
+
+    Private Shared Sub Pick(ByVal g As WindowsApplication1.Grazing, ByVal which As RadioButton, ByVal pasture As String)
+        which.Checked = True
+        g.PstMvelstbx.SelectedIndex = -1
+        g.PstMvelstbx.SelectedItem = pasture
+    End Sub
+
+    Private Shared Sub AddByTag(ByVal g As WindowsApplication1.Grazing, ByVal tag As String)
+        Raise(g.AdditionsToolStripMenuItem, "Click")
+        g.Addtagtxbx.Text = tag
+        Raise(g.Button1, "Click")
+    End Sub
+
+    <Fact>
+    Public Sub Additions_by_tag_and_RFID_are_moved_and_a_deleted_move_leaves_the_pasture_file()
+        Dim g = OpenGrazing()
+        AddByTag(g, "A7")
+        g.RFIDRadioButton.Checked = True
+        g.AddRFIDtxbx.Text = "124000123456789"
+        Raise(g.Button1, "Click")
+        Assert.Equal({"A7", "124000123456789"}, g.Pastlist_From.Items.Cast(Of String)())
+
+        Pick(g, g.ToRadioButton, "North")
+        Raise(g.Selct_all_btn, "Click")
+        Raise(g.Applybtn, "Click")
+        Raise(g.Savebtn, "Click")
+        Raise(g.Deletebtn, "Click")
+        g.Pastlist_to.SelectedItem = "A7"
+
+        Assert.Equal({"124000123456789"}, g.Pastlist_to.Items.Cast(Of String)())
+        Assert.Empty(g.Pastlist_From.Items)
+        Assert.Equal("""North"",""124000123456789""", File.ReadAllText(Path.Combine(herd, "Grazing", "2024.gps")).Trim())
+    End Sub
+
+    <Fact>
+    Public Sub Days_grazed_and_rested_are_counted_to_the_move_date_and_added_to_the_earlier_ones()
+        Dim g = OpenGrazing()
+        ' North grazed since 20 Feb 2024 (its earlier spell: 30 days); South rested since 15 Dec 2023.
+        g.DGVlst(1, 0).Value = "2024-02-20"
+        g.DGVlst(2, 0).Value = "30"
+        g.DGVlst(4, 1).Value = "2023-12-15"
+        Pick(g, g.FromRadioButton, "North")
+        AddByTag(g, "11")
+        Pick(g, g.ToRadioButton, "South")
+        g.DateTimePicker1.Value = #3/5/2024#
+        g.Pastlist_From.SelectedIndex = 0
+        Raise(g.Applybtn, "Click")
+        Raise(g.Savebtn, "Click")
+
+        ' 20 Feb to 5 Mar in a leap year: 9 + 5 = 14. 15 Dec to 5 Mar: 16 + 31 + 29 + 5 = 81.
+        Assert.Equal("30 14", g.DGVlst(2, 0).Value)
+        Assert.Equal("81", g.DGVlst(3, 1).Value)
+        Assert.Equal("2024-03-05", g.DGVlst(4, 0).Value)
+        Assert.Equal("2024-03-05", g.DGVlst(1, 1).Value)
+        Dim saved = File.ReadAllText(Path.Combine(herd, "Grazing", "2024.gpg"))
+        Assert.Contains("""North"",""2024-02-20"",""30 14"","""",""2024-03-05""", saved)
+        Assert.Contains("""South"",""2024-03-05"","""",""81""", saved)
+    End Sub
+
+    <Fact>
+    Public Sub Apply_with_no_cattle_selected_says_so_and_moves_nothing()
+        Dim g = OpenGrazing()
+        AddByTag(g, "11")
+        Pick(g, g.ToRadioButton, "North")
+        Raise(g.Applybtn, "Click")
+
+        Assert.Equal({"No cattle selected---please click the cattle to move in the From list"}, Messages)
+        Assert.Empty(g.Pastlist_to.Items)
+        Assert.Equal("", g.DGVlst(1, 0).Value)
+    End Sub
+
+    <Fact>
+    Public Sub Preview_prints_every_row_of_the_grid()
+        Dim g = OpenGrazing()
+        Dim rows As Object = Nothing
+        OnDialog = Sub(f)
+                       Application.DoEvents()
+                       rows = Field(g, "nRowPos")
+                       f.Close()
+                   End Sub
+        Raise(g.PreveiwToolStripMenuItem, "Click")
+
+        Assert.Equal(2, rows)
+        Assert.Empty(Messages)
+    End Sub
+
+End Class
