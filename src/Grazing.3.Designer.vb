@@ -539,9 +539,9 @@ Partial Class Grazing
         '
         'Column13
         '
-        Me.Column13.HeaderText = "Head"
+        Me.Column13.HeaderText = "Column13"
         Me.Column13.Name = "Column13"
-        Me.Column13.Width = 50
+        Me.Column13.Width = 60
         '
         'Column8
         '

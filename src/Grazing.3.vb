@@ -272,8 +272,8 @@ Partial Public Class Grazing
     End Sub
 
     Private Sub Applybtn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Applybtn.Click
-        ' Moves the picked cattle to the To pasture on the move date: its Date In, the From
-        ' pasture's Date Out and both head counts go in the grid; Save works out the days.
+        ' Moves the picked cattle to the To pasture on the move date: its Date In and where they
+        ' came from, and the From pasture's Date Out, go in the grid; Save works out the days.
         If Pastlist_From.SelectedItems.Count = 0 Then
             playerror()
             MessageBox.Show("No cattle selected---please click the cattle to move in the From list")
@@ -291,11 +291,9 @@ Partial Public Class Grazing
         Next
         grrow = TProw
         DGVlst(1, TProw).Value = Format(outdate, "yyyy-MM-dd")
-        DGVlst(5, TProw).Value = Pastlist_to.Items.Count.ToString
         DGVlst(6, TProw).Value = FromPen
         If FProw <> -1 Then
             DGVlst(4, FProw).Value = Format(outdate, "yyyy-MM-dd")
-            DGVlst(5, FProw).Value = Pastlist_From.Items.Count.ToString
         End If
         Fromcountlbl.Text = Pastlist_From.Items.Count.ToString
         Tocountlbl.Text = Pastlist_to.Items.Count.ToString
@@ -436,6 +434,8 @@ Partial Public Class Grazing
         nRowPos = 0
         nPageNo = 1
         NewPage = True
+        ' Mono's preview leaves its own controller on the document, so printing sets the plain one.
+        PrintGrid.PrintController = New System.Drawing.Printing.StandardPrintController()
         PrintGrid.Print()
     End Sub
 
