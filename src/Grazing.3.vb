@@ -90,7 +90,7 @@ Partial Public Class Grazing
         Pastlist_From.Items.Clear()
         Pastlist_From.Items.AddRange(brdpstcows.ToArray)
         Fromcountlbl.Text = Pastlist_From.Items.Count.ToString
-        FromPen = "P"
+        FromPen = breedpstlst.Text
         FProw = -1
     End Sub
 

@@ -7,7 +7,8 @@ Public Class GrazingTests
 
     ''' <summary>A herd with the pastures North and South in its list, and Grazing open on 2024.</summary>
     Private Function OpenGrazing() As WindowsApplication1.Grazing
-        herd = MakeHerd()
+        herd = Path.Combine(UserDir, "Herdbook")
+        If Not Directory.Exists(herd) Then MakeHerd()
         ' Lists\Pasture.kd as the Lists form saves it: 21 names of 10 characters.
         File.WriteAllText(Path.Combine(herd, "Lists", "Pasture.kd"), ("North".PadRight(10) & "South").PadRight(210))
         Dim g = MyProject.Forms.Grazing
@@ -28,6 +29,38 @@ Public Class GrazingTests
         Raise(g.AdditionsToolStripMenuItem, "Click")
         g.Addtagtxbx.Text = tag
         Raise(g.Button1, "Click")
+    End Sub
+
+    <Fact>
+    Public Sub Cows_moved_from_the_herd_and_on_between_pastures_show_again_with_their_days_grazed()
+        MakeHerd()
+        OpenMainpage()
+        AddCow("DAISY", "11", 2018)
+        AddCow("BELLE", "12", 2019)
+        AddCow("ROSE", "13", 2019)
+        Dim g = OpenGrazing()
+        Raise(g.AllCowsToolStripMenuItem, "Click")
+        Assert.Equal({"DAISY", "BELLE", "ROSE"}, g.Pastlist_From.Items.Cast(Of String)())
+        Pick(g, g.ToRadioButton, "North")
+        g.DateTimePicker1.Value = #5/1/2024#
+        g.Pastlist_From.SetSelected(0, True)
+        g.Pastlist_From.SetSelected(2, True)
+        Raise(g.Applybtn, "Click")
+        Raise(g.Savebtn, "Click")
+        Pick(g, g.FromRadioButton, "North")
+        Pick(g, g.ToRadioButton, "South")
+        g.DateTimePicker1.Value = #6/10/2024#
+        Raise(g.Selct_all_btn, "Click")
+        Raise(g.Applybtn, "Click")
+        Raise(g.Savebtn, "Click")
+        g.Close()
+
+        g = OpenGrazing()
+        Pick(g, g.ToRadioButton, "South")
+        Assert.Equal({"North", "2024-05-01", "40", "", "2024-06-10", "", "H"}, Enumerable.Range(0, 7).Select(Function(c) g.DGVlst(c, 0).Value))
+        Assert.Equal({"South", "2024-06-10", "", "", "", "", "North"}, Enumerable.Range(0, 7).Select(Function(c) g.DGVlst(c, 1).Value))
+        Assert.Equal({"DAISY", "ROSE"}, g.Pastlist_to.Items.Cast(Of String)().OrderBy(Function(c) c))
+        Assert.Empty(Messages)
     End Sub
 
     <Fact>
