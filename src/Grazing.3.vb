@@ -5,7 +5,8 @@ Partial Public Class Grazing
 
     Private Sub Get_pastnames()
         ' Pasture names from Lists\Pasture.kd, 21 fields of 10 characters read as
-        ' FromSentToPasture reads them; each name gets a grid row with empty cells.
+        ' FromSentToPasture reads them, the list's Culled entry left out; each name gets a grid
+        ' row with empty cells.
         PstMvelstbx.Items.Clear()
         DGVlst.Rows.Clear()
         pst = 0
@@ -18,7 +19,7 @@ Partial Public Class Grazing
                     FileGet(filenum, temp, x * 10 + 1)
                     If temp = Nothing Then temp = "none"
                     If temp.Trim = "none" Then Exit For
-                    If temp.Trim <> "" And temp.Trim <> "culled" Then
+                    If temp.Trim <> "" And LCase(temp.Trim) <> "culled" Then
                         PastureName(pst) = temp.Trim
                         PstMvelstbx.Items.Add(PastureName(pst))
                         grrow = DGVlst.Rows.Add(PastureName(pst))

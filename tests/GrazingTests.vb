@@ -5,12 +5,23 @@ Public Class GrazingTests
 
     Private herd As String
 
-    ''' <summary>A herd with the pastures North and South in its list, and Grazing open on 2024.</summary>
+    ''' <summary>A herd with the pastures North and South named in Edit Lists, and Grazing open on 2024.</summary>
     Private Function OpenGrazing() As WindowsApplication1.Grazing
         herd = Path.Combine(UserDir, "Herdbook")
         If Not Directory.Exists(herd) Then MakeHerd()
-        ' Lists\Pasture.kd as the Lists form saves it: 21 names of 10 characters.
-        File.WriteAllText(Path.Combine(herd, "Lists", "Pasture.kd"), ("North".PadRight(10) & "South").PadRight(210))
+        If Not File.Exists(Path.Combine(herd, "Lists", "Pasture.kd")) Then
+            Raise(OpenMainpage().ToolStripEditlistsbtn, "Click")
+            Dim lists = MyProject.Forms.Lists
+            lists.Listoflistlst.SelectedIndex = 14
+            For Each name In {"North", "South"}
+                lists.Listlst.SelectedItem = "none"
+                lists.entrytxbx.Text = name
+                Raise(lists.Replacebtn, "Click")
+            Next
+            Raise(lists.Setlistbtn, "Click")
+            Raise(lists.Savebtn, "Click")
+            lists.Close()
+        End If
         Dim g = MyProject.Forms.Grazing
         g.Show()
         Application.DoEvents()
