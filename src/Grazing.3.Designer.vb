@@ -697,6 +697,7 @@ Partial Class Grazing
         Me.Helptxt.Name = "Helptxt"
         Me.Helptxt.Size = New System.Drawing.Size(680, 580)
         Me.Helptxt.TabIndex = 49
+        Me.Helptxt.Text = "Load Cows or Additions fill the From list; From or To, then a pasture, picks the ends of a move. Pick cattle in the From list (or Select All), set the date, Apply, then Save: the grid keeps each pasture's dates and days grazed and rested. Clicking an animal in the To list moves it back; Delete, then an animal, removes it. Double-click to close."
         Me.ToolTip1.SetToolTip(Me.yrtxbx, "Year the yearlings were born, or year of the breeding pastures")
         Me.ToolTip1.SetToolTip(Me.pastyrtxbx, "Grazing year")
         Me.ToolTip1.SetToolTip(Me.Searchlbl, "Find the pasture an animal is in")
