@@ -10,3 +10,9 @@ fi
 "$here/stubs/printer.sh" >/dev/null 2>&1
 export MONO_IOMAP=all
 export ALSA_CONFIG_PATH="$here/stubs/alsa-null.conf"
+# The CD tray's winmm.dll: stubs/winmm.c built into stubs/bin/libwinmm.so, found by Mono here.
+if [ ! -e "$here/stubs/bin/libwinmm.so" ] || [ "$here/stubs/winmm.c" -nt "$here/stubs/bin/libwinmm.so" ]; then
+    command -v gcc >/dev/null || { [ "$(id -u)" = 0 ] || sudo=sudo; ${sudo:-} apt-get install -y -qq gcc >/dev/null; }
+    mkdir -p "$here/stubs/bin" && gcc -shared -fPIC -o "$here/stubs/bin/libwinmm.so" "$here/stubs/winmm.c"
+fi
+export LD_LIBRARY_PATH="$here/stubs/bin${LD_LIBRARY_PATH:+:$LD_LIBRARY_PATH}"
