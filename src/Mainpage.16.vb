@@ -804,7 +804,7 @@ Partial Public Class Mainpage
     End Sub
 
     ''' <summary>
-    ''' Copies the backup in BackupFolder over Custdir\Herdbook once the user agrees (tempnum1 6 is
+    ''' Copies the backup in BackupFolder over UserDir\Herdbook once the user agrees (tempnum1 6 is
     ''' an answer already given). temp "not set" tells the caller it was not done.
     ''' </summary>
     Private Sub restoreherds()
@@ -820,7 +820,7 @@ Partial Public Class Mainpage
         Try
             restoringherds = True
             FileClose()
-            My.Computer.FileSystem.CopyDirectory(BackupFolder, Custdir & "\Herdbook", True)
+            My.Computer.FileSystem.CopyDirectory(BackupFolder, My.Settings.UserDir & "\Herdbook", True)
             restorok = True
             refcwlst = True
             incow = "" : calvesin = ""
