@@ -5,11 +5,11 @@ Partial Public Class Mainpage
 
 #Region "Herd Notes"
     ''' <summary>
-    ''' The notebook keeps one file a year, NoteBook\YEAR.rtf in the Herdbook folder (Dir makes the
-    ''' NoteBook folder with the first herd).
+    ''' The notebook keeps one text file a year, NoteBook\YEAR.txt in the Herdbook folder (Dir
+    ''' makes the NoteBook folder with the first herd).
     ''' </summary>
     Private Function notesfile(ByVal year As String) As String
-        Return My.Settings.UserDir & "\Herdbook\NoteBook\" & year & ".rtf"
+        Return My.Settings.UserDir & "\Herdbook\NoteBook\" & year & ".txt"
     End Function
 
     Private Sub Notetoolstrbtn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Notetoolstrbtn.Click
@@ -20,7 +20,7 @@ Partial Public Class Mainpage
         End If
         My.Computer.FileSystem.CreateDirectory(My.Settings.UserDir & "\Herdbook\NoteBook")
         Notesyrlst.Items.Clear()
-        For Each f As String In My.Computer.FileSystem.GetFiles(My.Settings.UserDir & "\Herdbook\NoteBook", FileIO.SearchOption.SearchTopLevelOnly, "*.rtf")
+        For Each f As String In My.Computer.FileSystem.GetFiles(My.Settings.UserDir & "\Herdbook\NoteBook", FileIO.SearchOption.SearchTopLevelOnly, "*.txt")
             Notesyrlst.Items.Add(System.IO.Path.GetFileNameWithoutExtension(f))
         Next
         getnotes(CStr(Date.Today.Year))
@@ -32,7 +32,7 @@ Partial Public Class Mainpage
     Private Sub getnotes(ByVal year As String)
         Notesyrtxbx.Text = year
         If My.Computer.FileSystem.FileExists(notesfile(year)) Then
-            NotesMaintxbx.LoadFile(notesfile(year), RichTextBoxStreamType.RichText)
+            NotesMaintxbx.LoadFile(notesfile(year), RichTextBoxStreamType.PlainText)
         Else
             NotesMaintxbx.Clear()
         End If
@@ -44,7 +44,7 @@ Partial Public Class Mainpage
             MessageBox.Show("Enter the Year in the yellow box before saving")
             Exit Sub
         End If
-        NotesMaintxbx.SaveFile(notesfile(Notesyear), RichTextBoxStreamType.RichText)
+        NotesMaintxbx.SaveFile(notesfile(Notesyear), RichTextBoxStreamType.PlainText)
         If Not Notesyrlst.Items.Contains(Notesyear) Then Notesyrlst.Items.Add(Notesyear)
         Noteschanged = "no"
         Notessavedlbl.Visible = True
@@ -141,6 +141,7 @@ Partial Public Class Mainpage
         If at < 0 Then
             notfoundlbl.Visible = True
         Else
+            NotesMaintxbx.Select(at, TextBox1.Text.Length)
             NotesMaintxbx.Focus()
             NotesMaintxbx.ScrollToCaret()
         End If

@@ -260,10 +260,10 @@ Partial Public Class Mainpage
     Private rfidbgsz As String
     ''' <summary>
     ''' Win32 MCI entry point, bound through its ANSI alias, so command strings are converted to the
-    ''' system code page before the call. The reply buffer must hold at least uReturnLength
-    ''' characters; pass Nothing and 0 when no reply is wanted. A return of zero means success, and
-    ''' any other value is an MCI error code.
+    ''' system code page before the call. The reply goes as a plain ANSI pointer, so Nothing passes a
+    ''' null pointer (Mono cannot pass Nothing by reference) and no reply comes back in it; pass
+    ''' Nothing and 0. A return of zero means success, and any other value is an MCI error code.
     ''' </summary>
-    Private Declare Function mciSendString Lib "winmm.dll" Alias "mciSendStringA" (ByVal lpstrCommand As String, ByVal lpstrReturnString As String, ByVal uReturnLength As Integer, ByVal hwndCallback As Integer) As Integer
+    Private Declare Function mciSendString Lib "winmm.dll" Alias "mciSendStringA" (ByVal lpstrCommand As String, <Runtime.InteropServices.MarshalAs(Runtime.InteropServices.UnmanagedType.LPStr)> ByVal lpstrReturnString As String, ByVal uReturnLength As Integer, ByVal hwndCallback As Integer) As Integer
 
 End Class
