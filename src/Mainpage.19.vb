@@ -25,6 +25,10 @@ Partial Public Class Mainpage
         Next
         getnotes(CStr(Date.Today.Year))
         NotesPanel1.Visible = True
+        ' The panel already stands first among the form's controls; under Mono its window, made
+        ' when it first shows, stays behind the others until the order changes, so it goes back
+        ' first and then to the front.
+        NotesPanel1.SendToBack()
         NotesPanel1.BringToFront()
         NotesMaintxbx.Focus()
     End Sub
@@ -200,14 +204,17 @@ Partial Public Class Mainpage
     End Sub
 
     ''' <summary>
-    ''' The first page is headed with the owner's name and the year; each line wraps within the
-    ''' margins, and the lines go on from page to page.
+    ''' Each page is numbered, the first headed with the owner's name and the year; each line wraps
+    ''' within the margins, and the lines go on from page to page.
     ''' </summary>
     Private Sub PrintDocument1_PrintPage(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles PrintDocument1.PrintPage
         Dim brush As New SolidBrush(scolor)
         Dim area As Rectangle = e.MarginBounds
         Dim ypos As Single = area.Top
         Dim lineheight As Single
+        ' Without NoClip, Mono prints no text laid out in a rectangle.
+        Dim noclip As New StringFormat(StringFormatFlags.NoClip)
+        e.Graphics.DrawString("Page " & page, Pfont, brush, area.Left, area.Top \ 2)
         If page = 1 Then
             e.Graphics.DrawString(Trim(My.Settings.custfname & " Herd Notes " & Notesyear), Hdfont, brush, area.Left, ypos)
             ypos += Hdfont.GetHeight(e.Graphics) * 2
@@ -215,11 +222,10 @@ Partial Public Class Mainpage
         Do While startline < NTsTbxlines
             lineheight = Math.Max(e.Graphics.MeasureString(PrintLine(startline), Pfont, area.Width).Height, Pfont.GetHeight(e.Graphics))
             If ypos + lineheight > area.Bottom Then Exit Do
-            e.Graphics.DrawString(PrintLine(startline), Pfont, brush, New RectangleF(area.Left, ypos, area.Width, lineheight))
+            e.Graphics.DrawString(PrintLine(startline), Pfont, brush, New RectangleF(area.Left, ypos, area.Width, lineheight), noclip)
             ypos += lineheight
             startline += 1
         Loop
-        e.Graphics.DrawString("Page " & page, Pfont, brush, area.Left, area.Bottom + 10)
         page += 1
         e.HasMorePages = startline < NTsTbxlines
         ' The preview's own Print button prints again from the first page.
@@ -490,11 +496,11 @@ Partial Public Class Mainpage
     ''' Photoy), and the footer under it, all centred.
     ''' </summary>
     Private Sub PhotoPrintDocument_PrintPage(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles PhotoPrintDocument.PrintPage
-        Dim centred As New StringFormat With {.Alignment = StringAlignment.Center}
+        Dim centred As New StringFormat With {.Alignment = StringAlignment.Center, .FormatFlags = StringFormatFlags.NoClip}
         Dim pagewidth As Integer = e.PageBounds.Width - 2 * Photox
         Dim img As Image = Cowphotobx.Image
         e.Graphics.DrawString(headertxtbx.Text, HPhotofont, New SolidBrush(If(HPhotocolor.IsEmpty, Color.Black, HPhotocolor)), New RectangleF(Photox, 40, pagewidth, Photoy - 40), centred)
-        Dim h As Single = e.PageBounds.Height - Photoy - 150
+        Dim h As Single = e.PageBounds.Height - Photoy - 250
         Dim w As Single = h * img.Width / img.Height
         If w > pagewidth Then
             w = pagewidth
