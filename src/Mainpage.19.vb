@@ -270,6 +270,7 @@ Partial Public Class Mainpage
         Oneherdckbx.Visible = restore
         listofherdspnl.Visible = False
         BKuppnl.Visible = True
+        BKuppnl.SendToBack()
         BKuppnl.BringToFront()
     End Sub
 
@@ -282,6 +283,7 @@ Partial Public Class Mainpage
     End Sub
 
     Private Sub BackupSuggestionsToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles BackupSuggestionsToolStripMenuItem.Click
+        backuphelptxtbox.SetBounds(150, 55, 500 * ratioW, 300 * ratioH)
         backuphelptxtbox.Visible = True
         backuphelptxtbox.BringToFront()
     End Sub
@@ -312,10 +314,10 @@ Partial Public Class Mainpage
             BackupFolder = FolderBrowserDialog1.SelectedPath
             If My.Computer.FileSystem.DirectoryExists(BackupFolder & "\Herdbook") Then BackupFolder = BackupFolder & "\Herdbook"
         Else
+            Dim done As Integer = backupcount
             BackupFolder = ""
-            tempnum = backupcount
             Backup()
-            If backupcount = tempnum Then Exit Sub
+            If backupcount = done Then Exit Sub
         End If
         If Not BKuplst.Items.Contains(BackupFolder) Then
             BKuplst.Items.Add(BackupFolder)
