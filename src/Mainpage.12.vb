@@ -320,8 +320,9 @@ Partial Public Class Mainpage
                     Setphotobtn.Visible = False
                     Printphotobtn.Visible = False
                     ' Bitmap.FromFile keeps the file locked until the image is disposed. That is
-                    ' why deleting disposes the image first.
-                    Cowphotobx.Image = System.Drawing.Bitmap.FromFile(Custdir + "\CowPhotos\" + photo)
+                    ' why deleting disposes the image first. The picture library opens the path
+                    ' itself, so under Mono its "\" become the system's separator.
+                    Cowphotobx.Image = System.Drawing.Bitmap.FromFile((Custdir + "\CowPhotos\" + photo).Replace("\"c, IO.Path.DirectorySeparatorChar))
                     photohight = Cowphotobx.Image.Height
                     photowidth = Cowphotobx.Image.Width
                     ' Gives a displayed height of 70 pixels, times ratio when ratio > 0. For

@@ -220,6 +220,7 @@ Public Class MainpageMiscTests
         Assert.True(Messages.Contains("Photo copied and sent to Cow files"), String.Join(" | ", Messages))
         Assert.True(File.Exists(Path.Combine(UserDir, "Herdbook", "CowPhotos", "BESS.JPG")))
         LoadCow("BESS")
+        Assert.DoesNotContain(Messages, Function(m) m.StartsWith("Error getting cow's photo"))
         Assert.Equal(300, main.Cowphotobx.Image.Width)
         Raise(main.Cowphotobx, "Click")
         Assert.True(main.Printphotobtn.Visible)
