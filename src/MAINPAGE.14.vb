@@ -70,6 +70,8 @@ Partial Public Class Mainpage
     Private Sub photoprintbtn_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles photoprintbtn.Click
         ' The page counter restarts at 1 for each print run.
         page = 1
+        ' Mono's print preview leaves its own controller on the document, which prints nothing.
+        PhotoPrintDocument.PrintController = New StandardPrintController
         PhotoPrintDocument.Print()
     End Sub
 

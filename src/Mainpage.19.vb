@@ -190,6 +190,8 @@ Partial Public Class Mainpage
 
     Private Sub NotesPrintToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles NotesPrintToolStripMenuItem.Click
         notesprintlines()
+        ' Mono's print preview leaves its own controller on the document, which prints nothing.
+        PrintDocument1.PrintController = New StandardPrintController
         If PrintDialog1.ShowDialog() = DialogResult.OK Then PrintDocument1.Print()
     End Sub
 

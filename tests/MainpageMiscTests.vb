@@ -226,6 +226,9 @@ Public Class MainpageMiscTests
         Assert.True(main.Printphotobtn.Visible)
         main.headertxtbx.Text = "Bess 2019"
         Assert.True(PagesOf(main.PhotoPrintDocument, Sub() Raise(main.Printphotobtn, "Click")) > 0)
+        ' Print Page after the preview goes to the printer, not to the preview again.
+        Assert.Equal(1, PagesOf(main.PhotoPrintDocument, Sub() Raise(main.photoprintbtn, "Click")))
+        Assert.IsType(Of StandardPrintController)(main.PhotoPrintDocument.PrintController)
         ' The page drawn holds the red photo in its middle.
         Dim preview As New PreviewPrintController
         main.PhotoPrintDocument.PrintController = preview
