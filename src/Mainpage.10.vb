@@ -189,13 +189,14 @@ Partial Public Class Mainpage
                 If temp.Contains(":\") Or temp.Contains(":/") Or temp.StartsWith("/") Then
                     ' GetDirectories returns full paths and Contains matches them exactly and
                     ' case-sensitively, so the folder must be named "Herdbook" exactly and the
-                    ' path must have no trailing separator.
-                    If My.Computer.FileSystem.GetDirectories(temp).Contains(temp & "\Herdbook") Then
+                    ' path must have no trailing separator. Path.Combine joins with the
+                    ' separator the system hands back.
+                    If My.Computer.FileSystem.GetDirectories(temp).Contains(IO.Path.Combine(temp, "Herdbook")) Then
                         My.Settings.UserDir = temp.Trim
                         Custdir = temp.Trim
                         ' dodir becomes "yes" only when both Herdbook and Herdbook\HerdFiles
                         ' exist; that is what stops findcustdir from climbing further.
-                        If My.Computer.FileSystem.GetDirectories(Custdir & "\Herdbook").Contains(Custdir & "\Herdbook\HerdFiles") Then
+                        If My.Computer.FileSystem.GetDirectories(IO.Path.Combine(Custdir, "Herdbook")).Contains(IO.Path.Combine(Custdir, "Herdbook", "HerdFiles")) Then
                             Custdir = My.Settings.UserDir & "\Herdbook"
                             My.Settings.Save()
                             dodir = "yes"

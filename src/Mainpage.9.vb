@@ -290,6 +290,7 @@ Partial Public Class Mainpage
         incow = Nothing
 
         Try
+            testmessage = ""
             testherd()
             If Not testmessage = "" Then MessageBox.Show(testmessage)
             ' This must match the text testherd puts in testmessage word for word, or the CD

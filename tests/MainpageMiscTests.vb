@@ -240,6 +240,17 @@ Public Class MainpageMiscTests
         Assert.False(main.Printphotobtn.Visible)
     End Sub
 
+    ''' <summary>Back from the test herd, the herd folder saved beside the program is found.</summary>
+    <Fact>
+    Public Sub The_herd_folder_saved_beside_the_program_is_found_again()
+        MakeHerd()
+        Dim saved = Directory.CreateDirectory(Path.Combine(Directory.GetCurrentDirectory(), "..", "..", "LRMRYY7"))
+        File.WriteAllText(Path.Combine(saved.FullName, "Custdir.kd"), UserDir.PadRight(300))
+        Dim main = OpenMainpage()
+        CallPrivate(main, "findcustdir")
+        Assert.Equal("yes", Field(main, "dodir"))
+    End Sub
+
     <Fact>
     Public Sub Test_herd_with_none_to_be_found_says_so_after_the_CD_tray_call()
         MakeHerd()
