@@ -272,7 +272,6 @@ Partial Public Class Mainpage
         Oneherdckbx.Visible = restore
         listofherdspnl.Visible = False
         BKuppnl.Visible = True
-        BKuppnl.SendToBack()
         BKuppnl.BringToFront()
     End Sub
 
