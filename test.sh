@@ -13,10 +13,8 @@ runner=$(dotnet nuget locals global-packages -l | sed 's/^global-packages: //')/
 # Settings of their own (Mono keeps user.config under XDG_DATA_HOME), apart from other runs.
 XDG_DATA_HOME=$(mktemp -d) mono "$runner" tests/bin/Debug/net48/HerdBooks.Tests.dll -noshadow "$@" | tee "$log"
 summary=$(grep -E "Total: [0-9]+" "$log" | tail -n 1)
-total=$(echo "$summary" | sed -E 's/.*Total: ([0-9]+).*/\1/')
-errors=$(echo "$summary" | sed -E 's/.*Errors: ([0-9]+).*/\1/')
-failed=$(echo "$summary" | sed -E 's/.*Failed: ([0-9]+).*/\1/')
-skipped=$(echo "$summary" | sed -E 's/.*Skipped: ([0-9]+).*/\1/')
-if [ -z "$summary" ]; then total=0; errors=1; failed=0; skipped=0; fi
+count() { echo "$summary" | grep -oE "$1: [0-9]+" | grep -oE "[0-9]+" || echo 0; }
+total=$(count Total); errors=$(count Errors); failed=$(count Failed); skipped=$(count Skipped)
+if [ -z "$summary" ]; then errors=1; fi
 echo "$((total - failed - errors - skipped)) passed, $((failed + errors)) failed"
 [ $((failed + errors)) = 0 ]
