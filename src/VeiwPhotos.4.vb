@@ -12,7 +12,7 @@ Partial Public Class VeiwPhotos
             If photo <> "photo" Then
                 If My.Computer.FileSystem.FileExists(Custdir & "\CowPhotos\" & photo) = True Then
 
-                    PBX.Image = Image.FromFile((Custdir & "\CowPhotos\" & photo).Replace("\", "/"))
+                    PBX.Image = Image.FromFile((Custdir & "\CowPhotos\" & photo).Replace("\"c, IO.Path.DirectorySeparatorChar))
                     photohight = PBX.Image.Height
                     photowidth = PBX.Image.Width
                     ' Scales the photo to about 180 px high, adjusted by ratio. The floor of 1.0
@@ -241,7 +241,7 @@ Partial Public Class VeiwPhotos
             Cowphotobx.Width = 450
             Cowphotobx.Height = 350
             If edit = True Then
-                originalImage = Image.FromFile((Custdir & "\CowPhotos\" & phtname).Replace("\", "/"))
+                originalImage = Image.FromFile((Custdir & "\CowPhotos\" & phtname).Replace("\"c, IO.Path.DirectorySeparatorChar))
             Else
                 originalImage = Image.FromFile(PhotoFileDialog.FileName)
             End If
@@ -312,7 +312,7 @@ Partial Public Class VeiwPhotos
         End Try
 
         If My.Computer.FileSystem.FileExists(Custdir & "\CowPhotos\" & phtname) Then
-            Cowphotobx.Image = Image.FromFile((Custdir & "\CowPhotos\" & phtname).Replace("\", "/"))
+            Cowphotobx.Image = Image.FromFile((Custdir & "\CowPhotos\" & phtname).Replace("\"c, IO.Path.DirectorySeparatorChar))
             tempnum = Cowphotobx.Image.Width * Cowphotobx.Image.Height
             Cowphotobx.SizeMode = PictureBoxSizeMode.StretchImage
             sizephoto()
@@ -356,7 +356,7 @@ Partial Public Class VeiwPhotos
                 Exit Sub
             End If
             stfilename = temp
-            currentImage.Save((Custdir & "\CowPhotos\" & stfilename).Replace("\", "/"), System.Drawing.Imaging.ImageFormat.Jpeg)
+            currentImage.Save((Custdir & "\CowPhotos\" & stfilename).Replace("\"c, IO.Path.DirectorySeparatorChar), System.Drawing.Imaging.ImageFormat.Jpeg)
             playclick()
             MessageBox.Show("Photo saved--click Non herd to veiw.--use cowlist to find")
             addphotobox.Visible = False
@@ -388,7 +388,7 @@ Partial Public Class VeiwPhotos
     Private Sub save_editphoto()
         Try
             If My.Computer.FileSystem.FileExists(Custdir & "\CowPhotos\pictemp.JPG") Then My.Computer.FileSystem.DeleteFile(Custdir & "\CowPhotos\pictemp.JPG")
-            currentImage.Save((Custdir & "\CowPhotos\pictemp.JPG").Replace("\", "/"), System.Drawing.Imaging.ImageFormat.Jpeg)
+            currentImage.Save((Custdir & "\CowPhotos\pictemp.JPG").Replace("\"c, IO.Path.DirectorySeparatorChar), System.Drawing.Imaging.ImageFormat.Jpeg)
             ' Image.FromFile keeps its file locked until the image is disposed. Every image that
             ' could come from the photo file is disposed, and the GC is run, before the old file
             ' is deleted and renamed over.

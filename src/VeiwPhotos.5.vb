@@ -248,7 +248,10 @@ Partial Public Class VeiwPhotos
     End Sub
 
     Private Sub prntbtn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles prntbtn.Click
-        If readyprint() Then PrintPhotos.Print()
+        If Not readyprint() Then Exit Sub
+        ' Mono's preview leaves its own controller on the document, so printing sets the plain one.
+        PrintPhotos.PrintController = New System.Drawing.Printing.StandardPrintController()
+        PrintPhotos.Print()
     End Sub
 
     Private Sub PrintPreviewPhotos_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles PrintPreviewPhotos.Load
@@ -270,7 +273,7 @@ Partial Public Class VeiwPhotos
         For n As Integer = 0 To perpage - 1
             If P >= prntnum Then Exit For
             prntname(n) = Prntselctlst.Items(P).ToString
-            prntphoto(n) = Image.FromFile((Custdir & "\CowPhotos\" & prntname(n) & ".JPG").Replace("\", "/"))
+            prntphoto(n) = Image.FromFile((Custdir & "\CowPhotos\" & prntname(n) & ".JPG").Replace("\"c, IO.Path.DirectorySeparatorChar))
             ' The photo keeps its shape within the cell, less a line for the name.
             Dim fit As Double = Math.Min((cellW - 10) / prntphoto(n).Width, (cellH - 25) / prntphoto(n).Height)
             Picwidth(n) = CInt(prntphoto(n).Width * fit)

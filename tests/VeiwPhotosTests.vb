@@ -93,20 +93,28 @@ Public Class VeiwPhotosTests
         Assert.Equal(2, vp.Prntselctlst.Items.Count)
         vp.prntphszRb1.Checked = True
         Dim shown As Form = Nothing
+        Dim pages = 0
+        AddHandler vp.PrintPhotos.PrintPage, Sub(d, a) pages += 1
         OnDialog = Sub(f)
+                       Application.DoEvents()
                        shown = f
                        f.DialogResult = DialogResult.Cancel
                    End Sub
         Raise(vp.Prtprevbtn, "Click")
         Assert.IsType(Of PrintPreviewDialog)(shown)
-
-        vp.PrintPhotos.PrintController = New PreviewPrintController()
+        Dim previewed = pages
+        Assert.True(previewed > 0)
+        ' Print sends its one page to the printer, not to the preview again.
         Raise(vp.prntbtn, "Click")
-        Dim pages = CType(vp.PrintPhotos.PrintController, PreviewPrintController).GetPreviewPageInfo()
-        Assert.Equal(1, pages.Length)
+        Assert.IsType(Of StandardPrintController)(vp.PrintPhotos.PrintController)
+        Assert.Equal(previewed + 1, pages)
+
+        Dim preview As New PreviewPrintController
+        vp.PrintPhotos.PrintController = preview
+        vp.PrintPhotos.Print()
         ' Six a page, two across inside inch margins (the page drawn at 100 dots an inch): Bella
         ' (green) fills the first cell's width, Daisy (red and blue) the second's.
-        Dim page = CType(pages(0).Image, Bitmap)
+        Dim page = CType(preview.GetPreviewPageInfo()(0).Image, Bitmap)
         Dim cellW = (page.Width - 200) \ 2
         Assert.True(Near(page.GetPixel(100 + cellW \ 2, 200), Color.Lime), "Bella")
         Assert.True(Near(page.GetPixel(100 + cellW + cellW \ 4, 200), Color.Red), "Daisy's left")
