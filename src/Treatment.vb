@@ -242,8 +242,10 @@ Partial Public Class Treatment
         End If
         getherdsz()
         GetNewtags()
-        MedsDateTimePicker.Text = DateTime.Today.ToString
+        ' Mono's picker reads Text only in its own display format, so the day is set as a value.
+        MedsDateTimePicker.Value = DateTime.Today
         Call gettreatedfiles()
+        Call getmeds()
         loading = False
         ' Set after the load steps, leaving 250 design pixels for the controls around the list.
         Sourcelst.Height = CInt(Me.Height - (250 * ratioH))
