@@ -214,7 +214,8 @@ Partial Public Class Treatment
                 widthadjust = Len(Ftag) * 9
                 MedsGrid.Columns(0).Width = widthadjust
             End If
-            MedsGrid.Width = MedsGrid.Columns.GetColumnsWidth(DataGridViewElementStates.None) + CInt(20 * ratioW)
+            ' Mono's GetColumnsWidth counts no column, so the widths are summed.
+            MedsGrid.Width = MedsGrid.Columns.Cast(Of DataGridViewColumn).Sum(Function(c) c.Width) + CInt(20 * ratioW)
         Catch ex As Exception
             MessageBox.Show("Error applying file to page --Please imform developer" & ex.Message)
         End Try

@@ -295,7 +295,7 @@ Partial Class Treatment
         Me.selectlbl.Name = "selectlbl"
         Me.selectlbl.Size = New System.Drawing.Size(80, 18)
         Me.selectlbl.TabIndex = 3
-        Me.selectlbl.Text = "Select from"
+        Me.selectlbl.Text = "Animals:"
         '
         'sourcecountlbl
         '
@@ -371,21 +371,21 @@ Partial Class Treatment
         '
         Me.Label2.Location = New System.Drawing.Point(10, 628)
         Me.Label2.Name = "Label2"
-        Me.Label2.Size = New System.Drawing.Size(200, 18)
+        Me.Label2.Size = New System.Drawing.Size(210, 18)
         Me.Label2.TabIndex = 12
-        Me.Label2.Text = "Lists close when the pointer leaves them"
+        Me.Label2.Text = "Pick lists close as you leave them"
         '
         'Label10
         '
-        Me.Label10.Location = New System.Drawing.Point(230, 32)
+        Me.Label10.Location = New System.Drawing.Point(210, 32)
         Me.Label10.Name = "Label10"
-        Me.Label10.Size = New System.Drawing.Size(40, 18)
+        Me.Label10.Size = New System.Drawing.Size(60, 18)
         Me.Label10.TabIndex = 13
-        Me.Label10.Text = "Treat"
+        Me.Label10.Text = "Animals to"
         '
         'gridcountlbl
         '
-        Me.gridcountlbl.Location = New System.Drawing.Point(270, 32)
+        Me.gridcountlbl.Location = New System.Drawing.Point(275, 32)
         Me.gridcountlbl.Name = "gridcountlbl"
         Me.gridcountlbl.Size = New System.Drawing.Size(60, 18)
         Me.gridcountlbl.TabIndex = 14
@@ -535,7 +535,7 @@ Partial Class Treatment
         '
         Me.ToPrintlstbx.Items.AddRange(New Object() {"Tag", "Year Born", "CCIA#", "Sex", "Health", "Treatment", "Dose", "Route", "Date", "W/D Days", "Withdrawal Date", "Days Left"})
         Me.ToPrintlstbx.FormattingEnabled = True
-        Me.ToPrintlstbx.Location = New System.Drawing.Point(400, 24)
+        Me.ToPrintlstbx.Location = New System.Drawing.Point(720, 24)
         Me.ToPrintlstbx.Name = "ToPrintlstbx"
         Me.ToPrintlstbx.Size = New System.Drawing.Size(180, 200)
         Me.ToPrintlstbx.TabIndex = 30
@@ -545,7 +545,7 @@ Partial Class Treatment
         '
         Me.CSVlstbx.Items.AddRange(New Object() {"Tag", "Year Born", "CCIA#", "Sex", "Health", "Treatment", "Dose", "Route", "Date", "W/D Days", "Withdrawal Date", "Days Left"})
         Me.CSVlstbx.FormattingEnabled = True
-        Me.CSVlstbx.Location = New System.Drawing.Point(300, 24)
+        Me.CSVlstbx.Location = New System.Drawing.Point(720, 24)
         Me.CSVlstbx.Name = "CSVlstbx"
         Me.CSVlstbx.Size = New System.Drawing.Size(180, 200)
         Me.CSVlstbx.TabIndex = 31
@@ -1254,8 +1254,7 @@ Partial Class Treatment
         '
         'Treatment
         '
-        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
-        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.None
         Me.ClientSize = New System.Drawing.Size(984, 661)
         Me.Controls.Add(Me.Helptxbx)
         Me.Controls.Add(Me.Edpanel)

@@ -554,6 +554,7 @@ Partial Public Class Treatment
         grrow = selctd
         Call calctreatdays()
         Edittyptxbx.Clear()
+        NewMedslstbx.Visible = False
         filleditlist()
     End Sub
 
@@ -870,7 +871,7 @@ Partial Public Class Treatment
             Next
         End If
         If Not My.Computer.FileSystem.DirectoryExists(Treatdir) Then My.Computer.FileSystem.CreateDirectory(Treatdir)
-        My.Computer.FileSystem.WriteAllText(Treatdir() & "\" & temp & ".csv", String.Join(vbNewLine, lines) & vbNewLine, False)
+        File.WriteAllLines(Treatdir() & "\" & temp & ".csv", lines)
         MessageBox.Show("File " & temp & ".csv Saved in " & Treatdir())
         Call playclick()
     End Sub
@@ -904,10 +905,16 @@ Partial Public Class Treatment
             MessageBox.Show("Nothing to print your list is empty")
             Return False
         End If
-        nRowPos = 0
-        nPageNo = 1
         Return True
     End Function
+
+    ''' <summary>
+    ''' Each printing, the preview's own print button too, starts from the first line.
+    ''' </summary>
+    Private Sub PrintGrid_BeginPrint(ByVal sender As Object, ByVal e As PrintEventArgs) Handles PrintGrid.BeginPrint
+        nRowPos = 0
+        nPageNo = 1
+    End Sub
 
     Private Sub PreveiwToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PreveiwToolStripMenuItem.Click
         If Not startprint() Then Exit Sub
@@ -937,16 +944,27 @@ Partial Public Class Treatment
     ''' </summary>
     Private Sub PrintGrid_PrintPage(ByVal sender As Object, ByVal e As PrintPageEventArgs) Handles PrintGrid.PrintPage
         Dim cols As List(Of Integer) = checkedcolumns(ToPrintlstbx)
+        Dim colleft As New List(Of Integer)
         Dim top As Integer = e.MarginBounds.Top
         Dim height As Integer
-        PrintAreaWidth = e.MarginBounds.Width
-        nTotalWidth = PrintAreaWidth \ cols.Count
+        Dim widest As Single
+        ' Mono's printer draws no text laid out in a rectangle, so each column is as wide as its
+        ' widest text, drawn from a point.
+        nTotalWidth = e.MarginBounds.Left
+        For Each c As Integer In cols
+            colleft.Add(nTotalWidth)
+            widest = e.Graphics.MeasureString(MedsGrid.Columns(c).HeaderText, Pfont).Width
+            For Each row As DataGridViewRow In MedsGrid.Rows
+                widest = Math.Max(widest, e.Graphics.MeasureString(CStr(row.Cells(c).Value) & "", Pfont).Width)
+            Next
+            nTotalWidth = nTotalWidth + CInt(widest) + 8
+        Next
         Usertitle = herdslbl.Text & " Treatments  " & Savefilename.Replace(".trt", "") & "   page " & nPageNo
         e.Graphics.DrawString(Usertitle, Hdfont, Brushes.Black, e.MarginBounds.Left, top - 40)
         For c As Integer = 0 To cols.Count - 1
-            e.Graphics.DrawString(MedsGrid.Columns(cols(c)).HeaderText, Pfont, Brushes.Black, New RectangleF(e.MarginBounds.Left + c * nTotalWidth, top, nTotalWidth, Pfont.Height * 2))
+            e.Graphics.DrawString(MedsGrid.Columns(cols(c)).HeaderText, Pfont, Brushes.Black, colleft(c), top)
         Next
-        top = top + Pfont.Height * 2 + 4
+        top = top + Pfont.Height + 6
         Do While nRowPos < MedsGrid.Rows.Count
             height = 1
             For Each c As Integer In cols
@@ -959,7 +977,7 @@ Partial Public Class Treatment
                 Exit Sub
             End If
             For c As Integer = 0 To cols.Count - 1
-                e.Graphics.DrawString(CStr(MedsGrid.Item(cols(c), nRowPos).Value), Pfont, Brushes.Black, New RectangleF(e.MarginBounds.Left + c * nTotalWidth, top, nTotalWidth, height))
+                e.Graphics.DrawString(CStr(MedsGrid.Item(cols(c), nRowPos).Value), Pfont, Brushes.Black, colleft(c), top)
             Next
             top = top + height
             nRowPos = nRowPos + 1
