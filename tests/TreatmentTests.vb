@@ -175,6 +175,7 @@ Public Class TreatmentTests
                    End Sub
         Raise(t.PreveiwToolStripMenuItem, "Click")
         Assert.True(shown)
+        Raise(t.PrintToolStripMenuItem1, "Click")
         Assert.Equal(2, Field(t, "nRowPos"))
     End Sub
 
