@@ -83,14 +83,14 @@ Partial Public Class Grazing
                     temp = New String(" ", 16)
                     FileGet(dirfilenum, temp, line)
                     temp = temp.Trim
-                    ' "#" ends the directory. Exit Sub skips the FromPen, From_lbl and FProw
+                    ' "#" ends the directory. Exit Try goes on to the FromPen, From_lbl and FProw
                     ' settings at the end of this sub.
                     If temp = "#" Then
                         out = "none"
                         ' FileClose with no argument closes every file opened with FileOpen,
                         ' including HBCows.kd.
                         FileClose()
-                        Exit Sub
+                        Exit Try
                     End If
                     cwdir(x) = temp  '16 long numbers and letters format e.g.165    114
                     count = count + 16

@@ -475,7 +475,7 @@ Partial Public Class Grazing
             For x = 0 To DGVlst.Columns.Count - 1
                 Dim w As Single = DGVlst.Columns(x).Width * PrintAreaWidth / nTotalWidth
                 If y = -1 Then temp = DGVlst.Columns(x).HeaderText Else temp = "" & DGVlst(x, y).Value
-                e.Graphics.DrawString(temp, Pfont, SB, New RectangleF(left, top, w, rowheight))
+                e.Graphics.DrawString(temp, Pfont, SB, New RectangleF(left, top, w, rowheight), New StringFormat(StringFormatFlags.NoClip))
                 left = left + w
             Next
             If y >= 0 Then nRowPos = y + 1

@@ -833,7 +833,7 @@ Partial Public Class Mainpage
                         line = count + 1
                         temp = New String(" ", listwidths(n))
                         FileGet(filenum, temp, line)
-                        If temp.Trim <> "" Then entries.Add(temp.Trim)
+                        If temp.Trim <> "" And temp.Trim <> "BODY COLOR" Then entries.Add(temp.Trim)
                         count = count + listwidths(n)
                     Next
                     FileClose(filenum)
@@ -856,13 +856,15 @@ Partial Public Class Mainpage
         Try
             If Not My.Computer.FileSystem.DirectoryExists(Custdir & "\Lists") Then My.Computer.FileSystem.CreateDirectory(Custdir & "\Lists")
             For n As Integer = 1 To 16
-                Dim lst As ListBox = listboxes(n)(0)
+                Dim lst As New List(Of Object)(listboxes(n)(0).Items.Cast(Of Object)())
+                ' bcolor.kd begins with its heading, as lists.vb keeps it.
+                If n = 1 Then lst.Insert(0, "BODY COLOR")
                 filenum = FreeFile()
                 FileOpen(filenum, Custdir & "\Lists\" & listfiles(n), OpenMode.Binary)
                 count = 0
                 For e As Integer = 1 To listentries(n)
                     temp = ""
-                    If e <= lst.Items.Count Then temp = Mid(CStr(lst.Items(e - 1)).Trim, 1, listwidths(n))
+                    If e <= lst.Count Then temp = Mid(CStr(lst(e - 1)).Trim, 1, listwidths(n))
                     temp = temp & New String(" ", listwidths(n) - Len(temp))
                     line = count + 1
                     FilePut(filenum, temp, line)

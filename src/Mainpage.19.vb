@@ -40,6 +40,7 @@ Partial Public Class Mainpage
         Else
             NotesMaintxbx.Clear()
         End If
+        NotesMaintxbx.ClearUndo()
         Noteschanged = "no"
     End Sub
 

@@ -16,6 +16,9 @@ Partial Public Class Mainpage
     Inherits System.Windows.Forms.Form
 
     Private Sub Mainpage_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles Me.Closing
+        ' Mono raises Closing again from the Application.Exit below: the steps run once.
+        Static exiting As Boolean
+        If exiting Then Exit Sub
 
         checkinfochange()
 
@@ -27,7 +30,6 @@ Partial Public Class Mainpage
         If tempnum1 <> 6 Then
             snd.Stream = My.Resources.owl
             snd.Play()
-            snd.Play()
             CloseAllForms()
             tmpl = 1
             ' Play returns at once and the sound plays on another thread. This count to 300000000
@@ -36,6 +38,7 @@ Partial Public Class Mainpage
                 tmpl = tmpl + 1
             Loop
             My.Application.DoEvents()
+            exiting = True
             Application.Exit()
         ElseIf tempnum1 = 6 Then
             ' Closing is cancelled so the backup runs with the program still open.
@@ -233,6 +236,7 @@ Partial Public Class Mainpage
         getlists()
         GetNewtags()
         clearpages()
+        incow = "" : calvesin = ""
         cleartree()
         getherdsz()
         getusername()

@@ -12,9 +12,9 @@ Partial Public Class Mainpage
         If My.Settings.Herdtwo = "none" Then MessageBox.Show("You have no extra herds to Delete", "Delete a Herd") : Exit Sub
         temp = InputBox("To prevent accidental use -- Type in the Name of the Herd you wish to DELETE", "Herd to Delete", "none")
         Dim nux As String, ln As Integer
-        ' FindString matches the first list item that begins with the typed text, ignoring case,
-        ' so -1 means no herd name starts with it.
-        ln = Herdslst.FindString(temp)
+        ' FindStringExact matches the list item that is the whole typed text, ignoring case,
+        ' so -1 means no herd has that name.
+        ln = Herdslst.FindStringExact(temp)
         If ln <> -1 Then
             ' The primary herd is never deleted here, even when typed exactly.
             If My.Settings.Herdone = temp Then MessageBox.Show("Exiting---You cannot delete Herd Books primary files here") : Exit Sub
@@ -295,7 +295,7 @@ Partial Public Class Mainpage
             If Not testmessage = "" Then MessageBox.Show(testmessage)
             ' This must match the text testherd puts in testmessage word for word, or the CD
             ' prompt is skipped.
-            If testmessage = "Cannot find the Herd Books Testherd folder on any drives, Set your CD Drive to not use Auto Run {Start Button>Control Panel>Hardware and Sound>AutoPlay} and insert the latest Herd Books Disk in your CD drive and re-try..Tools>Test Herd -- Testherd must be in your Documents folder for HBks to find it." Then
+            If testmessage = "Cannot find the Herd Books Testherd folder on any drives, Set your CD Drive to not use Auto Run {Start Button>Control Panel>Hardware and Sound>AutoPlay} and insert the latest Herd Books Disk in your CD drive and re-try..Tools>Test Herd--If you have Downloaded the TestHerd from the Website be sure you have right clicked on it and extracted all the contents-check in your Downloads folder" Then
                 tempnum = MessageBox.Show("Click 'OK' when ready to load the Testherd", "TestHerd", MessageBoxButtons.OKCancel)
                 If tempnum = DialogResult.OK Then
                     ' The CD tray is closed whichever button is clicked.

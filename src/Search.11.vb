@@ -321,6 +321,7 @@ Partial Public Class Search
         Next
 
         x = 0
+        PrintDocument1.PrintController = New StandardPrintController()
         PrintDocument1.Print()
         page = 1
         max = 1

@@ -62,6 +62,7 @@ Partial Public Class Search
             toprintline(x) = CStr(CalvePhotolst.Items(x)) & New String(" "c, Math.Max(0, 14 - Len(CalvePhotolst.Items(x)))) 'load array with letgth of string and spaces to equal 14 charaters
         Next x                                                                 'load the next line in the array
         x = 0
+        PrintDocument1.PrintController = New StandardPrintController()
         PrintDocument1.Print()                                              'send document to printer
         'clean the list up
         page = 1

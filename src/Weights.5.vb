@@ -130,7 +130,7 @@ Partial Public Class Weights
             ' A weight of 100 or less, blank or non-numeric, is not written back.
             If Val(Sortedcalf(t, 0)) > 100 Then
 
-                calf(y, 20) = Sortedcalf(t, 0) : calf(y, 22) = Sortedcalf(t, 15) : calf(y, 21) = Sortedcalf(t, 16)
+                calf(y, 20) = Sortedcalf(t, 0) : calf(y, 21) = Sortedcalf(t, 15) : calf(y, 22) = Sortedcalf(t, 16)
                 ' Fields 20 to 22 start at byte 434 of the calf record, after fields 1 to 19.
                 count = 434
                 For x = 20 To 22

@@ -75,6 +75,24 @@ Public Class GrazingTests
     End Sub
 
     <Fact>
+    Public Sub Cows_loaded_from_the_herd_after_a_pasture_was_picked_leave_that_pasture_as_it_was()
+        MakeHerd()
+        OpenMainpage()
+        AddCow("DAISY", "11", 2018)
+        Dim g = OpenGrazing()
+        Pick(g, g.FromRadioButton, "North")
+        Raise(g.AllCowsToolStripMenuItem, "Click")
+        Pick(g, g.ToRadioButton, "South")
+        g.DateTimePicker1.Value = #8/1/2024#
+        Raise(g.Selct_all_btn, "Click")
+        Raise(g.Applybtn, "Click")
+        Raise(g.Savebtn, "Click")
+
+        Assert.Equal({"North", "", "", "", ""}, Enumerable.Range(0, 5).Select(Function(c) g.DGVlst(c, 0).Value))
+        Assert.Equal("""South"",""DAISY""", File.ReadAllText(Path.Combine(herd, "Grazing", "2024.gps")).Trim())
+    End Sub
+
+    <Fact>
     Public Sub Additions_by_tag_and_RFID_are_moved_and_a_deleted_move_leaves_the_pasture_file()
         Dim g = OpenGrazing()
         AddByTag(g, "A7")

@@ -22,11 +22,13 @@ Public Class ListsTests
         Raise(l.Setlistbtn, "Click")
 
         l.Listoflistlst.SelectedIndex = 0
-        Dim colors = Items(l.Listlst)
-        l.Listlst.SelectedIndex = 2
+        Dim colors = Items(main.Cbodycolist)
         l.entrytxbx.Text = "Roan"
+        Raise(l.Addbtn, "Click")
+        l.Listlst.SelectedIndex = 2
+        l.entrytxbx.Text = "Dun"
         Raise(l.Replacebtn, "Click")
-        l.Listlst.SelectedIndex = 1
+        l.Listlst.SelectedIndex = 3
         Raise(l.Deletebtn, "Click")
         Raise(l.Setlistbtn, "Click")
         Raise(l.Savebtn, "Click")
@@ -36,8 +38,9 @@ Public Class ListsTests
         Assert.StartsWith("ZEUS      ", bulls)
         Assert.Equal("ZEUS", main.Sirelst.Items(0))
         Dim expected = colors.ToList()
-        expected(2) = "Roan"
-        expected.RemoveAt(1)
+        expected.Insert(0, "Roan")
+        expected(1) = "Dun"
+        expected.RemoveAt(2)
         Assert.Equal(expected, Items(main.Cbodycolist))
     End Sub
 

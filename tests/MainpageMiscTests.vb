@@ -257,6 +257,41 @@ Public Class MainpageMiscTests
         Dim main = OpenMainpage()
         Raise(main.UseTestHerdforTrialToolStripMenuItem, "Click")
         Assert.True(Messages.Any(Function(m) m.StartsWith("Cannot find the Herd Books Testherd folder on any drives")), String.Join(" | ", Messages))
+        Assert.Contains("Click 'OK' when ready to load the Testherd", Messages)
+    End Sub
+
+    <Fact>
+    Public Sub A_herd_is_deleted_only_when_its_whole_name_is_typed()
+        MakeHerd()
+        Inputs.Enqueue("South")
+        MakeHerd()
+        Dim main = OpenMainpage()
+        Dim south = Path.Combine(UserDir, "Herdbook", "South")
+        Inputs.Enqueue("")
+        Raise(main.DeleteAHerdYouHaveAddedToolStripMenuItem, "Click")
+        Assert.Equal("Exiting---You have no herd of that name try again from start", Messages.Last())
+        Assert.True(Directory.Exists(south))
+        Inputs.Enqueue("South")
+        Raise(main.DeleteAHerdYouHaveAddedToolStripMenuItem, "Click")
+        Assert.False(Directory.Exists(south))
+        Assert.True(File.Exists(Path.Combine(UserDir, "Herdbook", "HerdFiles", "HBCows.kd")))
+    End Sub
+
+    <Fact>
+    Public Sub Closing_asks_once_for_a_backup_Yes_keeps_the_program_open_and_No_closes_it()
+        MakeHerd()
+        Dim main = OpenMainpage()
+        Dim backup = Path.Combine(UserDir, "..", "Backup")
+        SetField(main, "BackupFolder", backup)
+        MySettings.Default.Backupdate = Nothing
+        Raise(main.ExitHerdBooksToolStripMenuItem, "Click")
+        Assert.False(main.IsDisposed)
+        Assert.True(File.Exists(Path.Combine(backup, "HerdFiles", "HBCows.kd")))
+        MySettings.Default.Backupdate = Nothing
+        Answers.Enqueue(DialogResult.No)
+        Raise(main.ExitHerdBooksToolStripMenuItem, "Click")
+        Assert.Equal(2, Messages.Where(Function(m) m.StartsWith("Have no date for last backup")).Count())
+        Assert.True(main.IsDisposed)
     End Sub
 
 End Class

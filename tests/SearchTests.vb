@@ -106,6 +106,7 @@ Public Class SearchTests
         pages = 0
         Raise(s.Printbtn, "Click")
         Assert.Equal(1, pages)
+        Assert.IsType(Of Printing.StandardPrintController)(s.PrintDocument1.PrintController)
         Assert.All(Messages, Sub(m) Assert.StartsWith("Your printer has the paper length", m))
 
         Dim csv = Path.Combine(UserDir, "herd.csv")

@@ -92,7 +92,10 @@ Public Class WeightsTests
 
         Raise(w.LoadHerdCalvesToolStripMenuItem, "Click")
         w.Yrlfrmweanlist.SelectedIndex = 0
+        w.DateTimePicker1.Checked = True
+        w.DateTimePicker1.Value = New Date(yr + 1, 3, 15)
         EnterWeights(w, "800", "900")
+        Raise(w.Recalbtn, "Click")
         Raise(w.SaveYearWeightsFileToolStripMenuItem1, "Click")
         Dim yrlg = Path.Combine(UserDir, "Herdbook", "Weights", "YRweights", "Yrlg" & yr & ".wk")
         Assert.True(File.Exists(yrlg))
@@ -101,6 +104,11 @@ Public Class WeightsTests
         Assert.Equal({" Yrlg" & yr}, w.Yrlgnfileslst.Items.Cast(Of String))
         w.Yrlgnfileslst.SelectedIndex = 0
         Assert.Equal("m12             900", CStr(w.Foundlist.Items(1)))
+        Dim calves = CType(Field(w, "Sortedcalf"), String(,))
+        Raise(w.SendWeightsToHerdToolStripMenuItem1, "Click")
+        Dim main = MyProject.Forms.Mainpage
+        LoadCow("DAISY")
+        Assert.Equal({"900", calves(1, 15), calves(1, 16)}, {main.cfyrwttxbx.Text, main.cfyrdgntxbx.Text, main.cf365wttxbx.Text})
 
         Raise(w.DeleteYrlingwtFileToolStripMenuItem, "Click")
         w.Yrlgnfileslst.SelectedIndex = -1
