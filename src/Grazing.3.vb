@@ -466,7 +466,7 @@ Partial Public Class Grazing
         For y = -1 To DGVlst.Rows.Count - 1
             If y >= 0 And y < nRowPos Then Continue For
             If top + rowheight > e.MarginBounds.Bottom Then
-                e.Graphics.DrawString("Page " & nPageNo, Pfont, SB, e.MarginBounds.Left, e.MarginBounds.Bottom)
+                e.Graphics.DrawString("Page " & nPageNo, Pfont, SB, e.MarginBounds.Left, e.MarginBounds.Top \ 2)
                 nPageNo = nPageNo + 1
                 e.HasMorePages = True
                 Exit Sub
@@ -475,13 +475,13 @@ Partial Public Class Grazing
             For x = 0 To DGVlst.Columns.Count - 1
                 Dim w As Single = DGVlst.Columns(x).Width * PrintAreaWidth / nTotalWidth
                 If y = -1 Then temp = DGVlst.Columns(x).HeaderText Else temp = "" & DGVlst(x, y).Value
-                e.Graphics.DrawString(temp, Pfont, SB, New RectangleF(left, top, w, rowheight), New StringFormat(StringFormatFlags.NoClip))
+                e.Graphics.DrawString(temp, Pfont, SB, New RectangleF(left, top, w, rowheight), New StringFormat(StringFormatFlags.NoClip Or StringFormatFlags.NoWrap))
                 left = left + w
             Next
             If y >= 0 Then nRowPos = y + 1
             top = top + rowheight
         Next
-        e.Graphics.DrawString("Page " & nPageNo, Pfont, SB, e.MarginBounds.Left, e.MarginBounds.Bottom)
+        e.Graphics.DrawString("Page " & nPageNo, Pfont, SB, e.MarginBounds.Left, e.MarginBounds.Top \ 2)
         e.HasMorePages = False
     End Sub
 
