@@ -7,8 +7,8 @@ Public Class Lists
     Private Bustdir, shuffle(50), Listname(17), Displnam(17), Allists(20, 50), temp, temp1, Itemname, holdir As String
     Private filenum, line, herds As Integer
     ''' <summary>
-    ''' y holds the index of the list shown in Listlst between events. loadlists and savelists also
-    ''' use it as their loop counter.
+    ''' y holds the index of the list shown in Listlst between events. loadlists also uses it as its
+    ''' loop counter; savelists loops on it too but gives it back as it found it.
     ''' </summary>
     Private x, y, count, selected, length, numbentries, tempnum As Integer
     Private entnum(17), chrmax(17) As Integer
@@ -205,6 +205,7 @@ Public Class Lists
         If y = 16 And My.Settings.RDFnum = "124" Then Breedbtn.Visible = True Else Breedbtn.Visible = False
     End Sub
     Private Sub savelists()
+        Dim holdy As Integer = y
         Try
             For y = 1 To 16
                 filenum = FreeFile()
@@ -227,6 +228,7 @@ Public Class Lists
             MessageBox.Show("Error saving lists " & ex.Message)
             FileClose()
         End Try
+        y = holdy
     End Sub
 
     Private Sub Savebtn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Savebtn.Click

@@ -32,6 +32,11 @@ Public Class ListsTests
         Raise(l.Deletebtn, "Click")
         Raise(l.Setlistbtn, "Click")
         Raise(l.Savebtn, "Click")
+        l.entrytxbx.Text = "Brindle"
+        Raise(l.Addbtn, "Click")
+        Raise(l.Setlistbtn, "Click")
+        Raise(l.Savebtn, "Click")
+        Assert.DoesNotContain("List is full- Use Replace", Messages)
         Raise(l.exitbtn, "Click")
 
         Dim bulls = File.ReadAllText(Path.Combine(UserDir, "Herdbook", "Lists", "Bulls.kd"))
@@ -41,6 +46,7 @@ Public Class ListsTests
         expected.Insert(0, "Roan")
         expected(1) = "Dun"
         expected.RemoveAt(2)
+        expected.Insert(0, "Brindle")
         Assert.Equal(expected, Items(main.Cbodycolist))
     End Sub
 
