@@ -270,6 +270,9 @@ Partial Public Class CLIA
             If TagYearbox.Text = "" Or TagYearbox.Text = "Year" Then
                 yr = Date.Today.Year
                 TagYearbox.Text = yr
+            Else
+                Gettagsbtn.Enabled = False
+                MessageBox.Show("The tag year must be a number.")
             End If
         End Try
 
