@@ -229,6 +229,8 @@ Partial Public Class CLIA
             If calf(y, 7) = "XLarg" Then birthwt = 120
             If calf(y, 7) = "XLarg+" Then birthwt = 130
             If calf(y, 7) = "" Then birthwt = 75
+        Else
+            birthwt = CInt(calf(y, 7))
         End If
     End Sub
 
@@ -440,6 +442,7 @@ Partial Public Class CLIA
         ' Send all the info to the file
         PrintLine(filenum, header)
         ''get calf info from array
+        Try
         For t = 0 To Foundlist.Items.Count - 1
             sex = Sortedcalf(t, 7)
             dateborn = Sortedcalf(t, 4)
@@ -454,7 +457,9 @@ Partial Public Class CLIA
 
         Next
 
-        FileClose()
+        Finally
+            FileClose()
+        End Try
 
 
     End Sub
