@@ -118,8 +118,8 @@ Partial Public Class CLIA
 
             ' Stored before the check below, so a rejected number is still held in Sortedcalf.
             Sortedcalf(tempnum, 4) = temp
-            ' The prefix may appear anywhere in the number, not only at the start.
-            If temp.Contains(My.Settings.RDFnum) = False And temp <> "0" Then
+            ' The number must start with the prefix.
+            If temp.StartsWith(My.Settings.RDFnum) = False And temp <> "0" Then
                 temp = "0"
                 calf(y, 10) = "0"
                 MessageBox.Show(calf(y, 2).Trim + "'s CCIA# is not valid--please fix or set to zero --you must enter 9 digits or the complete number.", "RFID Number Check", _
@@ -330,15 +330,14 @@ Partial Public Class CLIA
                 tagstocheck = Sortedcalf(x, 4).Trim
                 ' Tags of one character or less, such as "0", are skipped.
                 If Len(Sortedcalf(x, 4).Trim) > 1 Then
-                    If tagstocheck <> "" And Len(tagstocheck) > 9 Then
-                        ' Only the last 9 digits are kept, e.g. "840123456789012" becomes
-                        ' "840000456789012".
+                    If tagstocheck <> "" And Len(tagstocheck) > 9 And Len(tagstocheck) <> 15 Then
+                        ' Only the last 9 digits are kept; 15-digit tags stay as they are.
                         tagstocheck = Mid(tagstocheck, Len(tagstocheck) - 8, 9)
                     End If
                     If Len(tagstocheck) = 9 Then
 
                         Sortedcalf(x, 4) = My.Settings.RDFnum + "000" + tagstocheck
-                    Else
+                    ElseIf Len(tagstocheck) <> 15 Then
                         ' Tags of 2 to 8 characters are listed as invalid.
                         temp4 = temp4 + Sortedcalf(x, 4).Trim + ", "
 
@@ -514,7 +513,7 @@ Partial Public Class CLIA
             Testbox2.BringToFront()
 
         Catch ex As Exception
-            If typeoftag <> 20 Or typeoftag <> 25 Or typeoftag <> 100 Then
+            If typeoftag <> 20 And typeoftag <> 25 And typeoftag <> 100 Then
                 MessageBox.Show("Numbers only 20, 25 or 100 ---click check tags again " + ex.Message)
                 Exit Sub
             Else
