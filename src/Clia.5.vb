@@ -121,7 +121,7 @@ nextside:
                     file1 = file1 + theArray(x) + "\"
                 Next
                 file1 = file1 + "\" + filenameGE
-            Else
+            ElseIf My.Computer.FileSystem.FileExists(file1) Then
                 tempnum = (MessageBox.Show("Overwrite current file of same name?", "File exists", MessageBoxButtons.YesNo, MessageBoxIcon.None, MessageBoxDefaultButton.Button1))
                 If tempnum = DialogResult.No Then
                     Exit Sub
@@ -171,11 +171,11 @@ nextside:
     Private Sub WebSiteLabel_MouseDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles WebSiteLabel.MouseDoubleClick
         If BIX = False Then
             temp = InputBox("If Website Address has Changed--type in new address", "Change CLIA link", "http://www.clia.livestockid.ca")
-            My.Settings.CLIAweb = temp
+            If temp <> "" Then My.Settings.CLIAweb = temp
             My.Settings.Save()
         Else
             temp = InputBox("If Website Address has Changed--type in new address", "Change BIX-2 link", "http://bixs.cattle.ca/")
-            My.Settings.Bix2 = temp
+            If temp <> "" Then My.Settings.Bix2 = temp
             My.Settings.Save()
         End If
     End Sub
@@ -442,8 +442,8 @@ nextside:
             temp2 = thedate.DayOfYear
             ' Padded to three digits so text sorting is chronological: day 45 becomes "045" and
             ' sorts before "120".
-            If Len(temp2) < 3 Then temp2 = "0" & temp2
             If Len(temp2) < 2 Then temp2 = "0" & temp2
+            If Len(temp2) < 3 Then temp2 = "0" & temp2
             Sortdatelst.Items.Add(temp2 & "@" & foundcalf(t, 1))
         Next
         'sort list by date
