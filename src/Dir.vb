@@ -412,7 +412,7 @@ Public Class Dir
         If tempnum = 1 Then 'ok no dont want to change = exit back to main herdform
             Userdirtxbx.Text = "Your Dir is now set at--- " & Custdir
             accept = "yes"
-            Locat = Custdir
+            Locat = "Herdbook"
             herdexits = "false"
             Checkforfiles()
             ' temp is the result flag from Checkforfiles. On "no" nothing is saved.
@@ -544,9 +544,9 @@ Public Class Dir
             For x = 1 To 4
                 line = count + 1
                 temp = FLocat(x)
-                temp = temp & New String(CChar(" "), 300 - Len(FLocat(x)))
+                temp = temp & New String(CChar(" "), 15 - Len(FLocat(x)))
                 FilePut(filenum, temp, line)
-                count = count + 300
+                count = count + 15
             Next
             FileClose(filenum)
         ElseIf My.Computer.FileSystem.FileExists(Custdir & "\Herdbook\Herds.kd") Then
@@ -555,10 +555,10 @@ Public Class Dir
             count = 0
             For x = 1 To 4
                 line = count + 1
-                temp = New String(CChar(" "), 300)
+                temp = New String(CChar(" "), 15)
                 FileGet(filenum, temp, line)
                 FLocat(x) = temp.Trim
-                count = count + 300
+                count = count + 15
             Next
             My.Settings.Herdone = FLocat(1)
             My.Settings.Herdtwo = FLocat(2)
@@ -608,7 +608,7 @@ Public Class Dir
             Fldir = Custdir & "\" & Locat & "\HerdFiles"
             Dim z As Integer = 0
             Dim fnum As Integer
-            If Resizefiles = "yes" Then z = oldsz
+            If Resizefiles = "yes" Then z = oldsz + 1
             fnum = FreeFile()
             ' With no existing HBExtra.kd the file is built from slot 0, even during an
             ' enlargement.
@@ -697,11 +697,11 @@ Public Class Dir
         Dim cfn As Integer
 
         If My.Settings.pgrmid = My.Settings.userid & Chr(174) & "KD" Then vr = True
-        ' zi is the first slot written: 0 for a new herd, oldsz when enlarging. Slots below zi,
+        ' zi is the first slot written: 0 for a new herd, oldsz + 1 when enlarging. Slots below zi,
         ' and the data in them, are not touched in any of the files.
         zi = 0
         savedirfile()
-        If Resizefiles = "yes" Then zi = oldsz 'set up to increase number of records but ot have to dump all the rest of the file records into a input file
+        If Resizefiles = "yes" Then zi = oldsz + 1 'set up to increase number of records but ot have to dump all the rest of the file records into a input file
         Fldir = Custdir & "\" & Locat & "\HerdFiles"
         Try
             ProgressBar1.Visible = True
@@ -812,7 +812,7 @@ Public Class Dir
             extracowdata()
 
             ProgressBar1.Visible = False
-            If Resizefiles = "yes" Then MessageBox.Show("Your number of record spaces has increased form " & zi & " to " & My.Settings.Herdsize)
+            If Resizefiles = "yes" Then MessageBox.Show("Your number of record spaces has increased form " & oldsz & " to " & My.Settings.Herdsize)
             If Resizefiles <> "yes" Then MessageBox.Show("Herd Book files formed and is ready to accept Cows--Please Exit this form--click Cow# box to activate files", "Files Formed")
             ' Runs after all files are written, while Fldir still points at this herd's HerdFiles,
             ' so FileSize.kd lands beside the files it sizes.
@@ -874,7 +874,7 @@ Public Class Dir
             ' One 300-byte field at byte 1, the same slot readfile reads.
             FileOpen(fnum, Dirhere & "\LRMRYY7\Custdir.kd", OpenMode.Binary)
             temp = My.Settings.UserDir
-            temp = temp & New String(CChar(" "), 300 - Len(Custdir))
+            temp = temp & New String(CChar(" "), 300 - Len(temp))
             FilePut(fnum, temp, 1)
 
             FileClose()
@@ -950,7 +950,6 @@ Public Class Dir
 
     Private Sub Herdsztxbx_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Herdsztxbx.TextChanged
         If Val(Herdsztxbx.Text) > 0 And Val(Oldyrstxbx.Text) > 1950 Then calcafilesize()
-        calcafilesize()
     End Sub
 
     Private Sub Oldyrstxbx_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Oldyrstxbx.MouseClick
@@ -971,7 +970,7 @@ Public Class Dir
         Dim olddate As Integer
         Dim strdate As String
         ' Empty or non-numeric boxes give Val 0 and leave the label as it is. Text that Val
-        ' accepts but CInt rejects is swallowed by the empty Catch.
+        ' accepts but CInt rejects is reported by the Catch, which resets the boxes.
         If Val(Herdsztxbx.Text) = 0 Then Exit Sub
         If Val(Oldyrstxbx.Text) = 0 Then Exit Sub
         strdate = Date.Today.Year.ToString
@@ -990,10 +989,11 @@ Public Class Dir
             hrdsz(1) = herdsize
             hrdsz(2) = olddate
             hrdsz(3) = CalcFS
-            ' Setting Herdsztxbx to 0 re-enters this method through TextChanged, which then stops
-            ' at the Val check.
+            ' Setting Herdsztxbx to 0 fires TextChanged, whose Val check then skips the
+            ' recalculation.
             If CalcFS > 5000 Then MessageBox.Show("the maximum records# has been set at 5000--Please try again") : Herdsztxbx.Text = "0" : Oldyrstxbx.Text = strdate : Exit Sub
         Catch ex As Exception
+            MessageBox.Show("Please enter whole numbers for herd size and year--Please try again") : Herdsztxbx.Text = "0" : Oldyrstxbx.Text = strdate
         End Try
     End Sub
 
@@ -1055,6 +1055,7 @@ Public Class Dir
                 My.Settings.Save()
                 hrdsz(3) = holdherdsize.ToString
                 filesize = oldsz
+                Resizefiles = "no"
                 curenttherdszlbl.Text = "HerdBook size is " & holdherdsize & " records"
                 resetHz.Text = "Increase # of Records"
             Else
@@ -1063,7 +1064,7 @@ Public Class Dir
                 herdfilesbtn.Enabled = True
                 Resizefiles = "yes"
                 Hszaccptbtn.Enabled = True
-                ' Resizefiles must be "yes" here so FormHBfiles and extracowdata start at oldsz
+                ' Resizefiles must be "yes" here so FormHBfiles and extracowdata start after oldsz
                 ' instead of slot 0.
                 FormHBfiles()
 

@@ -50,6 +50,7 @@ Public Class DirTests
         Dim cows = Path.Combine(herd, "HerdFiles", "HBCows.kd")
         Dim bytes = File.ReadAllBytes(cows)
         bytes(522) = AscW("7"c)
+        bytes(100 * 522) = AscW("8"c)
         File.WriteAllBytes(cows, bytes)
         Dim d = OpenDir()
         Assert.Contains("Herdfiles found", d.Userdirtxbx.Text)
@@ -64,6 +65,7 @@ Public Class DirTests
 
         Assert.Equal(211, CowSlots(herd))
         Assert.Equal(AscW("7"c), File.ReadAllBytes(cows)(522))
+        Assert.Equal(AscW("8"c), File.ReadAllBytes(cows)(100 * 522))
         Assert.Contains("Your number of record spaces has increased form 100 to 210", Messages)
     End Sub
 
