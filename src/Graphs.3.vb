@@ -135,7 +135,9 @@ Partial Public Class Graphs
 
             ' The image is assigned only after every bar has been drawn. If drawing fails, the
             ' picture keeps its previous image.
+            Dim oldImage As System.Drawing.Image = Wtspictbx1.Image
             Wtspictbx1.Image = bitmap1
+            If oldImage IsNot Nothing Then oldImage.Dispose()
             ' ratio must be large enough for CInt(9 * ratio) to be at least 1. A font size of 0
             ' makes the Font constructor throw.
             Dim aFont As New System.Drawing.Font("Microsoft Sans Serif.bold", CInt(9 * ratio), FontStyle.Bold)
@@ -199,6 +201,8 @@ Partial Public Class Graphs
                     oGraphics.DrawString(pastname(z) & " (" & temp & " hd)", bFont, Brushes.MidnightBlue, cx - CInt(50 * ratioW), cywt)
                 Next z
             End Using
+            aFont.Dispose()
+            bFont.Dispose()
         Catch ex As Exception : MessageBox.Show("Sorry  " & ex.Message)
         End Try
     End Sub
@@ -223,8 +227,8 @@ Partial Public Class Graphs
     End Sub
 
     Private Sub WtsCalcbtn2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        ' This accepts only 1951 through 2099 in Wtyr1.
-        If Val(Wtyr1) > 1950 And Val(Wtyr1) < 2100 Then
+        ' This accepts only 1951 through 2099 in Wtyr2.
+        If Val(Wtyr2) > 1950 And Val(Wtyr2) < 2100 Then
             loadpasturenames()
             ' loadpasturenames fills pastname, and the first two entries are skipped. A count of 5
             ' becomes 3, so indices 0 to 3 hold four pastures copied from pastname(2) through
@@ -366,7 +370,9 @@ Partial Public Class Graphs
                     End If
                 Next
             Next
+            Dim oldImage As System.Drawing.Image = Wtspictbx2.Image
             Wtspictbx2.Image = bitmap1
+            If oldImage IsNot Nothing Then oldImage.Dispose()
             FontW5 = New System.Drawing.Font("Microsoft Sans Serif.bold", CInt(9 * ratio), FontStyle.Bold)
             fsyr2 = New System.Drawing.Font("Microsoft Sans Serif.bold", CInt(10 * ratio), FontStyle.Bold)
             Dim cywt, cxwt As Integer ' writes the number by the charts
@@ -402,7 +408,7 @@ Partial Public Class Graphs
                             cx += CInt(40 * ratioW)
                             If Val(temp) <> 0 Then oGraphics.DrawString(temp, FontW5, Brushes.DarkRed, cx, cxwt)
                             If Val(temp) <> 0 Then oGraphics.DrawString(temp1, FontW5, Brushes.DarkRed, cx, cxwt + 12)
-                            If Val(temp) <> 0 Then oGraphics.DrawString(temp2, FontW5, Brushes.DarkRed, cx, cxwt + 25)
+                            If Val(temp) <> 0 Then oGraphics.DrawString(temp2, FontW5, Brushes.DarkRed, cx, cxwt + 24)
                             If Val(temp) <> 0 Then oGraphics.DrawString(temp3, FontW5, Brushes.DarkRed, cx, cxwt + 36)
                             If Val(temp) <> 0 Then oGraphics.DrawString(temp4, FontW5, Brushes.DarkRed, cx, cxwt + 48)
                             If Val(temp) <> 0 Then oGraphics.DrawString(temp5, FontW5, Brushes.DarkRed, cx, cxwt + 60)
