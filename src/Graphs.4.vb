@@ -50,7 +50,7 @@ Partial Public Class Graphs
                             ' Only records with a gain above 0.5 and a weight above 100 in the
                             ' chosen year are counted. A date CDate cannot read throws to the
                             ' handler.
-                            If Val(calf(tg, y, 8)) > 0.5 And (CDate(calf(tg, y, 1)).Year).ToString = wtyr And Val(calf(tg, y, 6)) > 100 Then
+                            If Val(calf(tg, y, 8)) > 0.5 AndAlso (CDate(calf(tg, y, 1)).Year).ToString = wtyr AndAlso Val(calf(tg, y, 6)) > 100 Then
 
                                 Dim wt1 As Double = Val(calf(tg, y, 8))
                                 Dim wt As Integer = CInt(Val(calf(tg, y, 6)))
