@@ -25,13 +25,13 @@ Partial Public Class Grazing
             herdslst.Items.Add(My.Settings.Herdfour)
         End If
 
+        herds = herdslst.Items.Count
         If herds > 1 Then
             HerdsToolStripMenuItem1.Visible = True
             herdlbl.Visible = True
             herdslst.SelectedIndex = My.Settings.holddir
 
         End If
-        herds = herdslst.Items.Count
 
         ' Entries 1 to 24 are set, and index 0 of cf is left unset.
         cf(1) = 4
