@@ -79,6 +79,7 @@ Public Class Group_Entry
 
         Catch ex As Exception
             MessageBox.Show("Something is wrong--Will Exit Form")
+            Me.Close()
         End Try
         sourcecountlbl.Text = Showlst.Items.Count.ToString
         Showlst.SelectionMode = SelectionMode.MultiSimple
@@ -334,8 +335,9 @@ Public Class Group_Entry
     Private Sub itemlst_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles itemlst.SelectedIndexChanged
         ' Condition holds one value, so a pick replaces the text. Other actions collect several
         ' picks.
+        If itemlst.SelectedIndex < 0 Then Exit Sub
         If YY = 1 Then textbx.Text = itemlst.SelectedItem.ToString Else textbx.Text &= " " & itemlst.SelectedItem.ToString
-        textbx.Text.TrimStart()
+        textbx.Text = textbx.Text.TrimStart()
     End Sub
 
     Private Sub textbx_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles textbx.TextChanged
@@ -491,9 +493,9 @@ Public Class Group_Entry
         For x = 1 To 25
             line = (herdnumber * 522 + count) + 1
             ' Each field is padded to exactly cw(x) bytes so the next field's offset stays fixed.
-            ' Text longer than the width makes the pad count negative and New String throws. The
-            ' Catch in Sendbtn_Click then closes the file, and animals before this one are already
-            ' written.
+            ' Text longer than the width is cut to the width first, so the pad count is never
+            ' negative.
+            If Len(cow(x)) > cw(x) Then cow(x) = Mid(cow(x), 1, cw(x))
             temp = cow(x) & New String(" ", (cw(x) - Len(cow(x))))
             FilePut(filenum, temp, line)
             count = count + cw(x)
@@ -505,6 +507,7 @@ Public Class Group_Entry
         For x = 1 To 24
 
             If calf(x) = Nothing Then calf(x) = ""
+            If Len(calf(x)) > cf(x) Then calf(x) = Mid(calf(x), 1, cf(x))
             ' Same padding rule as putcowrecord, using the widths in cf.
             temp = calf(x).Trim & New String(" ", (cf(x) - Len(calf(x))))
             line = (startline + count)
