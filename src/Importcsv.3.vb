@@ -147,6 +147,10 @@ Partial Public Class Importcsv
             x = 0
             temp1 = ""
             currentRow = MyReader.ReadFields()
+            If currentRow Is Nothing Then
+                MessageBox.Show("Your csv file is empty. Please choose a file with headers")
+                Return
+            End If
             rmlst1.Items.Clear()
 
 
@@ -258,17 +262,21 @@ Partial Public Class Importcsv
                 Next
 
                 numlabels = z
-                ' s holds 23 fields; a row with more throws and ends the whole load in the Catch.
+                ' s holds 23 fields and grows to fit a wider row.
                 Dim s(22) As String
                 While Not MyReader.EndOfData
                     currentRow = MyReader.ReadFields()
                     temp = ""
+                    If currentRow.Length > s.Length Then ReDim s(currentRow.Length - 1)
+                    For z = 0 To numlabels - 1
+                        HB(HBorder(z)) = ""
+                    Next
                     For x = 0 To currentRow.Length - 1
                         s(x) = currentRow(x)
-                        For z = 0 To numlabels
+                        For z = 0 To numlabels - 1
                             If csvorder(z) = x Then
-                                ' HB is not cleared between rows, so fields a row does not supply
-                                ' keep the previous row's value.
+                                ' HB is cleared at the start of each row, so fields a row does not
+                                ' supply are left empty.
                                 HB(HBorder(z)) = s(x)
                             End If
                         Next
@@ -486,7 +494,7 @@ Partial Public Class Importcsv
                     Case Is = 4 'birthdate for calf set here to convert birthdates
                         If birthyr = "" Then birthyr = "2008"  'creates a stopgap if  model date  is missing
                         'If the stopgap year is needed then some entries ~in birthdate column MUST have a year at the end of the date on the spread sheet
-                        If Date.TryParse(temp1 & "/" & birthyr, calfdt) Then
+                        If Date.TryParse(temp1 & "/" & birthyr, calfdt) OrElse Date.TryParse(temp1, calfdt) Then
                             temp1 = Format(calfdt, "MMM") & "/" & calfdt.Day
                         Else
                             If loadmessage.Contains("Birthdates") = False Then loadmessage = loadmessage & "Some or all Birthdates could not be imported, "
