@@ -149,7 +149,7 @@ Partial Public Class Importcsv
                     End If
                     If CLIA > -1 Then
                         temp3 = ListView1.Items(k).SubItems(CLIA).Text
-                        If CLIA > 0 And Len(CCIA) > 8 And Len(temp3) > 8 Then
+                        If CLIA > -1 And Len(CCIA) > 8 And Len(temp3) > 8 Then
                             ' Only the last 9 characters are compared. For a 15-character tag,
                             ' that means characters 7 to 15.
                             If Mid(temp3, Len(temp3) - 8, 9) = Mid(CCIA, Len(CCIA) - 8, 9) Then
@@ -226,6 +226,7 @@ Partial Public Class Importcsv
                 foundcalf(t, x) = ""
             Next
         Next
+        t = 0
         Try
             sourcecountlbl.Text = "Please Wait----"
             calffilenum = FreeFile()
@@ -299,7 +300,7 @@ Partial Public Class Importcsv
                                 ListView1.Items(k).Checked = True
                                 OKtodo = True
                             End If
-                            If CLIA > 0 And Len(Bday) > 8 Then
+                            If CLIA > -1 And Len(Bday) > 8 Then
                                 temp = ListView1.Items(k).SubItems(CLIA).Text
                                 If Len(temp) > 8 AndAlso Mid(temp, Len(temp) - 8, 9) = Mid(Bday, Len(Bday) - 8, 9) Then
                                     ListView1.Items(k).Checked = True
