@@ -42,7 +42,7 @@ Partial Public Class Mainpage
     End Sub
 
     Private Sub headckbx_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles headckbx.CheckedChanged
-        If footckbx.CheckState = CheckState.Checked Then
+        If headckbx.CheckState = CheckState.Checked And footckbx.CheckState = CheckState.Checked Then
             ' Clearing the other box raises its CheckedChanged handler too, so both handlers run
             ' before this one finishes.
             footckbx.CheckState = CheckState.Unchecked
@@ -52,7 +52,7 @@ Partial Public Class Mainpage
     End Sub
 
     Private Sub footckbx_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles footckbx.CheckedChanged
-        If headckbx.CheckState = CheckState.Checked Then
+        If footckbx.CheckState = CheckState.Checked And headckbx.CheckState = CheckState.Checked Then
             headckbx.CheckState = CheckState.Unchecked
         End If
         Fsizelbl.Text = "(" & FPhotofont.Size & ")" & " " & FPhotofont.Name
@@ -477,6 +477,7 @@ Partial Public Class Mainpage
     End Function
 
     Private Sub rfidsavebtn_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles rfidsavebtn.Click
+        If Not IsNumeric(rfidstnumtx.Text) Then Exit Sub
         Temp3 = rfidstart
         Temp3 = checkrfid(Temp3)
         ' "0" means the start was rejected, and nothing is added or saved.
@@ -512,9 +513,8 @@ Partial Public Class Mainpage
         ' The Xor chain is true for "124" and for any setting except "840" and "other". Only then,
         ' and only when the number is not already 15 characters, is the prefix required.
         If (temp = "124" Xor temp = "other" Xor temp <> "840") And Len(checkrfid) <> 15 Then  'not US or Holland or other countries then assume Cannada format else other format for each country
-            ' The length checked is that of the cfcliatxbx text plus the prefix, not of the number
-            ' passed in.
-            If Len(cfcliatxbx.Text.Trim & temp) = 15 Then
+            ' The length checked is that of the number passed in plus the prefix.
+            If Len(checkrfid & temp) = 15 Then
                 checkrfid = My.Settings.RDFnum & checkrfid
             Else
                 MessageBox.Show("your country prefex + the number you entered for the calf must add up to 15 digits-check your numbers-Your Prefex is set at " & temp & "/" & Len(temp) & " your number has " & Len(checkrfid) & "  total is " & Len(checkrfid) + Len(temp))
