@@ -301,7 +301,7 @@ Partial Public Class Mainpage
             End If
             ' After OK, and if the file is no longer read-only, the herd is loaded and reported as
             ' the TestHerd folder whatever Custdir holds.
-            If My.Computer.FileSystem.GetFileInfo(Custdir & "\Herdbook\HerdFiles\calffile.kd").IsReadOnly Then
+            If My.Computer.FileSystem.GetFileInfo(Custdir & "\HerdFiles\calffile.kd").IsReadOnly Then
                 MsgBox("Test folder is still set as read-only. Try again from start")
                 Custdir = savecustdir
                 My.Settings.UserDir = Custdir
@@ -466,9 +466,9 @@ Partial Public Class Mainpage
 
             My.Settings.UserDir = "FIND"
             My.Settings.Save()
-            ' Show does not wait for the Dir form to close, so the lines below run before the user
+            ' ShowDialog waits for the Dir form to close, so the lines below run after the user
             ' picks a folder.
-            Dir.Show()
+            Dir.ShowDialog()
             Custdir = My.Settings.UserDir & Locat
             dirwarnlbl.Visible = False
             Call finishload()
