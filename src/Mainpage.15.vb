@@ -105,6 +105,7 @@ Partial Public Class Mainpage
         Cwexttxbx8.Text = extcow(8)
         Cwexttxbx9.Text = extcow(9)
         Cwexttxbx10.Text = extcow(10)
+        Gest()
         If extcow(2) <> "#" Then Cwexttxbx2.Show() : Cwextlb2.Show()
         If extcow(3) <> "#" Then Cwexttxbx3.Show() : Cwextlb3.Show()
         If extcow(4) <> "#" Then Cwexttxbx4.Show() : Cwextlb4.Show()
@@ -187,6 +188,7 @@ Partial Public Class Mainpage
     ''' Switching B to C therefore moves each due date 8 days later.
     ''' </summary>
     Private Sub Gest()
+        addtext = False
         Cwexttxbx1.Clear()
         Cwexttxbx2.Clear()
         If cow(12).ToUpper.Contains("CULL") Then
@@ -348,9 +350,9 @@ Partial Public Class Mainpage
 
     Private Sub Cowextpnl_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Cowextpnl.MouseMove
         Dim nx, ny As Integer
-        ' Movement is ignored when the cursor is within 20 pixels of the form's width or height,
+        ' Movement is ignored when the cursor is within 20 pixels of the form's right or bottom edge,
         ' or left of or above the form.
-        If MousePosition.Y + 20 > Me.Height Or MousePosition.X + 20 > Me.Width Then Exit Sub  'prevent form from disappearing beyond screen
+        If MousePosition.Y + 20 > Me.Bottom Or MousePosition.X + 20 > Me.Right Then Exit Sub  'prevent form from disappearing beyond screen
         If MousePosition.Y < Me.Top Or MousePosition.X < Me.Left Then Exit Sub
         If moveto = True Then
             If e.Button = Windows.Forms.MouseButtons.Right Then 'move form to new position
