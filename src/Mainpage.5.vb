@@ -77,7 +77,7 @@ Partial Public Class Mainpage
     Ctreatlist.Location = New Point(920, 109)
     Ctreatlist.Size = New Size(108, 195)
     Cmothlst.Location = New Point(561, 191)
-    Ctreatlist.Size = New Size(86, 104)
+    Cmothlst.Size = New Size(86, 104)
     cfezelst.Location = New Point(126, 116)
     cfezelst.Size = New Size(97, 169)
     cfhealthlst.Location = New Point(139, 208)
@@ -97,7 +97,7 @@ Partial Public Class Mainpage
     cffacecollst.Location = New Point(724, 10)
     cffacecollst.Size = New Size(101, 195)
     cfbodycollst.Location = New Point(724, 10)
-    cffacecollst.Size = New Size(80, 195)
+    cfbodycollst.Size = New Size(80, 195)
     Herdtagsystgbx.Location = New Point(350, 65)
     Herdtagsystgbx.Size = New Size(586, 485)
     GestPnl.Size = New Size(235, 196)
@@ -216,7 +216,7 @@ Partial Public Class Mainpage
       TreePanel.Controls.Item(j).Width = TreePanel.Controls.Item(j).Width * ratioW
       TreePanel.Controls.Item(j).Height = TreePanel.Controls.Item(j).Height * ratioH
       TreePanel.Controls.Item(j).Left = TreePanel.Controls.Item(j).Left * ratioW
-      TreePanel.Controls.Item(j).Top = TreePanel.Controls.Item(j).Top * ratioW
+      TreePanel.Controls.Item(j).Top = TreePanel.Controls.Item(j).Top * ratioH
       fonst = TreePanel.Controls.Item(j).Font.Size
       fonst = fonst * ratio
       Dim newFont As New Font("Microsoft Sans Serif", fonst)
@@ -276,7 +276,7 @@ Partial Public Class Mainpage
       NotesPanel1.Controls.Item(j).Width = NotesPanel1.Controls.Item(j).Width * ratioW
       NotesPanel1.Controls.Item(j).Height = NotesPanel1.Controls.Item(j).Height * ratioH
       NotesPanel1.Controls.Item(j).Left = NotesPanel1.Controls.Item(j).Left * ratioW
-      NotesPanel1.Controls.Item(j).Top = NotesPanel1.Controls.Item(j).Top * ratioW
+      NotesPanel1.Controls.Item(j).Top = NotesPanel1.Controls.Item(j).Top * ratioH
     Next j
 
     NotesMaintxbx.Width = 750
@@ -314,7 +314,7 @@ Partial Public Class Mainpage
     topwidth = (My.Computer.Screen.WorkingArea.Width - 670) / 2
     mainhelptxt.SetBounds(topwidth, 10, 660 * ratioW, 720 * ratioH)
     If File.Exists(Custdir & "\MPINFO.txt") Then
-      NotesMaintxbx.Text = Custdir & "\MPINFO.txt"
+      mainhelptxt.Text = File.ReadAllText(Custdir & "\MPINFO.txt")
     End If
 
 
@@ -382,10 +382,12 @@ Partial Public Class Mainpage
 
     End If
     loading = False
-    enterbtn = "cw"
     ' Clearing this box raises TextChanged whenever it held text, and that handler sets enterbtn
-    ' back to "cf" and makes Getcowbtn the AcceptButton, undoing the "cw" set just above.
+    ' to "cf" and makes Getcowbtn the AcceptButton, so both are set again afterwards.
+    Dim keepAccept As IButtonControl = AcceptButton
     getcfsxtxbx.Text = ""
+    AcceptButton = keepAccept
+    enterbtn = "cw"
 
   End Sub
 
