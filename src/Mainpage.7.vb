@@ -316,12 +316,12 @@ Partial Public Class Mainpage
             If tagingsystemlst.GetItemChecked(5) Then tagingsystemlst.SetItemChecked(5, False)
         End If
         If tagingsystemlst.SelectedIndex = 4 Then
-            tags(6) = "Damname"
+            tags(7) = "Damname"
             If tagingsystemlst.GetItemChecked(0) Then tagingsystemlst.SetItemChecked(0, False)
             If tagingsystemlst.GetItemChecked(1) Then tagingsystemlst.SetItemChecked(1, False)
         End If
         If tagingsystemlst.SelectedIndex = 5 Then
-            tags(7) = "empty"
+            tags(6) = "empty"
             If tagingsystemlst.GetItemChecked(2) Then tagingsystemlst.SetItemChecked(2, False)
             If tagingsystemlst.GetItemChecked(3) Then tagingsystemlst.SetItemChecked(3, False)
 
