@@ -313,10 +313,10 @@ Partial Public Class Mainpage
                         MessageBox.Show("Photo Deleted")
                     End If
                     If tempnum = 7 Then ' no
-                        calfphotonew = NewCName + ".JPG"
                         ' RenameFile takes only the new file name, not a full path, so the photo
                         ' stays in CowPhotos.
                         My.Computer.FileSystem.RenameFile(Custdir + "\CowPhotos\" + OldName + ".JPG", NewCName + ".JPG")
+                        calfphotonew = NewCName + ".JPG"
                     End If
 
 
