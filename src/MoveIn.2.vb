@@ -143,15 +143,16 @@ Partial Public Class MoveIn
 
     Private Sub NumIntxbx_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NumIntxbx.TextChanged
         Try
-            ' Non-numeric or empty text makes the conversion throw. The catch then leaves numin at
-            ' its previous value and does not show numinbtn.
+            ' Non-numeric or empty text makes the conversion throw. The catch then sets numin to 0
+            ' and hides numinbtn.
             numin = NumIntxbx.Text
 
             AcceptButton = Me.numinbtn
             numinbtn.Visible = True
             Savebtn.Text = "Save"
         Catch ex As Exception
-
+            numin = 0
+            numinbtn.Visible = False
         End Try
 
     End Sub
