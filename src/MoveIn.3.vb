@@ -10,6 +10,9 @@ Partial Public Class MoveIn
             Printtemp = ""
             tag1 = 0
             temp2 = ",,,,"
+            For y = 0 To Inlst.Items.Count - 1 'Every row needs a numeric RFID before the file is replaced
+                If Not Long.TryParse(Split(CStr(Inlst.Items(y)), ",")(1).Trim("_"), ccia) Then MessageBox.Show("Every animal needs a numeric RFID# before the upload file can be made") : Exit Sub
+            Next
             filenum = FreeFile() ' Get unused file number.
             ' OpenMode.Output replaces any existing file of that name.
             FileOpen(filenum, file1, OpenMode.Output) 'Open the file define it as 'output'
@@ -25,8 +28,8 @@ Partial Public Class MoveIn
                     cwsplit(x) = cwsplit(x).Trim("_")
                 Next
                 Dim action1 As String = "MOVEIN"
-                ' The RFID field is converted to a number and written unquoted. An empty or
-                ' non-numeric field throws, and the rows already printed stay in the file.
+                ' The RFID field is converted to a number and written unquoted. Every row was
+                ' checked to be numeric above, before the file was replaced.
                 ccia = Convert.ToInt64(cwsplit(1))
                 breeder = cwsplit(2) 'Sets Breeder = to array value
                 Dim Cowtag1 As String = cwsplit(3) 'Cow ID set to Array value
@@ -57,6 +60,7 @@ Partial Public Class MoveIn
         If Inlst.SelectedIndex < 0 Then Exit Sub
         selctd = Inlst.SelectedIndex
         Inlst.Items.RemoveAt(selctd)
+        selctd = -1
     End Sub
 
     Private Sub Inlst_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Inlst.SelectedIndexChanged
@@ -293,8 +297,10 @@ Partial Public Class MoveIn
             temp &= chgd(9)
             ' The item is replaced by removing it and inserting at the same index. lastselctd
             ' keeps the row in case selctd changes while the list changes.
+            Dim wasChecked As Boolean = Inlst.GetItemChecked(selctd)
             Inlst.Items.RemoveAt(selctd)
             Inlst.Items.Insert(lastselctd, temp)
+            Inlst.SetItemChecked(lastselctd, wasChecked)
             selctd = lastselctd
             ' Moves to the next row, wrapping to the first, so one column can be filled row after
             ' row. The selection handler then prefills the RFID when column 2 is active.
@@ -322,6 +328,7 @@ Partial Public Class MoveIn
             putin = Mid(putin, 1, itmlng(colnum))
             ln = Len(putin)
             temp1 = Inlst.Items(y)
+            Dim wasChecked As Boolean = Inlst.GetItemChecked(y)
             ' Remove then insert at the same index keeps the row order unchanged.
             Inlst.Items.RemoveAt(y)
             Dim chgd(9) As String
@@ -332,6 +339,7 @@ Partial Public Class MoveIn
             Next
             temp &= chgd(9)
             Inlst.Items.Insert(y, temp)
+            Inlst.SetItemChecked(y, wasChecked)
             selctd = lastselctd
         Next
         Inlst.SelectedIndex = lastselctd
