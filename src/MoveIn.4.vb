@@ -8,8 +8,8 @@ Partial Public Class MoveIn
 
             ct = 0
             temp = ""
-            ' The search stops on a duplicate name or on out = "yes". Otherwise it moves to the
-            ' next herd until ct passes herds. A setting containing "none" skips that herd.
+            ' The search stops on a duplicate name or on a name starting with "#". Otherwise it moves
+            ' to the next herd until ct passes herds. A setting containing "none" skips that herd.
             Do Until temp = "cowinherd"
                 If ct = 0 Then Custdir = My.Settings.UserDir & "\" & My.Settings.Herdone
                 If ct = 1 Then Custdir = My.Settings.UserDir & "\Herdbook\" & My.Settings.Herdtwo
@@ -19,7 +19,7 @@ Partial Public Class MoveIn
                 Else
                     getcowdir()
                 End If
-                If out = "yes" Then Exit Do
+                If out = "yes" And Mid(Cowname, 1, 1) = "#" Then Exit Do
                 If temp <> "cowinherd" Then
                     ct = ct + 1
 
@@ -31,7 +31,11 @@ Partial Public Class MoveIn
             Loop
 
 
-            If temp = "cowinherd" Or out = "yes" Then
+            If temp <> "cowinherd" And Mid(Cowname, 1, 1) <> "#" Then
+                Custdir = damdir
+                getcowdir()
+            End If
+            If temp = "cowinherd" Then
                 MessageBox.Show("You cannot have more than one cow named " & Cowname & " in any Herds--try again.")
                 ' Custdir is changed while searching herds, so it is put back to damdir
                 ' afterwards.
@@ -357,7 +361,7 @@ Partial Public Class MoveIn
         Next y
 
 
-        If x < RTBlines - 1 Then
+        If x < RTBlines Then
             e.HasMorePages = True
             page = page + 1
             count = 0
@@ -365,6 +369,8 @@ Partial Public Class MoveIn
             e.HasMorePages = False
 
         End If
+        SB.Dispose()
+        headerfont.Dispose()
 
     End Sub
 
