@@ -23,12 +23,12 @@ Partial Public Class MoveIn
                     files = foundFiles(x).Split("\"c)
                     temp = files(files.Length - 1)
                     ' The displayed name is the first 14 characters of the file name. The delete
-                    ' handler joins this shortened name to the folder path.
+                    ' list keeps the full file name, which the delete handler joins to the folder path.
                     temp = (Mid(temp, 1, 14))
 
-                    ' Both lists get the same entries in the same order. The delete handler
+                    ' Both lists get one entry per file in the same order. The delete handler
                     ' removes from both at one shared index.
-                    If temp.Contains("In") = True Then filelistbx.Items.Add(temp) : deletelst.Items.Add(temp)
+                    If temp.Contains("In") = True Then filelistbx.Items.Add(temp) : deletelst.Items.Add(files(files.Length - 1))
 
                 Next
             End If
@@ -199,6 +199,7 @@ Partial Public Class MoveIn
             'Loop through all fields in the file. 
             'If any lines are corrupt, report an error and continue parsing. 
             currentRow = MyReader.ReadFields
+            If currentRow Is Nothing Then Exit Sub
             rmlst1.Items.Clear()
 
             y = 0
@@ -217,6 +218,7 @@ Partial Public Class MoveIn
             If colnum = 0 Then
                 tgrd = "1,0,3,2,4"
                 Dim C() As String = Split(tgrd, ",")
+                t = C
 
                 For x = 0 To C.Length - 1
                     use(x) = CInt(C(x))
@@ -243,12 +245,12 @@ Partial Public Class MoveIn
             While Not MyReader.EndOfData
                 Try
                     currentRow = MyReader.ReadFields()
+                    Array.Clear(FIL, 0, FIL.Length)
 
-                    For x = 0 To currentRow.Length - 1
+                    For x = 0 To Math.Min(currentRow.Length, t.Length) - 1
                         ' use(x) picks the slot for CSV column x. With the default map
-                        ' "1,0,3,2,4", column 0 goes to FIL(1) and column 1 to FIL(0). FIL is not
-                        ' cleared between rows, so any slot a shorter row does not reach keeps the
-                        ' previous row's value.
+                        ' "1,0,3,2,4", column 0 goes to FIL(1) and column 1 to FIL(0). FIL is
+                        ' cleared before each row, and columns beyond the map are skipped.
                         FIL(use(x)) = currentRow(x)
                     Next
 
@@ -400,6 +402,7 @@ Partial Public Class MoveIn
             If missed = "" Then missed = "0"
             MessageBox.Show("Herd files updated -- " & missed & " where not sent")
             matchdonebtn.Visible = False : selectfromlst.Items.Clear() : selectfromlst.Visible = False : AutoMatchbtn.Visible = False
+            HideMtchbtn.Visible = False : Createfilebtn.Enabled = True : Savebtn.Enabled = True
             sento = ""
             Exit Sub
         End If
@@ -427,6 +430,7 @@ Partial Public Class MoveIn
             FileClose()
             MessageBox.Show("Herd files updated.")
             matchdonebtn.Visible = False : HideMtchbtn.Visible = False : AutoMatchbtn.Visible = False
+            Createfilebtn.Enabled = True : Savebtn.Enabled = True
             selectfromlst.Items.Clear()
             selectfromlst.Visible = False
             sento = ""
