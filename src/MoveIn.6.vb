@@ -1,6 +1,8 @@
 Partial Public Class MoveIn
     Inherits System.Windows.Forms.Form
 
+    Private cowreadfailed As Boolean
+
     Public Sub getcowlist()
         'this  sub routine gets the directory lists of allcows in the selected herdnumber&
         '&fills the main cow list with the cows tag number, ccia number and gender
@@ -44,8 +46,9 @@ Partial Public Class MoveIn
                     herdnumber = cwdir(2)
                     cull = cwdir(4).Trim
                     If out = "no" And cull.ToUpper = "ACTIVE" Then
-                        ' This call changes tg, count, line and temp before the next slot is read.
+                        ' This call changes count, line and temp before the next slot is read.
                         cowrecord()
+                        If cowreadfailed Then Exit Sub
                         ctag = cow(1)
                         ccia = cow(9)
                         sex = "F"
@@ -72,8 +75,9 @@ Partial Public Class MoveIn
 
         Try
 
+            cowreadfailed = False
             count = 0
-            tg = herdnumber
+            Dim tg As Integer = herdnumber
             x = 1
             For x = 1 To 26
                 ' Cow records are 522 bytes each, and field offsets are the running sum of the cw
@@ -95,6 +99,7 @@ Partial Public Class MoveIn
 
         Catch ex As Exception
             MessageBox.Show("Error getting cow's record--Please inform Alex- " + ex.Message)
+            cowreadfailed = True
             FileClose()
             Exit Sub
 
@@ -246,10 +251,15 @@ Partial Public Class MoveIn
         ' This is drag reordering. The item is removed on press and reinserted on release just
         ' after the item then selected, or at the end if none is selected.
         selctd = rmlst1.SelectedIndex
+        If selctd < 0 Then
+            s = Nothing
+            Exit Sub
+        End If
         s = rmlst1.Items(selctd)
         rmlst1.Items.Remove(s)
     End Sub
     Private Sub rmlst1_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles rmlst1.MouseUp
+        If s Is Nothing Then Exit Sub
         If rmlst1.SelectedIndex >= 0 Then
             rmlst1.Items.Insert(rmlst1.SelectedIndex + 1, s)
         Else
