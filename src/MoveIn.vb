@@ -119,8 +119,11 @@ Partial Public Class MoveIn
             accountid()
         End If
         GetNewtags()
-        ' Both lists are set to the first herd once the tag numbers are read.
-        Herdslst.SelectedIndex = 0
+        ' Once the tag numbers are read, herdslstbx is set to the first herd. Herdslst is set to
+        ' the first herd only when the stored holddir index was not applied above.
+        If herds <= 1 Then
+            Herdslst.SelectedIndex = 0
+        End If
         herdslstbx.SelectedIndex = 0
     End Sub
 
