@@ -123,6 +123,7 @@ Partial Public Class Search
 
 
         ReDim cows(Rcount, 1)
+        Dim used(Rcount) As Boolean
 
         ' Column 1 keeps the photo list text as shown, and column 0 the value setcowtagvalue makes
         ' from it. Sorting uses column 0.
@@ -152,8 +153,10 @@ Partial Public Class Search
 
             For a = 0 To Rcount
 
-                If Calflist(x).ToString = cows(a, 0) Then
+                If Not used(a) AndAlso Calflist(x).ToString = cows(a, 0) Then
                     CalvePhotolst.Items.Add(cows(a, 1))
+                    used(a) = True
+                    Exit For
                 End If
 
             Next
@@ -260,17 +263,17 @@ Partial Public Class Search
             ' ListBox sorting compares the entries as text, not as numbers.
             Foundlist.Sorted = True
 
-            ' These traits are reversed after sorting so the largest values come first.
+            ' These traits are re-sorted by number after sorting so the largest values come first.
             If numchecked = 16 Or numchecked = 14 Then
 
-                'Reverse the list and put it in a temporary array
+                'Sort the list largest first and put it in a temporary array
                 y = Foundlist.Items.Count - 1
                 ReDim cattle(y)
                 For x = 0 To y
                     cattle(x) = Foundlist.Items(x).ToString
                 Next
-                Array.Reverse(cattle)
-                'take it out of the list box and put it back in reversed
+                Array.Sort(cattle, Function(p As String, q As String) Val(q.Split("/"c)(0)).CompareTo(Val(p.Split("/"c)(0))))
+                'take it out of the list box and put it back in largest first
                 Foundlist.Items.Clear()
                 Foundlist.Sorted = False
 
@@ -455,9 +458,9 @@ Partial Public Class Search
                     If Len(temp) = 1 Then
                         temp = "0" & temp
                     End If
-                    ' Stores the date as month and two-digit day. For example, 5 March becomes
-                    ' "3,05".
-                    tosortcalf(a, sortby) = thedate.Month & "," & temp
+                    ' Stores the date as two-digit month and two-digit day. For example, 5 March becomes
+                    ' "03,05".
+                    tosortcalf(a, sortby) = thedate.Month.ToString("00") & "," & temp
 
                 End If
 
@@ -480,9 +483,9 @@ Partial Public Class Search
                     temp = tosortcalf(a, sortby)
                     If temp <> "N/A" Then
                         tempnum = Len(temp)
-                        ' Drops the first five characters and keeps the rest. Mid stops at the end
-                        ' of the string, so the longer length asked for is harmless.
-                        temp = Mid(temp, 6, Len(temp) - 4)
+                        ' Drops the first five characters and keeps the rest. Mid with no length
+                        ' keeps everything to the end of the string.
+                        temp = Mid(temp, 6)
 
                         cowname = temp
                         setcowtagvalue()
@@ -589,7 +592,7 @@ Partial Public Class Search
                                 ' Birth sizes were scaled to fractions for sorting, so multiplying
                                 ' by 100 turns them back into whole numbers for display, e.g. 0.5
                                 ' becomes 50, and so does a "SMALL-" label.
-                                Sortedcalf(a, 7) = Int(Val(Sortedcalf(a, 7) * 100))
+                                Sortedcalf(a, 7) = Int(Math.Round(Val(Sortedcalf(a, 7)) * 100, 6))
                             End If
 
 
