@@ -45,6 +45,8 @@ Partial Public Class Search
             If cowname.Contains("*") Then
 
                 cowname = cowname.TrimEnd("*")
+                name = cowname
+                lgth = Len(cowname)
 
             End If
             For z = 1 To lgth
@@ -274,6 +276,25 @@ Partial Public Class Search
         PrintPreviewDialog1.Height = 600 * ratio
     End Sub
 
+    Private Sub resetprintpaging(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintEventArgs) Handles PrintDocument1.BeginPrint
+        page = 1
+        max = 1
+        x = 0
+        pgcount = 0
+        count = 0
+    End Sub
+
+    Private Function estcolwidth(ByVal first As Integer, ByVal rows As Integer) As Integer
+        Dim longest As Integer = 1
+        For i As Integer = first To Math.Min(first + rows - 1, RTBlines - 1)
+            If Len(toprintline(i)) > longest Then longest = Len(toprintline(i))
+        Next
+        If sfont.Bold = True Then
+            Return CInt(longest * sfont.SizeInPoints * 0.85) + clmspc
+        End If
+        Return CInt(longest * sfont.SizeInPoints * 0.79) + clmspc
+    End Function
+
     Private Sub Pagesetupbtn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Pagesetupbtn.Click
         PrintDialog1.ShowDialog()
 
@@ -344,6 +365,7 @@ Partial Public Class Search
         Dim Pagedatefnt As Font
         Dim cstm As Integer
         Dim scolbr As SolidBrush
+        Dim sfmt As StringFormat
         Dim lfheader As Integer
 
         Dim pgheight As Integer
@@ -356,6 +378,7 @@ Partial Public Class Search
         Try
 
             scolbr = New SolidBrush(scolor)
+            sfmt = New StringFormat
 
             Pagedatefnt = New System.Drawing.Font("Microsoft Sans Serif", 10)
             partl = New Font("Microsoft Sans Serif", fontnum) 'For User Selected
@@ -401,7 +424,7 @@ Partial Public Class Search
 
 
             'draws the page number on the left side of page (ln1)
-            e.Graphics.DrawString(page, partl, scolbr, 2, 10, New StringFormat)
+            e.Graphics.DrawString(page, partl, scolbr, 2, 10, sfmt)
 
             If page = 1 Then
 
@@ -409,12 +432,12 @@ Partial Public Class Search
                 e.Graphics.DrawImage(My.Resources.calf_copy, 25, 5, 35, 35)
 
 
-                e.Graphics.DrawString(Date.Today.ToLongDateString, Pagedatefnt, scolbr, HdxPos, 1, New StringFormat)
+                e.Graphics.DrawString(Date.Today.ToLongDateString, Pagedatefnt, scolbr, HdxPos, 1, sfmt)
 
-                e.Graphics.DrawString(header, partfp, scolbr, HdxPos, 30, New StringFormat)
+                e.Graphics.DrawString(header, partfp, scolbr, HdxPos, 30, sfmt)
 
-                e.Graphics.DrawString(Ptheader, Pagedatefnt, Brushes.IndianRed, lfheader + 30, 60, New StringFormat)
-                e.Graphics.DrawString(Plstheader, Pagedatefnt, Brushes.IndianRed, lfheader + 30, 75, New StringFormat)
+                e.Graphics.DrawString(Ptheader, Pagedatefnt, Brushes.IndianRed, lfheader + 30, 60, sfmt)
+                e.Graphics.DrawString(Plstheader, Pagedatefnt, Brushes.IndianRed, lfheader + 30, 75, sfmt)
 
 
                 ' Each heading line counted in Pstlines pushes the first row down by one date-font
@@ -467,6 +490,7 @@ Partial Public Class Search
                 ' so each page resumes at the next column and line. Both buttons reset them before
                 ' every job.
                 pgcount = pgcount + 1
+                pgcw(pgcount) = estcolwidth(x, If(page = 1, prntpglns, maxln))
                 collwdth = pgcw(pgcount)
 
                 'compares each columns total pdth and adds them to find page width based on pages used to print
@@ -485,7 +509,7 @@ Partial Public Class Search
 
                             ' totwdth already includes this column, so subtracting collwdth gives
                             ' its left edge.
-                            e.Graphics.DrawString(toprintline(x), sfont, scolbr, totwdth - collwdth + lfheader, yPos, New StringFormat)
+                            e.Graphics.DrawString(toprintline(x), sfont, scolbr, totwdth - collwdth + lfheader, yPos, sfmt)
 
                             count = count + 1
                             x = x + 1
@@ -496,7 +520,7 @@ Partial Public Class Search
                     Else
                         Do Until count >= maxln Or x > RTBlines - 1
                             yPos = ycor + count * sfont.Height
-                            e.Graphics.DrawString(toprintline(x), sfont, scolbr, totwdth - collwdth + lfheader, yPos, New StringFormat)
+                            e.Graphics.DrawString(toprintline(x), sfont, scolbr, totwdth - collwdth + lfheader, yPos, sfmt)
                             count = count + 1
                             x = x + 1
                         Loop
@@ -513,6 +537,7 @@ Partial Public Class Search
                 End If
 
                 ' The page ends once the next column would overrun the printable width.
+                pgcw(pgcount + 1) = estcolwidth(x, If(page = 1, prntpglns, maxln))
                 If totwdth + pgcw(pgcount + 1) > prntcols Then
                     more = True
                 End If
@@ -525,7 +550,7 @@ Partial Public Class Search
 
             ' Another page is requested while unprinted lines remain. page advances here for the
             ' number drawn at the top of the next page.
-            If x < RTBlines - 1 And page <= pg Then
+            If x < RTBlines And page <= pg Then
                 e.HasMorePages = True
                 page = page + 1
                 count = 0
@@ -538,6 +563,12 @@ Partial Public Class Search
 
         Catch ex As Exception
             MessageBox.Show("A Printing error has occured please close search and try again, & please inform Jordan --" & ex.Message)
+        Finally
+            If scolbr IsNot Nothing Then scolbr.Dispose()
+            If sfmt IsNot Nothing Then sfmt.Dispose()
+            If Pagedatefnt IsNot Nothing Then Pagedatefnt.Dispose()
+            If partl IsNot Nothing Then partl.Dispose()
+            If partfp IsNot Nothing Then partfp.Dispose()
         End Try
 
     End Sub
@@ -644,7 +675,7 @@ Partial Public Class Search
                     temp = Mid(temp, 6, Len(temp))
                     csvheader = csvheader & temp & ","
                     ' Cow column names collect in calfcomline and calf names in cowline. When calf
-                    ' data is included, the header is rebuilt with the calf names first.
+                    ' data is included, the header is rebuilt with the cow names first.
                     calfcomline = calfcomline & temp & ","
                 End If
 
@@ -671,7 +702,7 @@ Partial Public Class Search
 
             If findcalf Then
 
-                csvheader = cowline & calfcomline
+                csvheader = calfcomline & cowline
 
                 h = h & csvcalf
 
