@@ -156,8 +156,9 @@ Partial Public Class Search
         End If
 
         ' Division binds first, so this is ratioH minus half of ratioW. In the example,
-        ' |1.1536-0.96|+1.1536 = 1.3472, giving a form of 1347x842.
-        ratio = Math.Abs(ratioH - ratioW / 2.0) + ratio
+        ' |1.1536-0.96|+1.1536 = 1.3472, giving a form of 1347x842. The result is capped at
+        ' ratioW so the form is never wider than the working area.
+        ratio = Math.Min(Math.Abs(ratioH - ratioW / 2.0) + ratio, ratioW)
 
         Me.Width = CInt(Me.Width * ratio)
         Me.Height = CInt(Me.Height * ratio)
@@ -189,7 +190,7 @@ Partial Public Class Search
         ' Depends on Foundlist having been scaled in the loop above.
         Headcountlbl.Top = Foundlist.Bottom + 5
         closebtn.Top = 1
-        closebtn.Left = Me.Width - closebtn.Width + 10
+        closebtn.Left = Me.Width - closebtn.Width - 10
         minimizbtn.Top = 1
         ' Placed from closebtn, so closebtn has to be positioned first.
         minimizbtn.Left = closebtn.Left - (minimizbtn.Width + 20)
@@ -230,6 +231,7 @@ Partial Public Class Search
         Catch ex As Exception
             MessageBox.Show("Cannot continue --- You may not have formed your Herd Files or your Working Directory is not set to their location--See Tools--Create or Find your Herd")
             Me.Close()
+            Exit Sub
         End Try
 
         If Not My.Computer.FileSystem.DirectoryExists(Custdir) Then
