@@ -413,6 +413,7 @@ Partial Public Class Search
         ' Relies on temp still holding the last VALUE_CATEGORY entry added, which it does right
         ' after a list pick. For example, BLACK_COLOR becomes BLACK-_COLOR.
         selectedparts = temp.Split("_")
+        If selectedparts.Length < 2 Then Exit Sub
         Searchitemlst.Items.Remove(temp)
         temp = selectedparts(0) & "-_" & selectedparts(1)
         Searchitemlst.Items.Add(temp)
