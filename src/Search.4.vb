@@ -251,7 +251,7 @@ Partial Public Class Search
             ' sorts searches and sets highest and lowest values
             ' counts number of searches needing sort order and counts searches
 
-            For y = 0 To 23
+            For y = 0 To 24
                 If itemnum(y) > 1 Then cfchecknum = cfchecknum + (itemnum(y) - 1)
             Next
             ' cfchecknum is the number of distinct categories chosen. For 5 entries with two in
@@ -589,6 +589,10 @@ Partial Public Class Search
                 End If
             End If
 
+            If ic = 1 Then
+                Hcy = CInt(MB(1))
+                Lcy = CInt(MB(1))
+            End If
             If ic > 1 Then
                 If Val(MB(1)) > Val(MB(2)) Then
                     Hcy = CInt(MB(1))
