@@ -38,16 +38,16 @@ Partial Public Class Search
                         ' These fields skip the exact-text loop. The dedicated category checks
                         ' below handle them instead.
                         If x = 3 Or x = 11 Or x = 15 Or x = 16 Or x = 17 Or x = 18 Or x = 19 Or x = 20 Or x = 21 Or x = 22 Then
-                            z = x
+                            ' handled by the category checks below
                         Else
                             For m = 0 To searchcount
 
                                 ' For category 4 with a range item, a match is counted when the
-                                ' calf's value differs from the item with its end characters
-                                ' trimmed.
+                                ' calf's value lies within the low-high range given by the item.
                                 If catnum(m) = 4 And x = 4 And FindItem(m).Contains("-") Then ' is a cf# using range i.e.10-15
                                     tempit = FindItem(m).Trim(Chr(45))
-                                    If tempit <> temp.ToUpper Then
+                                    Dim rangeParts() As String = tempit.Split(Chr(45))
+                                    If temp <> "" AndAlso Val(temp) >= Val(rangeParts(0)) AndAlso Val(temp) <= Val(rangeParts(rangeParts.Length - 1)) Then
                                         check = check + 1
                                     End If
 
@@ -83,7 +83,7 @@ Partial Public Class Search
                                     End If
                                     m = m + 1
                                 Loop
-                            ElseIf x = 3 Then
+                            ElseIf x = 3 And temp <> "" Then
                                 For m = 0 To searchcount
                                     If Cat(m) = "DAY BORN" Then
                                         Dim ayr As String = ACalf(tg, y, 1).ToUpper.Trim
