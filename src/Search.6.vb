@@ -3,7 +3,7 @@ Partial Public Class Search
 
     ''' <summary>
     ''' Each cow counts one point per satisfied criterion in check and is listed when check reaches
-    ''' cfchecknum. Fields 2, 3, 11, 14, 16 and 22 are left to the range, date and contains tests
+    ''' cfchecknum. Fields 2, 3, 11, 14, 16, 18 and 22 are left to the range, date and contains tests
     ''' below, and every other field scores on an exact match where catnum(m) equals the field
     ''' index.
     ''' </summary>
@@ -58,7 +58,7 @@ Partial Public Class Search
                     Next
                 End If
 
-                If x = 2 Or x = 3 Or x = 11 Or x = 14 Or x = 16 Or x = 22 Then
+                If x = 2 Or x = 3 Or x = 11 Or x = 14 Or x = 16 Or x = 18 Or x = 22 Then
                     z = x
                 Else
                     For m = 0 To searchcount - 1
@@ -235,11 +235,11 @@ Partial Public Class Search
                 CMPSh(t) = tg
                 t = t + 1
 
-                ' At HDsize matches the search stops. The head count, list display and SortCows
-                ' are all skipped.
+                ' At HDsize matches the search stops, and the cows found so far are counted,
+                ' shown and sorted.
                 If t >= HDsize Then
                     MessageBox.Show(HDsize & " Found Narrow your search")
-                    Return
+                    Exit For
                 End If
             End If
 
@@ -393,7 +393,11 @@ endit:
         Loop
         My.Settings.Save()
         photolistlbl.Visible = True
-        Foundlist.ColumnWidth = (Len(Foundlist.Items(t - 2)) * 6) + 20
+        ln = ""
+        For x = 0 To Foundlist.Items.Count - 1
+            If Len(Foundlist.Items(x).ToString) > Len(ln) Then ln = Foundlist.Items(x).ToString
+        Next
+        Foundlist.ColumnWidth = (Len(ln) * 6) + 20
 
         ' Turning Sorted off keeps the existing order, so later additions are not re-sorted while
         ' the row indexes stay aligned.
