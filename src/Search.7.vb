@@ -76,7 +76,7 @@ Partial Public Class Search
 
                     '(*If the item matches compare each search item with the corresponding cow item*)
 
-                    If Me.x = 2 Or Me.x = 3 Or Me.x = 11 Or Me.x = 14 Or Me.x = 16 Or Me.x = 22 Then
+                    If Me.x = 2 Or Me.x = 3 Or Me.x = 11 Or Me.x = 14 Or Me.x = 16 Or Me.x = 18 Or Me.x = 22 Then
                         'These should be looked at individually
                         Me.z = Me.x
                     Else
@@ -113,7 +113,7 @@ Partial Public Class Search
                         ' that fails to parse goes to the Catch below and earns nothing.
                         If Me.x = 3 And dayspan <> 0 Then 'use dayspan instead of date for DOB
                             m = 0
-                            Do While m <= searchcount And Me.temp <> ""
+                            Do While m <= searchcount - 1 And Me.temp <> ""
                                 If Me.Cat(Me.m) = "DAY BORN" Then
                                     Dim tempdate As String = Me.ACow(Me.CMPSh(i), 2).ToUpper.Trim
                                     Dim tempdate1 As Date = Me.temp & "/" & tempdate 'cows DOB
@@ -130,7 +130,7 @@ Partial Public Class Search
                             Loop
                         Else
                             If Me.x = 3 Then '(* Compare the dates *)
-                                For m = 0 To searchcount
+                                For m = 0 To searchcount - 1
                                     If Me.Cat(Me.m) = "DATE BORN" Then
                                         Dim tempdate As String = Me.ACow(Me.CMPSh(i), 2).ToUpper.Trim
                                         If CDate(Me.temp & "/" & tempdate) = CDate(Me.Ldyb & "," & tempdate) Then
