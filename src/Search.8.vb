@@ -17,7 +17,7 @@ Partial Public Class Search
         Try
             SearchProgressBar.Visible = True
             SearchProgressBar.Value = 0
-            SearchProgressBar.Maximum = Cend + 1
+            SearchProgressBar.Maximum = l + 1
             t = 0
             ' Rows 0 to HDsize and columns 0 to 24 are cleared, so tempcalf and foundcalf must be
             ' at least that size. A smaller array throws into the outer handler.
@@ -34,7 +34,7 @@ Partial Public Class Search
             z = 0
             For j = 0 To l
                 out = "no"
-                SearchProgressBar.Value = l
+                SearchProgressBar.Value = j
                 y = 0
                 ' y runs from 0 to AAll of the herd, inclusive. A herd whose first cell is "*GONE"
                 ' is skipped entirely.
@@ -315,10 +315,10 @@ Partial Public Class Search
                                     If temp.Contains(FindItem(m)) Then
                                         check = check + 1
                                         Exit While
-                                    ElseIf FindItem(m) = "Day" And temp.Contains("Day") Then
+                                    ElseIf FindItem(m) = "Day" And temp.Contains("DAY") Then
                                         check = check + 1
                                         Exit While
-                                    ElseIf FindItem(m) = "Night" And temp.Contains("Night") Then
+                                    ElseIf FindItem(m) = "Night" And temp.Contains("NIGHT") Then
                                         check = check + 1
                                         Exit While
                                     End If
