@@ -194,8 +194,8 @@ Partial Public Class SendtoPasture
     End Sub
 
     Private Sub Pasture1_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Pasture1.SelectedIndexChanged
-        ' Any error in either branch ends the handler without a message, including errors from the
-        ' file reads in showgetcullrecord.
+        ' Any error in either branch ends the handler with a message and closes open files,
+        ' including errors from the file reads in showgetcullrecord.
         Try
             ' With Panel1 hidden, a click returns the cow to the herd list. With Panel1 shown, the
             ' cow stays in Pasture1: it is added to ExcullLtBx and its stored record is shown.
@@ -226,7 +226,8 @@ Partial Public Class SendtoPasture
                 showgetcullrecord()
             End If
         Catch ex As Exception
-
+            FileClose()
+            MsgBox(ex.Message)
         End Try
     End Sub
     ''' <summary>
@@ -247,7 +248,7 @@ Partial Public Class SendtoPasture
         findcow()
         ' Doit is set True just above, so only findcow can clear it. When it does, no record is
         ' read and the text box stays empty from the Clear at the start.
-        If Doit = False Then Exit Sub
+        If Doit = False Then FileClose() : Exit Sub
         ' Val returns 0 for text that does not start with a number, which selects the first
         ' record. For text like "12A" it reads only the leading digits.
         tg = Val(herdnumber)
