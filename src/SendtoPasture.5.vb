@@ -169,9 +169,9 @@ Partial Public Class SendtoPasture
     ''' give "B1,B2,".
     ''' </summary>
     Private Sub SaveBPlists()
-        ' The check is on a directory, while the file below is named by appending the year to that
-        ' same path.
-        If Not My.Computer.FileSystem.DirectoryExists(Custdir & "\Bulls\BLPst") Then
+        ' The check is on the Bulls folder, which holds the file below; the file name is BLPst
+        ' followed by the year.
+        If Not My.Computer.FileSystem.DirectoryExists(Custdir & "\Bulls") Then
             Exit Sub
         End If
         Dim maxbulls As Integer = 0
@@ -209,16 +209,19 @@ Partial Public Class SendtoPasture
         Dim maxbulls As Integer
         Dim yrs(20) As String
         Dim count As Integer = 0
+        Dim maxpast As Integer = 0
         'get line count
         For z = styr To dyr
             bullyr = z
             If My.Computer.FileSystem.FileExists(Custdir & "\Bulls\BLPst" & bullyr & ".kdp") Then
                 Dim s As IO.StreamReader
                 s = My.Computer.FileSystem.OpenTextFileReader(Custdir & "\Bulls\BLPst" & bullyr & ".kdp")
+                Try
                 Dim xx As Integer
                 Dim xs As Integer = s.ReadLine
                 xx = s.ReadLine
                 If xx > maxbulls Then maxbulls = xx
+                If xs > maxpast Then maxpast = xs
                 ReDim yrs(xs)
                 For past = 1 To xs
                     yrs(past) = s.ReadLine
@@ -234,7 +237,9 @@ Partial Public Class SendtoPasture
                         Next
                     End If
                 Next
+                Finally
                 s.Close()
+                End Try
                 havebulls = True
                 count += 1
             End If
@@ -246,7 +251,8 @@ Partial Public Class SendtoPasture
             temp = ""
             y = 0
             For z = styr To dyr           ' this is each year
-                For past = 1 To count         ' this is each pasture in the yr
+                If Not My.Computer.FileSystem.FileExists(Custdir & "\Bulls\BLPst" & z & ".kdp") Then Continue For
+                For past = 1 To maxpast         ' this is each pasture in the yr
                     bc = 0
                     For x = 0 To maxbulls            'this is each bull in the pasture
                         If Not listbulls(y, past, x) Is Nothing Then
@@ -256,7 +262,7 @@ Partial Public Class SendtoPasture
                         End If
                     Next
                     temp = temp.Trim("/")
-                    If past < count And bc <= x Then
+                    If past < maxpast And bc <= x Then
                         temp = temp & "@"
                     End If
                 Next
@@ -277,18 +283,18 @@ Partial Public Class SendtoPasture
         Dim bb As Integer = dyr - styr
         x = bb
         ' ReDim without Preserve discards what was read above, so the data now survives only in
-        ' temp. The new array holds bull positions 0 to 3 per pasture.
-        ReDim listbulls(x, count, 3)
+        ' temp. The new array holds at least bull positions 0 to 3 per pasture.
+        ReDim listbulls(x, maxpast, Math.Max(3, maxbulls))
         Dim templine As String = ""
 
         Dim stmp1() As String = Split(temp, Chr(174))     'indicates the new bullyr
         For x = 0 To stmp1.Length - 1     'bullyr is x
             Dim stmp2() As String = Split(stmp1(x), "@")     'past
-            For y = 0 To stmp2.Length - 1    'past is y
+            For y = 0 To stmp2.Length - 1    'past is y + 1
                 Dim stmp3() As String = Split(stmp2(y), "/") 'string of bulls 
                 For z = 0 To stmp3.Length - 1
                     Dim stmp4() As String = Split(stmp3(z), ",")
-                    listbulls(x, y, z) = stmp3(z)
+                    listbulls(x, y + 1, z) = stmp3(z)
                     templine = templine & stmp3(z) & "/"
                 Next
                 templine = templine.Trim("/")
@@ -302,7 +308,7 @@ Partial Public Class SendtoPasture
         ' Load Array
 
         For x = 0 To bb
-            For y = 1 To count
+            For y = 1 To maxpast
                 For z = 0 To 2
                     If Not listbulls(x, y, z) Is Nothing Then
                         ' Entries have the form year,pasture,bull, so bug(2) is the bull name.
