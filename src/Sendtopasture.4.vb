@@ -64,8 +64,8 @@ Partial Public Class SendtoPasture
         ' No row matched, so nothing is written and Doit is set False.
         If sireline = -1 Then Doit = False : Exit Sub
         ' Padding keeps the written field 10 characters wide whatever the name length. A ptemp
-        ' longer than 10 characters gives Space a negative count, which raises an error.
-        temp = ptemp + Space(10 - Len(ptemp))
+        ' longer than 10 characters is cut to its first 10 characters.
+        temp = ptemp.PadRight(10).Substring(0, 10)
 
         ' This uses the same layout as getcalf, and pcount picks the field inside the row (270 or
         ' 280). For example, herd 2, row 3, pcount 280 gives 14280 + 1530 + 280 + 1 = 16091.
@@ -457,6 +457,7 @@ Partial Public Class SendtoPasture
         Catch ex As Exception
             MessageBox.Show("An Error has occured while saving" & pastyr & " Working Pasture files---Please Inform Developer" & ex.Message)
             FileClose()
+            Exit Sub
         End Try
 
         SaveListsbtn.Text = pastyr & " files saved"
