@@ -150,8 +150,11 @@ Partial Public Class Treatment
         fname = My.Settings.UserDir & "\" & (My.Settings.Herdone) & "\CCIAMove\" & test
         filenum = FreeFile()
         FileOpen(filenum, fname, OpenMode.Input, OpenAccess.Default, OpenShare.Default)
-        Input(filenum, temp1)
-        FileClose()
+        Try
+            Input(filenum, temp1)
+        Finally
+            FileClose(filenum)
+        End Try
         Call moveintosourcelst()
     End Sub
 
@@ -249,7 +252,7 @@ Partial Public Class Treatment
         Dim rpcount As Integer      ' pass info at row to array so replaccemnet chars can be used 
         Dim colcount As Integer
         Savefilename = Savefilename.Trim
-        Dim temp3(500, 21) As String
+        Dim temp3(MedsGrid.Rows.Count, MedsGrid.ColumnCount) As String
         For rpcount = 0 To MedsGrid.Rows.Count - 1
             For colcount = 0 To MedsGrid.ColumnCount - 1
                 If MedsGrid(colcount, rpcount).Value Is Nothing Then
@@ -385,6 +388,8 @@ Partial Public Class Treatment
             gridcountlbl.Text = "Treat " & MedsGrid.Rows.Count
             Me.Cursor = Cursors.Arrow
         Catch ex As Exception
+            Me.Cursor = Cursors.Arrow
+            MessageBox.Show("Error adding animal to treatment list " & ex.Message)
         End Try
     End Sub
 
@@ -410,12 +415,12 @@ Partial Public Class Treatment
                 End If
             End If
         Next x
-        For x = 0 To y
+        For x = Sourcelst.Items.Count - 1 To goback Step -1
             If Sourcelst.Items.Count = goback Then
                 Exit Sub
             End If
-            If Sourcelst.Items.Item(goback).ToString = Chr(32) Then
-                Sourcelst.Items.RemoveAt(goback)
+            If Sourcelst.Items.Item(x).ToString = Chr(32) Then
+                Sourcelst.Items.RemoveAt(x)
             End If
         Next
 
@@ -444,10 +449,10 @@ Partial Public Class Treatment
                 Call Getgridinfo()
             End If
         Next x
-        For x = 0 To boxcount
+        For x = boxcount To 0 Step -1
             y = (Sourcelst.Items.Count - 1)
-            If Sourcelst.Items.Item(0).ToString = Chr(32) Then
-                Sourcelst.Items.RemoveAt(0)
+            If Sourcelst.Items.Item(x).ToString = Chr(32) Then
+                Sourcelst.Items.RemoveAt(x)
             End If
         Next
 
@@ -463,7 +468,11 @@ Partial Public Class Treatment
                 Exit Sub
             End If
             temp = Sourcelst.Items(x)
+            Sourcelst.SelectedIndex = -1
             Sourcelst.SelectedItem = Sourcelst.Items(x)
+            If Sourcelst.Items.Count - 1 = boxcount Then
+                Exit Sub
+            End If
         Loop
     End Sub
 End Class
