@@ -57,7 +57,7 @@ Partial Public Class Treatment
         ' The margin is a tenth of the working area; for a 1920 x 1040 area this gives 192 and
         ' 104, leaving 1728 x 936.
         mbarwth = (workingrectangleWTH * 100) / 1000
-        mbarht = (workingrectangleHGT * 100) / 700
+        mbarht = (workingrectangleHGT * 100) / 1000
         hgt = workingrectangleHGT - mbarht
         wth = workingrectangleWTH - mbarwth
         '******sets form to size of work area
