@@ -65,8 +65,8 @@ Partial Public Class VeiwPhotos
             midX = Me.Width / 2
             midY = Me.Height / 2
 
-            newX = MousePosition.X
-            newY = MousePosition.Y
+            newX = PointToClient(MousePosition).X
+            newY = PointToClient(MousePosition).Y
             zoom = arrow
             ' Limits on the photo width: stop shrinking below 500 and stop enlarging above 5000.
             If PBX.Width < 500 And zoom < 1 Then Exit Sub
@@ -165,7 +165,7 @@ Partial Public Class VeiwPhotos
     Private Sub getphotonames()
         Cowlstbx.Items.Clear()
         prntcowlst.Items.Clear()
-        If My.Settings.Photolst <> "none" Or My.Settings.Photolst = "" Then
+        If My.Settings.Photolst <> "none" And My.Settings.Photolst <> "" Then
             Dim Plist() As String
             ' Photolst is a comma-separated list of names. A name is listed only if its .JPG
             ' exists, and both lists are kept in step.
