@@ -65,7 +65,7 @@ Partial Public Class VeiwPhotos
     ''' <summary>
     ''' Reads and overwrites the Cowname field. Names starting with "{" get key "0". Otherwise
     ''' trailing "*" is dropped and digit runs are zero-padded. Every character then becomes its
-    ''' decimal ASCII code, and the first letter (code &gt; 64) gets 100 added.
+    ''' three-digit decimal ASCII code, and the first letter (code &gt; 64) gets 100 added.
     ''' </summary>
     Private Sub setcowtagvalue()
         Dim length As Integer
@@ -90,9 +90,10 @@ Partial Public Class VeiwPhotos
             'Sort cow names
             ' ************************************
             If Cowname.Contains("*") Then Cowname = Cowname.TrimEnd("*"c)
+            length = Len(Cowname)
             For X = 1 To length
                 ' A purely numeric name is left-padded to 6 digits, e.g. "42" -> "000042" -> key
-                ' "484848485250".
+                ' "048048048048052050".
                 If IsNumeric(Cowname.Trim) Then
                     For inum = 1 To 6 'Max length now is 6
                         If Len(tmpname) < 6 Then
@@ -122,12 +123,12 @@ Partial Public Class VeiwPhotos
                 chrasc = Asc(Mid(Cowname, X, 1))
 
                 If chrasc > 64 And numflag = False Then
-                    ' Only the first letter is bumped, e.g. "A01" -> "165" & "48" & "49" =
-                    ' "1654849".
+                    ' Only the first letter is bumped, e.g. "A01" -> "165" & "048" & "049" =
+                    ' "165048049".
                     chrasc = chrasc + 100
                     numflag = True
                 End If
-                tmpcowname = tmpcowname & chrasc
+                tmpcowname = tmpcowname & chrasc.ToString("000")
             Next
             Cowname = tmpcowname
 
@@ -207,8 +208,9 @@ Partial Public Class VeiwPhotos
             FileClose()
         Catch ex As Exception
             ' FileClose with no arguments closes every file opened with FileOpen. Errors end the
-            ' scan silently.
+            ' scan and are reported.
             FileClose()
+            MessageBox.Show("An Error has occured while reading the Herd file " & ex.Message)
             Exit Sub
         End Try
 
@@ -505,9 +507,9 @@ Partial Public Class VeiwPhotos
         Dim botX As Integer = 30
         Dim botY As Integer = 90
         Dim tempX, tempY As Integer
-        ' Screen coordinates of the pointer are compared with the form size, so the drag halts
+        ' Screen coordinates of the pointer are compared with the form bounds, so the drag halts
         ' near the right and bottom edges.
-        If MousePosition.Y + 20 > Me.Height Or MousePosition.X + 20 > Me.Width Then Exit Sub
+        If MousePosition.Y + 20 > Me.Bottom Or MousePosition.X + 20 > Me.Right Then Exit Sub
         If MousePosition.Y < Me.Top Or MousePosition.X < Me.Left Then Exit Sub
 
         If movephoto Then
