@@ -208,6 +208,7 @@ Partial Public Class Weights
         If My.Computer.FileSystem.DirectoryExists(Custdir) = False Then
             MessageBox.Show("Cannot continue---Your Directory is not set to any Herd Book Files---See Tools--Create or Find your Herd")
             Me.Close()
+            Exit Sub
         End If
         getfilelist()
         tempnum = fileyearslst.Items.Count - 1
@@ -399,6 +400,8 @@ Partial Public Class Weights
             MessageBox.Show("Sorry Unable to Load weights." & myex.Message() & Erl())
 
             Exit Sub
+        Finally
+            FileClose()
         End Try
         tempnum = 0
         Foundlist.SelectedIndex = 0
@@ -515,7 +518,7 @@ Partial Public Class Weights
             For i = 0 To Foundlist.Items.Count - 1
                 All = Sortedcalf(i, 7)
                 herdnum = Sortedcalf(i, 4)
-                cowname = Sortedcalf(t, 6)
+                cowname = Sortedcalf(i, 6)
                 listnum = i
 
                 If YrlngHrd = True Then
@@ -600,7 +603,7 @@ Partial Public Class Weights
 
     Private Sub Wdatelbl_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles Wdatelbl.MouseLeave
 
-        If IsDate(Weighday) Then Wdatelbl.Text = Weighday.ToString("MMM,dd,yyyy")
+        If Weighday.Year <> 1 Then Wdatelbl.Text = Weighday.ToString("MMM,dd,yyyy")
 
 
     End Sub
