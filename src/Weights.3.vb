@@ -119,6 +119,7 @@ Partial Public Class Weights
         Try
             Dim nonebirthwt, nonebwt, emptydates, nostmale, nosthfem, yearnum As Integer
             Dim avhfem, avstm As Double
+            Dim calfday As Date
             emptydates = 0
             nowts = 0
             If recal < 0 Then Exit Sub
@@ -139,25 +140,33 @@ Partial Public Class Weights
                     nowts = nowts + 1
                     Sortedcalf(t, 9) = ""
                     Sortedcalf(t, 10) = ""
-                    Sortedcalf(t, 10) = ""
+                    Sortedcalf(t, 14) = ""
                 Else
-                    ' This overwrites the form-wide Weighday, so afterwards it holds the last
-                    ' weighed calf's date rather than the picked one.
-                    If IsDate(Sortedcalf(t, 13)) Then Weighday = Sortedcalf(t, 13)
+                    ' The calf's stored weigh date is used for this calf only, so Weighday keeps
+                    ' the picked date.
+                    calfday = Weighday
+                    If IsDate(Sortedcalf(t, 13)) Then calfday = CDate(Sortedcalf(t, 13))
                     ' On a recalculation, every weighed calf's weigh date is replaced by the
                     ' picker value. recadate is cleared only at the end of a pass that completes.
                     If recadate Then
                         Weighday = DateTimePicker1.Value
+                        calfday = Weighday
                         Sortedcalf(t, 13) = Weighday.ToString("MMM,dd,yyyy")
 
                     End If
-                    daysoncow = Weighday.Subtract(Tagsdate)
+                    daysoncow = calfday.Subtract(Tagsdate)
+                    If daysoncow.Days = 0 Then
+                        Sortedcalf(t, 9) = ""
+                        Sortedcalf(t, 10) = ""
+                        Sortedcalf(t, 14) = daysoncow.Days
+                        Continue For
+                    End If
                     Call getbirthwt()
                     ' Assigning to Integer tempnum3 rounds gain×100 to a whole number (ties go to
                     ' even), so adgn keeps two decimals. Example: weight 500, birth weight 75, 200
                     ' days gives 425/200×100 = 212.5, stored as 212, so adgn is 2.12 and Twodwt =
-                    ' CInt(2.12×205+75) = 510. Zero days gives infinity, which cannot convert to
-                    ' Integer, and the exception ends the whole loop through the Catch.
+                    ' CInt(2.12×205+75) = 510. A calf with zero days has its gain columns
+                    ' cleared above instead.
                     tempnum3 = ((weight - birthwt) / (Val(daysoncow.Days)) * 100)
                     adgn = tempnum3 / 100
                     Twodwt = CInt(adgn * 205 + birthwt)
@@ -189,8 +198,8 @@ Partial Public Class Weights
                 End If
 
             Next
-            Heiferwtlbl.Text = nosthfem & " Heifers Avwt  " & Int(nonebirthwt / nosthfem)
-            Steerswt.Text = nostmale & " Steers Avwt  " & Int(nonebwt / nostmale)
+            If nosthfem > 0 Then Heiferwtlbl.Text = nosthfem & " Heifers Avwt  " & Int(nonebirthwt / nosthfem)
+            If nostmale > 0 Then Steerswt.Text = nostmale & " Steers Avwt  " & Int(nonebwt / nostmale)
 
             ' Average daily gain is rounded to two decimals the same way. A zero count leaves the
             ' label unchanged.
@@ -213,10 +222,12 @@ Partial Public Class Weights
         End Try
     End Sub
     ''' <summary>
-    ''' Maps the size grade in column 3 of row t to a birth weight, with blank counted as Med.
+    ''' Maps the size grade in column 3 of row t to a birth weight, with blank or an unlisted grade
+    ''' counted as Med and a number taken as the weight.
     ''' </summary>
     Private Sub getbirthwt()
         If IsNumeric(Sortedcalf(t, 3)) = False Then
+            birthwt = 75
             If Sortedcalf(t, 3) = "Small-" Then birthwt = 50
             If Sortedcalf(t, 3) = "Small" Then birthwt = 60
             If Sortedcalf(t, 3) = "Small+" Then birthwt = 65
@@ -230,6 +241,8 @@ Partial Public Class Weights
             If Sortedcalf(t, 3) = "XLarg" Then birthwt = 120
             If Sortedcalf(t, 3) = "XLarg+" Then birthwt = 130
             If Sortedcalf(t, 3) = "" Then birthwt = 75
+        Else
+            birthwt = CInt(Val(Sortedcalf(t, 3)))
         End If
 
     End Sub

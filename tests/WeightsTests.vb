@@ -7,15 +7,22 @@ Public Class WeightsTests
 
     ''' <summary>
     ''' A herd with three calves of this year born Mar 15 (steer 12, heifer 13, steer 14, sizes
-    ''' left blank), Enter Weights opened from the main page, calves loaded, Oct 1 picked.
+    ''' left blank unless steer 14's is given), Enter Weights opened from the main page, calves
+    ''' loaded, Oct 1 picked.
     ''' </summary>
-    Private Function OpenWithCalves() As WindowsApplication1.Weights
+    Private Function OpenWithCalves(Optional ByVal steer14Size As String = "") As WindowsApplication1.Weights
         MakeHerd()
         Dim main = OpenMainpage()
         For Each c In {({"DAISY", "12", "Male"}), ({"ROSE", "13", "Female"}), ({"MAY", "14", "Male"})}
             AddCow(c(0), "M" & c(1), yr - 4)
             AddCalf(c(0), c(1), c(2), New Date(yr, 3, 15))
         Next
+        If steer14Size <> "" Then
+            LoadCow("MAY")
+            Raise(main.cfsizetxbx, "DoubleClick")
+            main.cfsizetxbx.Text = steer14Size
+            Raise(main.cfsavebtn, "Click")
+        End If
         Raise(main.ToolStripweights, "Click")
         Dim w = MyProject.Forms.Weights
         Raise(w.LoadCalvesToolStripMenuItem, "Click")
@@ -74,6 +81,18 @@ Public Class WeightsTests
         Assert.Equal("2 Steers AvDg 2.25", w.Stravdglbl.Text)
         Assert.Equal("1 Heifers Avwt  460", w.Heiferwtlbl.Text)
         Assert.Equal("1 Heifers AvDg  1.92", w.hfavdglbl.Text)
+    End Sub
+
+    ''' <summary>
+    ''' Steer 14 weighed 101 lb at birth: (551 - 101) / 200 = 2.25, 205-day 2.25 * 205 + 101 =
+    ''' 562.25, 562; the blank-size steer before it in the list must not lend its 75 lb.
+    ''' </summary>
+    <Fact>
+    Public Sub A_typed_birth_weight_is_used_for_its_own_calf()
+        Dim w = OpenWithCalves("101")
+        EnterWeights(w, "460", "500", "551")
+        Dim calves = CType(Field(w, "Sortedcalf"), String(,))
+        Assert.Equal({"2.25", "562"}, {calves(2, 9), calves(2, 10)})
     End Sub
 
     <Fact>
