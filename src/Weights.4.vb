@@ -30,8 +30,8 @@ Partial Public Class Weights
                         ' Day of year is zero-padded to three digits so the string sort of
                         ' SortDatelst matches numeric order, e.g. Feb 5 gives "036@" plus the tag;
                         ' the year plays no part in the order.
-                        If Len(adg) < 3 Then adg = "0" + adg
                         If Len(adg) < 2 Then adg = "0" + adg
+                        If Len(adg) < 3 Then adg = "0" + adg
                         SortDatelst.Items.Add(adg + "@" + foundcalf(t, 1))
                     Else
                         ' Calves without a valid birth date get no key, so they drop out of the
@@ -107,7 +107,7 @@ Partial Public Class Weights
         Try
 
             Dim tmp3 As New Integer
-            Dim tmp4, tmp5 As Integer
+            Dim tmp4 As Double, tmp5 As Integer
             Dim calfrecd() As String
             Dim tmp6 As Integer
             tmp3 = -1
@@ -149,7 +149,7 @@ Partial Public Class Weights
                 ' calf is then added as one more record.
                 If Val(calf(y, 16)) > 150 Then
                     tmp5 = tmp5 + 1
-                    tmp4 = tmp4 + CInt(Val(calf(y, 18)))
+                    tmp4 = tmp4 + Val(calf(y, 18))
                     tmp6 = tmp6 + CInt(Val(calf(y, 16)))
                 End If
             Next
@@ -232,7 +232,7 @@ Partial Public Class Weights
             doit = ""
 
             MessageBox.Show(Sortedcalf(t, 8) + " calf has an invalide birth date--cannot continue--Please exit weights and fix birthdate")
-        Else
+        ElseIf Foundlist.Items.Count > 0 Then
             Foundlist.SelectedIndex = 0
         End If
 
@@ -329,12 +329,13 @@ Partial Public Class Weights
         Dim rtdate As Date ' Applied by Dates
         Dim monthsnow As Integer
         Dim wasbad As Integer
+        Dim baseday As Date
 
         Try
 
             wasbad = 0
             If recal < 0 Then Exit Sub
-            nowts = 0 : monthsnow = 0 : Tagsdate = Weighday.Date
+            nowts = 0 : monthsnow = 0 : Tagsdate = Weighday.Date : baseday = Weighday
             For t = 0 To Foundlist.Items.Count - 1
                 extrardg = CInt(Val(Sortedcalf(t, 19)))
                 ' A weaning weight of 150 or less counts as missing and leaves the calf with a
@@ -342,7 +343,7 @@ Partial Public Class Weights
                 If extrardg <= 150 Then monthsnow = monthsnow + 1
                 yrwt = 0
                 adgn = 0
-                yrwt = 0 : weaning = 0 : steerwt = 0 : cowrecs = 0 : steerrecs = 0
+                yrwt = 0 : weaning = 0 : steerwt = 0 : cowrecs = 0 : steerrecs = 0 : offsetdays = 0 : Weighday = baseday
                 weight = CInt(Val(Sortedcalf(t, 0)))
 
                 If IsDate(Sortedcalf(t, 8)) Then
