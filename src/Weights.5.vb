@@ -87,7 +87,7 @@ Partial Public Class Weights
             If chckdatefrmt = True Then Call checkdate()
             ' Int truncates the average; heifers of 500 and 525 give 1025 / 2 = 512.5, shown as
             ' 512.
-            Heiferwtlbl.Text = "Heifers Avwt  " & Int(heifsum / heifcount) : Steerswt.Text = "Steers Avwt  " & Int(steersum / steercount)
+            Heiferwtlbl.Text = "Heifers Avwt  " & Int(heifsum / Math.Max(heifcount, 1)) : Steerswt.Text = "Steers Avwt  " & Int(steersum / Math.Max(steercount, 1))
             Countlbl.Text = "total " & Foundlist.Items.Count
             Countlbl.ForeColor = Color.Gold
             ' The picker defaults to Jan 1 of the year after the calf year.
@@ -98,6 +98,7 @@ Partial Public Class Weights
             MessageBox.Show("Permission to use folder is denied, your computer's system security may not allow." & ex.Message)
 
         Catch ex As Exception
+            FileClose(filenum)
             MessageBox.Show("File could processed " & ex.Message)
 
         End Try
@@ -199,7 +200,7 @@ Partial Public Class Weights
             tm = 0
             Savedlbl.Show()
             Timer1.Enabled = True
-            If My.Computer.FileSystem.FileExists(Custdir & "\Weights\YRweights\" & Yrngflname) = True Then
+            If My.Computer.FileSystem.FileExists(Custdir & "\Weights\YRweights\" & Yrngflname) = True And My.Computer.FileSystem.FileExists(Custdir & "\Weights\YRweights\" & Yrngflname & ".wk") = True Then
 
                 Dim check As Integer = My.Computer.FileSystem.GetFileInfo(Custdir & "\Weights\YRweights\" & Yrngflname & ".wk").Length
                 If check = Nothing Then
