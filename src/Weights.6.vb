@@ -49,6 +49,7 @@ Partial Public Class Weights
             End If
 
             ' Each record is 20 fields read in a row, and row t must stay within the array bounds.
+            Try
             Do Until EOF(filenum)
                 For z = 0 To 19
                     Input(filenum, temp)
@@ -64,9 +65,11 @@ Partial Public Class Weights
                 t += 1
             Loop
 
+            Finally
             ' With no argument, FileClose closes every file opened with FileOpen, not only
             ' filenum.
             FileClose()
+            End Try
 
             If good = True Then
                 checkdate()
@@ -127,8 +130,8 @@ Partial Public Class Weights
             Next
 
             ' "/" divides as Double and Int truncates. For example, 2150 over 4 heifers shows 537.
-            Heiferwtlbl.Text = "Heifers Avwt  " + CStr(Int(hfsum / hfcount))
-            Steerswt.Text = "Steers Avwt  " + CStr(Int(hdsum / hdcount))
+            Heiferwtlbl.Text = "Heifers Avwt  " + If(hfcount > 0, CStr(Int(hfsum / hfcount)), "")
+            Steerswt.Text = "Steers Avwt  " + If(hdcount > 0, CStr(Int(hdsum / hdcount)), "")
             Countlbl.Text = "total " + CStr(Foundlist.Items.Count)
             Countlbl.ForeColor = Color.Gold
             calcyrlgwts()
