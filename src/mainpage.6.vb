@@ -295,7 +295,7 @@ Partial Public Class Mainpage
                 If out = "yes" Then Exit For 'end calf data load 
             Next
             For y = 0 To 13  ' test if a new calf is present
-                all = all + 1 '' Used to find the highest calfnumber
+                If calf(y, 1) <> "" Then all = y '' Used to find the highest calfnumber
                 temp = cfyear.ToString
                 If calf(y, 1) = cfyear.ToString Then ' finds matching age values
                     newyr = True
@@ -325,6 +325,7 @@ Partial Public Class Mainpage
                             If calf(here1, 3).Contains("F") Then Fborn = Fborn + 1 'adds first freashin 
                             If calf(here1, 3).Contains("M") Then Mborn = Mborn + 1
                             If calf(here1, 3).Contains("B") Then Mborn = Mborn + 1
+                            y = here1 ' the twin slot is already counted, so the next pass starts after it
                         End If
                     End If
                 End If
@@ -341,7 +342,7 @@ Partial Public Class Mainpage
                 ' "yes" and "no" values set here don't stop the herd load.
                 temp = calf(here1, 4) & "/" & calf(here1, 2) & "/" & calf(here1, 1) & "/" & cfyear.ToString
                 Dim thisday As String = Today.Month.ToString & "/" & Today.Day.ToString & "/" & cfyear.ToString
-                showday = CDate(thisday)
+                showday = New DateTime(CInt(cfyear), Today.Month, Today.Day)
                 ' This is the first day of the month in field 4, in the year in field 1. The span
                 ' runs from that day to today's month and day in cfyear.
                 PJday = CDate(calf(here1, 4) & "/" & calf(here1, 1))  'turns to date values
