@@ -254,8 +254,8 @@ Partial Public Class CLIA
             temp3 = day.DayOfYear
             ' Day of year is padded to three digits so that text order matches day order. For
             ' example, "045" comes before "120", while "45" would come after it.
-            If Len(temp3) < 3 Then temp3 = "0" & temp3
             If Len(temp3) < 2 Then temp3 = "0" & temp3
+            If Len(temp3) < 3 Then temp3 = "0" & temp3
             Sortdatelst.Items.Add(temp3 & "@" & foundcalf(t, 1))
         Next
         Sortdatelst.Visible = True
