@@ -321,7 +321,7 @@ Partial Public Class MoveIn
         End If
 
         ' The loaded name is kept, so the next save offers to overwrite the same file.
-        Me.movename = filelistbx.Text.Trim
+        Me.movename = deletelst.Items(filelistbx.SelectedIndex).ToString.Trim
         Me.Movefile = My.Settings.UserDir & "\" & My.Settings.Herdone & "\CCIAMove\" & movename
 
         If Me.movename = "" Then
