@@ -88,7 +88,7 @@ Partial Public Class Search
                     ' ************************         DAYSPAN       ************************
                     If x = 3 And dayspan <> 0 Then
                                     m = 0
-                                    Do While m <= searchcount And temp <> ""
+                                    Do While m <= searchcount - 1 And temp <> ""
                                         If Cat(m) = "DAY BORN" Then
                                             Dim tempdat As String = ACow(tg, 2).ToUpper.Trim
                                             Dim tm As Date = CDate((temp + "/" + tempdat))
@@ -104,7 +104,7 @@ Partial Public Class Search
                                     Loop
                     ElseIf x = 3 Then
 
-                        For m = 0 To searchcount
+                        For m = 0 To searchcount - 1
                             If Cat(m) = "DATE BORN" Then
                                         Dim ds As String = ACow(tg, 2).ToUpper.Trim
                                         If CDate(temp + "/" + ds) = CDate(Ldyb + "," + ds) Then
