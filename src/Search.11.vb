@@ -96,14 +96,14 @@ Partial Public Class Search
 
             For z = 1 To length
 
-                ' Each character becomes its decimal code, and the first one above 64 gets 100
-                ' added. For example, "123456A" gives "495051525354165".
+                ' Each character becomes its three-digit decimal code, and the first one above 64
+                ' gets 100 added. For example, "123456A" gives "049050051052053054165".
                 ascnum = Asc(Mid(cowname, z, 1))
                 If ascnum > 64 And ltr = False Then
                     ascnum = ascnum + 100
                     ltr = True
                 End If
-                eltname = eltname & ascnum
+                eltname = eltname & ascnum.ToString("000")
             Next
 
             cowname = eltname
