@@ -1,4 +1,0 @@
-Partial Public Class Mainpage
-    Inherits System.Windows.Forms.Form
-
-End Class
