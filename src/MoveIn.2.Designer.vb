@@ -1,4 +1,0 @@
-Partial Class MoveIn
-    Inherits System.Windows.Forms.Form
-
-End Class
