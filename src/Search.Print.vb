@@ -651,13 +651,13 @@ Partial Public Class Search
 
 
         Dim h As String 'holds the line to write
-        Dim cowline As String
-        Dim calfcomline As String
+        Dim calfcolumns As String
+        Dim cowcolumns As String
 
         h = ""
-        cowline = ""
+        calfcolumns = ""
 
-        calfcomline = ""
+        cowcolumns = ""
         csvheader = ""
 
         Try
@@ -674,9 +674,9 @@ Partial Public Class Search
 
                     temp = Mid(temp, 6, Len(temp))
                     csvheader = csvheader & temp & ","
-                    ' Cow column names collect in calfcomline and calf names in cowline. When calf
-                    ' data is included, the header is rebuilt with the cow names first.
-                    calfcomline = calfcomline & temp & ","
+                    ' Cow column names collect in cowcolumns and calf names in calfcolumns. When
+                    ' calf data is included, the header is rebuilt with the cow names first.
+                    cowcolumns = cowcolumns & temp & ","
                 End If
 
             Next
@@ -691,7 +691,7 @@ Partial Public Class Search
 
                     temp = Mid(temp, 7, Len(temp))
                     csvheader = csvheader & temp & ","
-                    cowline = cowline & temp & ","
+                    calfcolumns = calfcolumns & temp & ","
                 End If
 
             Next
@@ -702,7 +702,7 @@ Partial Public Class Search
 
             If findcalf Then
 
-                csvheader = calfcomline & cowline
+                csvheader = cowcolumns & calfcolumns
 
                 h = h & csvcalf
 
