@@ -443,19 +443,19 @@ Partial Public Class CLIA
         PrintLine(filenum, header)
         ''get calf info from array
         Try
-        For t = 0 To Foundlist.Items.Count - 1
-            sex = Sortedcalf(t, 7)
-            dateborn = Sortedcalf(t, 4)
-            ' Field 6 must be all digits, because Convert.ToInt64 throws on anything else.
-            ' Sortedcalf must already be filled by one of the sort routines.
-            tagst = Convert.ToInt64(Sortedcalf(t, 6))
-            method = "AB"
+            For t = 0 To Foundlist.Items.Count - 1
+                sex = Sortedcalf(t, 7)
+                dateborn = Sortedcalf(t, 4)
+                ' Field 6 must be all digits, because Convert.ToInt64 throws on anything else.
+                ' Sortedcalf must already be filled by one of the sort routines.
+                tagst = Convert.ToInt64(Sortedcalf(t, 6))
+                method = "AB"
 
-            ' The TAG_END column is left empty, and "Birthdate" is written as the EVENT_TYPE.
-            temp1 = """" & birthday & """,""" & account & """," & dateborn & ",""" & method & """," & tagst & ",," & """" & temp5 & """" & ",""" & SPrem & """,""" & sex & """,," & temp2
-            PrintLine(filenum, temp1)
+                ' The TAG_END column is left empty, and "Birthdate" is written as the EVENT_TYPE.
+                temp1 = """" & birthday & """,""" & account & """," & dateborn & ",""" & method & """," & tagst & ",," & """" & temp5 & """" & ",""" & SPrem & """,""" & sex & """,," & temp2
+                PrintLine(filenum, temp1)
 
-        Next
+            Next
 
         Finally
             FileClose()

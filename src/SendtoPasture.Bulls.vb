@@ -217,28 +217,28 @@ Partial Public Class SendtoPasture
                 Dim s As IO.StreamReader
                 s = My.Computer.FileSystem.OpenTextFileReader(Custdir & "\Bulls\BLPst" & bullyr & ".kdp")
                 Try
-                Dim xx As Integer
-                Dim xs As Integer = s.ReadLine
-                xx = s.ReadLine
-                If xx > maxbulls Then maxbulls = xx
-                If xs > maxpast Then maxpast = xs
-                ReDim yrs(xs)
-                For past = 1 To xs
-                    yrs(past) = s.ReadLine
-                    ' "none" marks the end of the real pastures, so reading stops there.
-                    If yrs(past) = "none" Then Exit For
-                    temp = s.ReadLine
-                    If temp Is Nothing Or temp <> "" Then
-                        ' The trailing comma written by SaveBPlists leaves an empty last item,
-                        ' which the Trim check skips.
-                        Dim stmp() As String = Split(temp, ",") 'list of bopt
-                        For x = 0 To stmp.Length - 1
-                            If stmp(x).Trim <> "" Then listbulls(count, past, x) = stmp(x)
-                        Next
-                    End If
-                Next
+                    Dim xx As Integer
+                    Dim xs As Integer = s.ReadLine
+                    xx = s.ReadLine
+                    If xx > maxbulls Then maxbulls = xx
+                    If xs > maxpast Then maxpast = xs
+                    ReDim yrs(xs)
+                    For past = 1 To xs
+                        yrs(past) = s.ReadLine
+                        ' "none" marks the end of the real pastures, so reading stops there.
+                        If yrs(past) = "none" Then Exit For
+                        temp = s.ReadLine
+                        If temp Is Nothing Or temp <> "" Then
+                            ' The trailing comma written by SaveBPlists leaves an empty last item,
+                            ' which the Trim check skips.
+                            Dim stmp() As String = Split(temp, ",") 'list of bopt
+                            For x = 0 To stmp.Length - 1
+                                If stmp(x).Trim <> "" Then listbulls(count, past, x) = stmp(x)
+                            Next
+                        End If
+                    Next
                 Finally
-                s.Close()
+                    s.Close()
                 End Try
                 havebulls = True
                 count += 1

@@ -50,25 +50,25 @@ Partial Public Class Weights
 
             ' Each record is 20 fields read in a row, and row t must stay within the array bounds.
             Try
-            Do Until EOF(filenum)
-                For z = 0 To 19
-                    Input(filenum, temp)
-                    ' A blank weight field becomes Nothing so the averaging below skips that
-                    ' animal.
-                    If z = 0 And temp.Trim = "" Then
-                        temp = Nothing
-                    End If
-                    Sortedcalf(t, z) = temp
-                    foundcalf(t, z) = temp
-                Next
-                Foundlist.Items.Add(Sortedcalf(t, 1) + Sortedcalf(t, 0))
-                t += 1
-            Loop
+                Do Until EOF(filenum)
+                    For z = 0 To 19
+                        Input(filenum, temp)
+                        ' A blank weight field becomes Nothing so the averaging below skips that
+                        ' animal.
+                        If z = 0 And temp.Trim = "" Then
+                            temp = Nothing
+                        End If
+                        Sortedcalf(t, z) = temp
+                        foundcalf(t, z) = temp
+                    Next
+                    Foundlist.Items.Add(Sortedcalf(t, 1) + Sortedcalf(t, 0))
+                    t += 1
+                Loop
 
             Finally
-            ' With no argument, FileClose closes every file opened with FileOpen, not only
-            ' filenum.
-            FileClose()
+                ' With no argument, FileClose closes every file opened with FileOpen, not only
+                ' filenum.
+                FileClose()
             End Try
 
             If good = True Then
