@@ -191,9 +191,9 @@ Public Class CCIACows
             out = "no"
             temp = ""
             tg = 0
-            ' getcowrecord sets tg to herdnumber, so after each active cow this loop carries on
-            ' from herdnumber + 1 rather than from the next directory entry. At most Herdsize + 1
-            ' entries are read; a "#" field ends the scan sooner.
+            ' getcowrecord reads the record at herdnumber with its own index, so this loop goes on
+            ' to the next directory entry. At most Herdsize + 1 entries are read; a "#" field ends
+            ' the scan sooner.
             For tg = 0 To My.Settings.Herdsize
                 count = 0
                 For x = 1 To 4
@@ -241,7 +241,7 @@ Public Class CCIACows
         '
         Try
             count = 0
-            tg = herdnumber
+            Dim tg As Integer = herdnumber
             For x = 1 To 26
                 ' Records are 522 bytes, the sum of cw(1..26). For example, record 3 starts at
                 ' byte 3*522 + 1 = 1567.
@@ -353,8 +353,8 @@ Public Class CCIACows
         out = "no"
         temp = ""
         tg = 0
-        ' Every directory entry with this name gets the tag, not just the first. putcowrecord sets
-        ' tg to herdnumber, so the scan resumes after that number.
+        ' Every directory entry with this name gets the tag, not just the first. putcowrecord keeps
+        ' its own record index, so the scan goes on to the next entry.
         For tg = 0 To My.Settings.Herdsize
             count = 0
             For x = 1 To 4
@@ -387,7 +387,7 @@ Public Class CCIACows
                 MessageBox.Show("Have a bad Cowname or filenumber --Can't save")
             Else
                 '
-                tg = herdnumber
+                Dim tg As Integer = herdnumber
                 ' Field 9, the CCIA tag, starts 96 bytes into the record (15+4+12+25+15+7+6+12).
                 ' FilePut below writes only these 16 bytes and leaves the rest of the record as it
                 ' was.
@@ -983,7 +983,7 @@ Public Class CCIACows
     End Sub
     Private Sub websitelbl_MouseDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles websitelbl.MouseDoubleClick
         temp = InputBox("If Website Address has Changed--type in new address", "Change CLIA link", "http://www.clia.livestockid.ca")
-        My.Settings.CLIAweb = temp
+        If temp <> "" Then My.Settings.CLIAweb = temp
         My.Settings.Save()
     End Sub
     Private Sub Premiseslbl_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Premiseslbl.Click

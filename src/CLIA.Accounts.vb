@@ -42,12 +42,13 @@ Partial Public Class CLIA
 
             temp = InputBox(" Please Enter Producer CLIA Account# for " & herdslbl.Text, "CLIA Account#", _
                temp4, 14, 80)
-            ' An empty reply or an unchanged value leaves the setting unsaved and account empty,
-            ' since account was cleared above.
+            ' An empty reply leaves the setting unsaved and account empty, since account was
+            ' cleared above. An unchanged value is kept as the account without saving it again.
             If temp = "" Then
                 Exit Sub
             End If
             If temp = temp4 Then
+                account = temp4
                 Exit Sub
             End If
 
@@ -63,6 +64,7 @@ Partial Public Class CLIA
                 Exit Sub
             End If
             If temp = temp4 Then
+                account = temp4
                 Exit Sub
             End If
 
@@ -78,6 +80,7 @@ Partial Public Class CLIA
                 Exit Sub
             End If
             If temp = temp4 Then
+                account = temp4
                 Exit Sub
             End If
 
@@ -92,6 +95,7 @@ Partial Public Class CLIA
                 Exit Sub
             End If
             If temp = temp4 Then
+                account = temp4
                 Exit Sub
             End If
 
@@ -512,6 +516,7 @@ Partial Public Class CLIA
             If count > 1 Then
                 Foundlist.SelectedIndex = x
                 MessageBox.Show(y(x) & " has been used " & count & " times--Please correct calf records and try again. " & foundcalf(x, 1) & "  " & foundcalf(z, 1))
+                temp = "nogo"
                 Exit Sub
             End If
         Next

@@ -145,7 +145,7 @@ Public Class CrossRef
                 MessageBox.Show("Have a bad Cowname or filenumber --Can't save")
             Else
                 '
-                tg = herdnumber
+                Dim tg As Integer = herdnumber
                 ' Field 9, the CCIA tag, starts 96 bytes into the record (15+4+12+25+15+7+6+12).
                 line = (tg * 522) + 96 + 1
                 temp = CCIATag & New String(" ", cw(9) - Len(CCIATag))

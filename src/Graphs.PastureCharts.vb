@@ -8,7 +8,7 @@ Partial Public Class Graphs
             MessageBox.Show("Please enter a four digit number in the year text box and try again")
             Exit Sub
         End If
-        If exposedate = Nothing Then
+        If exposedate3 = Nothing Then
             MessageBox.Show("Please select the date cows where exposed to bulls and try again")
             Exit Sub
         End If
@@ -105,9 +105,8 @@ Partial Public Class Graphs
                                 If sx = 0 Then
                                     ' Each head adds 2 px of bar height above the baseline row
                                     ' tempnum. With a 160 px bitmap, tempnum is 159, so a count of
-                                    ' 80 or more puts y below zero. SetPixel then throws, and the
-                                    ' Catch ends the whole draw.
-                                    For i1 = 1 To addd(z, 0, px) * 2 'hgt
+                                    ' 80 or more fills the column to the top row and stops there.
+                                    For i1 = 1 To Math.Min(addd(z, 0, px) * 2, tempnum) 'hgt
                                         bmp.SetPixel(bt, tempnum - i1, Color.Green)
                                         bmp.SetPixel(bt + 1, tempnum - i1, Color.Green)
                                         bmp.SetPixel(bt + 2, tempnum - i1, Color.Green)
@@ -115,7 +114,7 @@ Partial Public Class Graphs
                                     Next
                                 End If
                                 If sx = 1 Then
-                                    For i1 = 1 To addd(z, 1, px) * 2 'hgt
+                                    For i1 = 1 To Math.Min(addd(z, 1, px) * 2, tempnum) 'hgt
                                         bmp.SetPixel(bt + 4, tempnum - i1, Color.Orange)
                                         bmp.SetPixel(bt + 5, tempnum - i1, Color.Orange)
                                         bmp.SetPixel(bt + 6, tempnum - i1, Color.Orange)
@@ -123,7 +122,7 @@ Partial Public Class Graphs
                                     Next
                                 End If
                                 If sx = 2 Then
-                                    For i1 = 1 To addd(z, 2, px) * 2 'hgt
+                                    For i1 = 1 To Math.Min(addd(z, 2, px) * 2, tempnum) 'hgt
                                         bmp.SetPixel(bt + 8, tempnum - i1, Color.Black)
                                         bmp.SetPixel(bt + 9, tempnum - i1, Color.Black)
                                         bmp.SetPixel(bt + 10, tempnum - i1, Color.Black)
@@ -194,10 +193,9 @@ Partial Public Class Graphs
         Yearborn4 = pstyeartxb2.Text
         tempnum = CInt(Val(Yearborn4))
         If Len(Yearborn4) = 4 And Val(Yearborn4) > 1950 And Val(Yearborn4) < 2100 Then
-            ' Moves the picker to June of the typed year and keeps the current day. The string is
-            ' converted to a Date using the current culture. This runs only for a four-character
-            ' entry between 1951 and 2099.
-            DateTimePicker4.Value = DateTimePicker4.Value.Day & "/Jun/" & tempnum
+            ' Moves the picker to June of the typed year and keeps the current day (the 31st becomes
+            ' June 30). This runs only for a four-character entry between 1951 and 2099.
+            DateTimePicker4.Value = New Date(tempnum, 6, Math.Min(DateTimePicker4.Value.Day, 30))
         End If
     End Sub
 
@@ -255,7 +253,7 @@ Partial Public Class Graphs
             MessageBox.Show("Please enter a four digit number in the year text box and try again")
             Exit Sub
         End If
-        If exposedate = Nothing Then
+        If exposedate4 = Nothing Then
             MessageBox.Show("Please select the date cows where exposed to bulls and try again")
             Exit Sub
         End If
@@ -339,19 +337,19 @@ Partial Public Class Graphs
                         For x = px * 21 To px * 21 + 20
                             bt = z * (y1 * 6) + px * y1 + pasturepict2.Left - 4
                             If 6 + z * boxhght + px * y1 + 11 < bmp.Width Then
-                                For i1 = 1 To addd(z, 0, px) * 2 'hgt
+                                For i1 = 1 To Math.Min(addd(z, 0, px) * 2, tempnum) 'hgt
                                     bmp.SetPixel(bt, tempnum - i1, Color.Green)
                                     bmp.SetPixel(bt + 1, tempnum - i1, Color.Green)
                                     bmp.SetPixel(bt + 2, tempnum - i1, Color.Green)
                                     bmp.SetPixel(bt + 3, tempnum - i1, Color.Green)
                                 Next
-                                For i1 = 1 To addd(z, 1, px) * 2 'hgt
+                                For i1 = 1 To Math.Min(addd(z, 1, px) * 2, tempnum) 'hgt
                                     bmp.SetPixel(bt + 4, tempnum - i1, Color.Orange)
                                     bmp.SetPixel(bt + 5, tempnum - i1, Color.Orange)
                                     bmp.SetPixel(bt + 6, tempnum - i1, Color.Orange)
                                     bmp.SetPixel(bt + 7, tempnum - i1, Color.Orange)
                                 Next
-                                For i1 = 1 To addd(z, 2, px) * 2 'hgt
+                                For i1 = 1 To Math.Min(addd(z, 2, px) * 2, tempnum) 'hgt
                                     bmp.SetPixel(bt + 8, tempnum - i1, Color.Black)
                                     bmp.SetPixel(bt + 9, tempnum - i1, Color.Black)
                                     bmp.SetPixel(bt + 10, tempnum - i1, Color.Black)

@@ -18,6 +18,13 @@ Partial Public Class Grazing
         ' saveGpsts are held back.
         If saved = False Then 'stopping save button clicker mania causing dups to save
             Dim tempcomment, fc As String
+            ' The move date is checked before any grid cell is changed, so a refused save leaves
+            ' the grid as it was.
+            If DGVlst(1, grrow).Value.ToString.Trim = "" Then
+                MessageBox.Show("Have no date for move-can't save without")
+                saved = False
+                Exit Sub
+            End If
             ' FProw is -1 after a herd, calf or moved-in load, so no from-pasture cell is written
             ' for those sources.
             If FProw <> -1 Then
@@ -41,13 +48,6 @@ Partial Public Class Grazing
             If tempcomment.Trim <> "" Then temp = tempcomment & " " & temp
             DGVlst(3, TProw).Value = temp
             DGVlst.AutoResizeRow(TProw)
-            ' The date check runs after both grid cells have been rewritten, so leaving here keeps
-            ' the appended text in the grid but skips saveGpsts and savegpsgrid.
-            If DGVlst(1, grrow).Value.ToString.Trim = "" Then
-                MessageBox.Show("Have no date for move-can't save without")
-                saved = False
-                Exit Sub
-            End If
             saveGpsts()
         End If
 
@@ -128,7 +128,7 @@ Partial Public Class Grazing
     End Sub
     Public Sub getccia()
         Try
-            tg = herdnumber
+            Dim tg As Integer = herdnumber
             ' Cow records are 522 bytes and this field starts at byte 97. For example, herdnumber
             ' 3 reads from 3*522+97 = 1663.
             line = (tg * 522) + 97
@@ -268,6 +268,7 @@ Partial Public Class Grazing
                 temp = sortlst.Items(t)
                 If CStr(sortlst.Items(t)) = foundcalf(x, 1) Then
                     Sortedcalf(t, 0) = foundcalf(x, 2)        ' calv id into sorted var
+                    tag2 = ""
                     If Len(foundcalf(x, 4)) = 15 Then
                         tag2 = Mid(foundcalf(x, 4), 7)
                     End If
@@ -324,11 +325,10 @@ Partial Public Class Grazing
  Microsoft.VisualBasic.FileIO.SearchOption.SearchTopLevelOnly, "*.kd")
             If fil.Count > 0 Then
                 For x = 0 To fil.Count - 1
-                    words = fil(x).Split("\"c)
+                    words = fil(x).Split("\"c, "/"c)
                     temp = words(words.Length - 1)
-                    ' Only the first 14 characters of the name are kept, and the later open uses
-                    ' this text as the file name. Longer names, including ".kd", will not be
-                    ' found.
+                    ' Only the first 14 characters of the name are shown; the open finds the file
+                    ' whose name begins with them.
                     temp = Mid(temp, 1, 14)
                     ' The match on "In" is case-sensitive.
                     If temp.Contains("In") Then filelistbx.Items.Add(temp)
@@ -355,6 +355,7 @@ Partial Public Class Grazing
         End If
         Dim word As String = filelistbx.Text.Trim
         path = My.Settings.UserDir & "\" & My.Settings.Herdone & "\CCIAMove\" & word
+        If word <> "" Then path = My.Computer.FileSystem.GetFiles(My.Settings.UserDir & "\" & My.Settings.Herdone & "\CCIAMove", FileIO.SearchOption.SearchTopLevelOnly, word & "*")(0)
         If word = "" Then
             filelistbx.Visible = False
             Exit Sub

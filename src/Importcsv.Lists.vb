@@ -3,10 +3,10 @@ Partial Public Class Importcsv
 
     Private Sub ListView1_ColumnClick(ByVal sender As Object, ByVal e As System.Windows.Forms.ColumnClickEventArgs) Handles ListView1.ColumnClick
         ' The edit uses row, the last selected item. This stays at its previous value when the
-        ' selection is cleared.
+        ' selection is cleared; with no such row left in the list the box keeps its text.
         colmnumber = e.Column
         colmname = listheader(colmnumber)
-        entertxbx.Text = ListView1.Items(row).SubItems(colmnumber).Text
+        If row < ListView1.Items.Count Then entertxbx.Text = ListView1.Items(row).SubItems(colmnumber).Text
         entertxlbl.Text = colmname
         ' A Name edit starts from an empty box rather than the current cell text.
         If colmname.Trim = "Name" Then

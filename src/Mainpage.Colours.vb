@@ -15,6 +15,7 @@ Partial Public Class Mainpage
                 My.Computer.FileSystem.DeleteFile(Custdir & "\CalfPgPhto.JPG")
             End If
             Calfpage.BackgroundImage = My.Resources.defaltphoto
+            FCPictBx.Image = Calfpage.BackgroundImage
         End If
         If Me.FCcwRadioButton.Checked = True Then
             Cowpage.BackgroundImage.Dispose()
@@ -23,8 +24,9 @@ Partial Public Class Mainpage
 
             If My.Computer.FileSystem.FileExists(Custdir & "\CowPgPhto.JPG") = True Then
                 My.Computer.FileSystem.DeleteFile(Custdir & "\CowPgPhto.JPG")
-                Cowpage.BackgroundImage = My.Resources.cover
             End If
+            Cowpage.BackgroundImage = My.Resources.cover
+            FCPictBx.Image = Cowpage.BackgroundImage
         End If
         MessageBox.Show("Original background will be returned on HBks restart")
     End Sub
@@ -425,8 +427,8 @@ Partial Public Class Mainpage
                     ' Only a folder whose path ends in exactly "TestHerd" (the last 8 characters,
                     ' case-sensitive) is accepted.
                     If Mid(temp, (Len(temp) - 7), 8) = "TestHerd" Then
-                        For Each fbase As String In My.Computer.FileSystem.GetDirectories("C:\Users\" &
-                               cname & "\Downloads" & "\" & (temp1), FileIO.SearchOption.SearchAllSubDirectories)
+                        For Each fbase As String In My.Computer.FileSystem.GetDirectories(temp,
+                               FileIO.SearchOption.SearchAllSubDirectories)
                             If fbase.Contains("Herdbook") Then
                                 temp = fbase
                                 founddir = True

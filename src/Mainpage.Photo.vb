@@ -248,7 +248,7 @@ Partial Public Class Mainpage
         Dim buttonLocationX As Integer = 30
         Dim buttonLocationY As Integer = 90
         Dim maxX, minX, maxY, minY As Integer
-        If Control.MousePosition.Y + 20 > Me.Height Or Control.MousePosition.X + 20 > Me.Width Then
+        If Control.MousePosition.Y + 20 > Me.Bottom Or Control.MousePosition.X + 20 > Me.Right Then
             Exit Sub
 
         End If

@@ -13,9 +13,10 @@ Partial Public Class Mainpage
         temp = InputBox("To prevent accidental use -- Type in the Name of the Herd you wish to DELETE", "Herd to Delete", "none")
         Dim nux As String, ln As Integer
         ' FindStringExact matches the list item that is the whole typed text, ignoring case,
-        ' so -1 means no herd has that name.
+        ' so -1 means no herd has that name. The herd's own spelling is used from then on.
         ln = Herdslst.FindStringExact(temp)
         If ln <> -1 Then
+            temp = Herdslst.Items(ln).ToString
             ' The primary herd is never deleted here, even when typed exactly.
             If My.Settings.Herdone = temp Then MessageBox.Show("Exiting---You cannot delete Herd Books primary files here") : Exit Sub
             ' Cancel is the default button, so pressing Enter does not delete.
@@ -238,8 +239,8 @@ Partial Public Class Mainpage
         End If
 
         LayoutMdi(MdiLayout.Cascade)
-        If Search.WindowState = FormWindowState.Minimized Then
-            Search.WindowState = FormWindowState.Normal
+        If VeiwPhotos.WindowState = FormWindowState.Minimized Then
+            VeiwPhotos.WindowState = FormWindowState.Normal
         Else
             VeiwPhotos.Show()
         End If

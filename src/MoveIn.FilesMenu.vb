@@ -20,7 +20,7 @@ Partial Public Class MoveIn
             (Custdir & "\CCIAMove", FileIO.SearchOption.SearchTopLevelOnly, "*.kd")
             If foundFiles.Count > 0 Then
                 For x = 0 To foundFiles.Count - 1
-                    files = foundFiles(x).Split("\"c)
+                    files = foundFiles(x).Split("\"c, "/"c)
                     temp = files(files.Length - 1)
                     ' The displayed name is the first 14 characters of the file name. The delete
                     ' list keeps the full file name, which the delete handler joins to the folder path.

@@ -25,9 +25,9 @@ Partial Public Class MoveIn
                     temp = New String(" ", 16)
                     FileGet(dirfilenum, temp, line)
                     temp = temp.Trim
-                    ' A first field equal to ctag stops the scan with herdnumber set to that slot.
-                    ' ctag is also reassigned below for every cow listed.
-                    If x = 1 And ctag = temp Then
+                    ' When a cow is being sent (sendcow "yes"), a first field equal to ctag stops
+                    ' the scan with herdnumber set to that slot. Listing reads every slot.
+                    If x = 1 And sendcow = "yes" And ctag = temp Then
                         'selects correct herd number to read only selected herdnumber, the exits herd list program.
                         herdnumber = tg
                         Exit Sub

@@ -124,7 +124,7 @@ Public Class RemoveCCIA
         '
         Try
             count = 0
-            tg = herdnumber
+            Dim tg As Integer = herdnumber
             For x = 1 To 26
                 line = (tg * 522) + count + 1
                 temp = New String(" ", cw(x))
@@ -412,7 +412,7 @@ Public Class RemoveCCIA
     End Sub
     Private Sub websitelbl_MouseDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles websitelbl.MouseDoubleClick
         temp = InputBox("If Website Address has Changed--type in new address", "Change CLIA link", "http://www.clia.livestockid.ca")
-        My.Settings.CLIAweb = temp
+        If temp <> "" Then My.Settings.CLIAweb = temp
         My.Settings.Save()
     End Sub
     Private Sub Premiseslbl_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Premiseslbl.Click

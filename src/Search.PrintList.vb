@@ -230,9 +230,8 @@ Partial Public Class Search
                 SearchProgressBar.Increment(1)
             Next
 
-            ' countact must be above zero; with no parsed birth date the division gives NaN and
-            ' CInt throws.
-            age = CInt(age / countact)
+            ' With no parsed birth date countact is 0; dividing by at least 1 keeps the average 0.
+            age = CInt(age / Math.Max(countact, 1))
             If age > 365 Then
                 tempval = age / 365 'determine if age over 1 yr,,if so devide by age in days /365
             End If

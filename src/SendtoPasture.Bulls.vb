@@ -210,6 +210,8 @@ Partial Public Class SendtoPasture
         Dim yrs(20) As String
         Dim count As Integer = 0
         Dim maxpast As Integer = 0
+        ' A call before this one may have shrunk listbulls below, so it gets its declared size back.
+        ReDim listbulls(8, 20, 10)
         'get line count
         For z = styr To dyr
             bullyr = z

@@ -297,7 +297,7 @@ Partial Public Class Weights
                     count = 0
                     check = 0
                     temp1 = "searching"
-                    For x = 1 To 19
+                    For x = 1 To 20
 
                         ' The string's length sets how many characters FileGet reads, so each
                         ' field is read at width cf(x) and count moves the offset past it.

@@ -131,6 +131,24 @@ Public Class CliaTests
     End Sub
 
     <Fact>
+    Public Sub Two_calves_with_one_CCIA_tag_stop_the_import_and_the_file()
+        StartHerd()
+        AddTaggedCalf("DAISY", "23", "Male", #6/1/2024#, "124000000000101")
+        Dim c = OpenClia("file")
+        GetYear(c, "2024")
+        Assert.Contains(Messages, Function(m) m.StartsWith("124000000000101 has been used 2 times"))
+        Assert.False(c.makefilebtn.Enabled)
+    End Sub
+
+    <Fact>
+    Public Sub The_stored_account_number_accepted_unchanged_stays_the_account()
+        StartHerd()
+        Dim c = OpenClia("file")
+        Raise(c.Accountlbl, "Click")
+        Assert.Equal("AB123", Field(c, "account"))
+    End Sub
+
+    <Fact>
     Public Sub A_tag_entered_in_the_tag_panel_is_saved_to_the_calf()
         StartHerd()
         Dim c = OpenTags()

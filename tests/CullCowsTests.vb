@@ -44,4 +44,15 @@ Public Class CullCowsTests
         Assert.StartsWith("""Birthdate"",""AB123"",20190306,", lines(2))
     End Sub
 
+    <Fact>
+    Public Sub Cancelling_the_new_CLIA_address_keeps_the_old_one()
+        MakeHerd()
+        Dim main = OpenMainpage()
+        Raise(main.CullCowsToolStripMenuItem, "Click")
+        Dim before = MySettings.Default.CLIAweb
+        Inputs.Enqueue("")
+        Raise(MyProject.Forms.CCIACows.websitelbl, "MouseDoubleClick", New MouseEventArgs(MouseButtons.Left, 2, 0, 0, 0))
+        Assert.Equal(before, MySettings.Default.CLIAweb)
+    End Sub
+
 End Class

@@ -94,6 +94,26 @@ Public Class GraphsTests
     End Sub
 
     <Fact>
+    Public Sub A_year_typed_for_the_second_pasture_graph_on_the_31st_moves_the_date_to_June_30()
+        MakeHerd()
+        Dim g = OpenGraphs()
+        g.DateTimePicker4.Value = #7/31/2024#
+        g.pstyeartxb2.Text = "2025"
+        Assert.Equal(#6/30/2025#, g.DateTimePicker4.Value)
+    End Sub
+
+    <Fact>
+    Public Sub A_pasture_cycle_of_80_head_draws_its_bar_to_the_top()
+        MakeHerd()
+        Dim g = OpenGraphs()
+        g.pstyeartxbx1.Text = "2025"
+        CType(Field(g, "addd"), Integer(,,))(0, 0, 0) = 80
+        CallPrivate(g, "picture3draw")
+        Assert.DoesNotContain(Messages, Function(m) m.StartsWith("Sorry"))
+        Assert.NotNull(g.pasturepict1.Image)
+    End Sub
+
+    <Fact>
     Public Sub Herds_graphs_the_chosen_herds_calves()
         MakeHerd()
         Inputs.Enqueue("Two")

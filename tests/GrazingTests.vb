@@ -126,6 +126,11 @@ Public Class GrazingTests
         g.DateTimePicker1.Value = #3/5/2024#
         g.Pastlist_From.SelectedIndex = 0
         Raise(g.Applybtn, "Click")
+        ' A save with the move date cleared is refused and changes no cell.
+        g.DGVlst(1, 1).Value = ""
+        Raise(g.Savebtn, "Click")
+        Assert.Equal({"Have no date for move-can't save without"}, Messages)
+        g.DGVlst(1, 1).Value = "2024-03-05"
         Raise(g.Savebtn, "Click")
 
         ' 20 Feb to 5 Mar in a leap year: 9 + 5 = 14. 15 Dec to 5 Mar: 16 + 31 + 29 + 5 = 81.
@@ -136,6 +141,38 @@ Public Class GrazingTests
         Dim saved = File.ReadAllText(Path.Combine(herd, "Grazing", "2024.gpg"))
         Assert.Contains("""North"",""2024-02-20"",""30 14"","""",""2024-03-05""", saved)
         Assert.Contains("""South"",""2024-03-05"","""",""81""", saved)
+    End Sub
+
+    <Fact>
+    Public Sub Yearlings_with_their_RFIDs_show_each_calfs_own()
+        MakeHerd()
+        Dim main = OpenMainpage()
+        AddCow("DAISY", "11", 2018)
+        LoadCow("DAISY")
+        Raise(main.Newcalfbtn, "Click")
+        main.cfsextxbx.Text = "Female"
+        main.cftagtxbx.Text = "21"
+        main.cfdatetxbx.Text = "Mar/5"
+        main.cfyrtxbx.Text = "2023"
+        main.cfcliatxbx.Text = "124000000000101"
+        Raise(main.cfsavebtn, "Click")
+        AddCalf("DAISY", "22", "Male", #4/5/2023#)
+        Dim g = OpenGrazing()
+        g.RadioButton2.Checked = True
+        g.yrtxbx.Text = "2023"
+        Raise(g.YearlingsToolStripMenuItem, "Click")
+        Assert.Equal({"F 21/ 000000101", "M 22/"}, g.Pastlist_From.Items.Cast(Of String)().Select(Function(i) i.Trim()))
+    End Sub
+
+    <Fact>
+    Public Sub A_moved_in_list_with_a_long_name_loads_its_cattle()
+        Dim g = OpenGrazing()
+        Dim moves = Directory.CreateDirectory(Path.Combine(herd, "CCIAMove")).FullName
+        File.WriteAllText(Path.Combine(moves, "In springsale2024.kd"), """12_,124000000000555_,F""" & vbCrLf)
+        Raise(g.MovedInToolStripMenuItem, "Click")
+        Assert.Equal({"In springsale2"}, g.filelistbx.Items.Cast(Of String)())
+        g.filelistbx.SelectedIndex = 0
+        Assert.Equal({"F-12"}, g.Pastlist_From.Items.Cast(Of String)())
     End Sub
 
     <Fact>

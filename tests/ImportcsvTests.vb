@@ -104,6 +104,17 @@ Public Class ImportcsvTests
     End Sub
 
     <Fact>
+    Public Sub A_header_clicked_after_the_last_row_was_removed_edits_no_row()
+        StartHerd()
+        Dim form = ImportFile(False, "Name,Color", "BESSIE,Black", "DAISY,Red")
+        Raise(form.rmsavebtn, "Click")
+        form.ListView1.Items(1).Selected = True
+        Raise(form.removbtn, "Click")
+        Raise(form.ListView1, "ColumnClick", New ColumnClickEventArgs(1))
+        Assert.Equal("", form.entertxbx.Text)
+    End Sub
+
+    <Fact>
     Public Sub Exit_from_the_match_loads_nothing()
         StartHerd()
         Dim form = ImportFile(False, "Name,Color", "BESSIE,Black", "DAISY,Red", "MOLLY,White")

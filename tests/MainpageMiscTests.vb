@@ -271,10 +271,32 @@ Public Class MainpageMiscTests
         Raise(main.DeleteAHerdYouHaveAddedToolStripMenuItem, "Click")
         Assert.Equal("Exiting---You have no herd of that name try again from start", Messages.Last())
         Assert.True(Directory.Exists(south))
-        Inputs.Enqueue("South")
+        ' Typed in another case, the herd's own name is deleted and its slot freed.
+        Inputs.Enqueue("south")
         Raise(main.DeleteAHerdYouHaveAddedToolStripMenuItem, "Click")
         Assert.False(Directory.Exists(south))
+        Assert.Equal("none", MySettings.Default.Herdtwo)
         Assert.True(File.Exists(Path.Combine(UserDir, "Herdbook", "HerdFiles", "HBCows.kd")))
+    End Sub
+
+    <Fact>
+    Public Sub Default_picture_for_the_cow_page_puts_the_cover_back_when_no_photo_was_saved()
+        MakeHerd()
+        Dim main = OpenMainpage()
+        Raise(main.ChangeColoursToolStripMenuItem, "Click")
+        Raise(main.CFpicresetbtn, "Click")
+        Assert.True(main.Cowpage.BackgroundImage.Width > 0)
+        Assert.True(main.FCPictBx.Image.Width > 0)
+    End Sub
+
+    <Fact>
+    Public Sub Search_Photos_brings_back_the_minimized_photo_viewer()
+        MakeHerd()
+        Dim main = OpenMainpage()
+        Raise(main.VeiwPhotosToolStripMenuItem, "Click")
+        MyProject.Forms.VeiwPhotos.WindowState = FormWindowState.Minimized
+        Raise(main.VeiwPhotosToolStripMenuItem, "Click")
+        Assert.Equal(FormWindowState.Normal, MyProject.Forms.VeiwPhotos.WindowState)
     End Sub
 
     <Fact>

@@ -41,6 +41,8 @@ Public Class MoveInTests
 
         Raise(m.MatchToHerdToolStripMenuItem, "Click")
         Raise(m.CowsToolStripMenuItem, "Click")
+        Raise(m.CowsToolStripMenuItem, "Click")
+        Assert.Single(m.selectfromlst.Items)
         Raise(m.AutoMatchbtn, "Click")
         Assert.Equal({True, False}, {m.Inlst.GetItemChecked(0), m.Inlst.GetItemChecked(1)})
         Raise(m.matchdonebtn, "Click")

@@ -61,6 +61,12 @@ Public Class SearchTests
         Raise(s.SerchCfbtn, "Click")
         Raise(s.Findbtn, "Click")
         Assert.Empty(Found(s))
+        ' The empty list still assembles, with no age to average.
+        Raise(s.VeiwPrintbtn, "Click")
+        Raise(s.Selectitemsbtn, "Click")
+        s.cfprintlst.SelectedIndex = 0
+        Raise(s.Assemblebtn, "Click")
+        Assert.Equal("0yrs " & vbLf & "0 days", s.prnlbl2.Text)
         Raise(s.SerchCwbtn, "Click")
         s.Cwitemslst.SelectedIndex = 2
         s.Searchtxbx.Text = "2015"
