@@ -423,7 +423,6 @@ Partial Public Class Mainpage
                                cname & "\Downloads", FileIO.SearchOption.SearchAllSubDirectories)
                 If Folder.Contains("TestHerd") Then
                     temp = Folder
-                    temp1 = Mid(temp, (Len(temp) - 7), 8)
                     ' Only a folder whose path ends in exactly "TestHerd" (the last 8 characters,
                     ' case-sensitive) is accepted.
                     If Mid(temp, (Len(temp) - 7), 8) = "TestHerd" Then
